@@ -1,0 +1,9 @@
+Partial Class QBBaseClass
+
+    Private Sub InitializeComponent()
+        'QBBaseClass
+        Me.Name = "QBBaseClass"
+
+    End Sub
+
+End Class

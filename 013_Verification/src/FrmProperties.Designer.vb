@@ -1,0 +1,50 @@
+Partial Class FrmProperties
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents TxtUserDisplay As System.Windows.Forms.TextBox
+    Private WithEvents ChUpdateOn As System.Windows.Forms.CheckBox
+    Private WithEvents ChDataMutiScan As System.Windows.Forms.CheckBox
+    Private WithEvents ChDataQtyScans As System.Windows.Forms.CheckBox
+    Private WithEvents GrDataQtyBarcode As System.Windows.Forms.GroupBox
+    Private WithEvents Label21 As System.Windows.Forms.Label
+    Private WithEvents Label22 As System.Windows.Forms.Label
+    Private WithEvents Label23 As System.Windows.Forms.Label
+    Private WithEvents TxtDataEnd As System.Windows.Forms.TextBox
+    Private WithEvents TxtDataBegin As System.Windows.Forms.TextBox
+    Private WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Private WithEvents Label24 As System.Windows.Forms.Label
+    Private WithEvents RBUpdateAutoSend As System.Windows.Forms.RadioButton
+    Private WithEvents RBUpdateBatch As System.Windows.Forms.RadioButton
+    Private WithEvents ChUpdateGrey As System.Windows.Forms.CheckBox
+    Private WithEvents CmbUpdateType As System.Windows.Forms.ComboBox
+    Friend WithEvents ChPrintNonScanAble As System.Windows.Forms.CheckBox
+    Private WithEvents TabPageList As System.Windows.Forms.TabPage
+    Private WithEvents DVLA As System.Data.DataView
+    Private WithEvents DVLS As System.Data.DataView
+    Private WithEvents DVDA As System.Data.DataView
+    Private WithEvents DVDS As System.Data.DataView
+    Private WithEvents ScanTimer As System.Windows.Forms.Timer
+    Private WithEvents DsQbData As QBData
+    Private WithEvents ColorBox As System.Windows.Forms.ColorDialog
+    Private WithEvents DACustomFields As System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents DAUsers As System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents PanLoc As System.Windows.Forms.Panel
+    Private WithEvents PanBar As System.Windows.Forms.Panel
+    Private WithEvents PanOth2 As System.Windows.Forms.Panel
+    Private WithEvents Label25 As System.Windows.Forms.Label
+    Private WithEvents CmbDataOther2 As System.Windows.Forms.ComboBox
+    Public WithEvents DsPropertiesData As PropertiesData
+    Private WithEvents OleDbDeleteCommand2 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbInsertCommand2 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbUpdateCommand2 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbSelectCommand4 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbUpdateCommand4 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbDeleteCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents HelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents ChPrintAutoPackList As System.Windows.Forms.CheckBox
+    Friend WithEvents NUDDataSavRep As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ChUpdateBackupPackSlip As System.Windows.Forms.CheckBox
+    Friend WithEvents ChUpdateLIToDo As System.Windows.Forms.CheckBox
+    Friend WithEvents ChPickLoc As System.Windows.Forms.CheckBox
+End Class

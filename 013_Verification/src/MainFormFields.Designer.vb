@@ -1,0 +1,84 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents base As AccountBaseClass
+    Friend WithEvents GridList As System.Windows.Forms.DataGridView
+   
+    Friend WithEvents GridDetail As System.Windows.Forms.DataGridView
+    Friend WithEvents GridErrors As System.Windows.Forms.DataGridView
+    Friend WithEvents DGCDetailErrorsItem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailErrorsStatus As DataGridViewStatusTextColumn
+    Friend WithEvents DGCDetailErrorsDesc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GridLIErrors As System.Windows.Forms.DataGridView
+    Friend WithEvents GridSelectedMessages As System.Windows.Forms.DataGridView
+    Friend WithEvents GridMessages As System.Windows.Forms.DataGridView
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Private WithEvents ChReportShowCurrent As System.Windows.Forms.CheckBox
+    Private WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents RBLINone As System.Windows.Forms.RadioButton
+    Friend WithEvents RBLISerial As System.Windows.Forms.RadioButton
+    Friend WithEvents RBLILot As System.Windows.Forms.RadioButton
+    Friend WithEvents GridLineItem As System.Windows.Forms.DataGridView
+    Friend WithEvents DGCLIValue As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCLIQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PanAddRem As System.Windows.Forms.Panel
+    Friend WithEvents RowView As TxnItemRowView
+    Friend WithEvents LblLITotal As System.Windows.Forms.Label
+    Friend WithEvents ChLIDisableAdding As System.Windows.Forms.CheckBox
+    Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuItem7 As System.Windows.Forms.ToolStripSeparator
+
+    Friend WithEvents DGCLIErrorsStatus As DataGridViewStatusTextColumn
+    Friend WithEvents DGCLIErrorsValue As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCLIErrorsDesc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private WithEvents DAUpdateLI As System.Data.OleDb.OleDbDataAdapter
+
+    Private WithEvents OleDbCommand1 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbCommand2 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbCommand3 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents NUDDetail As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NUDLIQty As System.Windows.Forms.NumericUpDown
+    Private WithEvents DAUom As System.Data.OleDb.OleDbDataAdapter
+    Private WithEvents OleDbCommand5 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbCommand6 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbCommand7 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbCommand8 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
+    Private WithEvents OleDbInsertCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DASite As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents CmbSite As System.Windows.Forms.ComboBox
+    Private WithEvents LblSite As System.Windows.Forms.Label
+    Friend WithEvents DGCDetailName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailDesc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailOther1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailOther2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailStatus As DataGridViewCStatusTextColumn
+    Friend WithEvents DGCDetailLoc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailBarcode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailLineQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailPrevQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailScanQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailRemQty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Unit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DGCDetailButton As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents LblDetailSiteLbl As System.Windows.Forms.Label
+    Friend WithEvents LblDetailSite As System.Windows.Forms.Label
+    Private WithEvents ChShowShipDate As System.Windows.Forms.CheckBox
+    Friend WithEvents DPShip As System.Windows.Forms.DateTimePicker
+End Class
