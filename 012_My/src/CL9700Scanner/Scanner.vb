@@ -127,7 +127,7 @@ Public Class Scanner
 
     Public Event Scan(ByVal sender As Object, ByVal e As ScannerBase.IScanner.ScanEventArgs) Implements ScannerBase.IScanner.Scan
 
-    Public ReadOnly Property SerialNumber() As String
+    Public ReadOnly Property SerialNumber() As String Implements ScannerBase.IScanner.SerialNumber
         Get
             Dim sysinfo As New Cipherlab.SystemAPI.Member.SysInfo
             Cipherlab.SystemAPI.Member.GetSysInfo(sysinfo)

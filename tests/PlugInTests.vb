@@ -1,0 +1,48 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>The device (002/001) and scanner (006/012) plug-in loaders and a plug-in's scans.</summary>
+Public Class PlugInTests
+
+    ''' <summary>The output folder of a built plug-in project, as the loaders look in it.</summary>
+    Friend Shared Function PlugInFolder(ByVal projectDir As String, ByVal file As String) As String
+        Dim root As String = TestFiles.RepoRoot
+        Return Path.GetDirectoryName(Directory.GetFiles(Path.Combine(root, projectDir, "bin"), file, SearchOption.AllDirectories)(0))
+    End Function
+
+    <Fact>
+    Public Sub GetNewDeviceLoadsThePlugInOrFallsBack()
+        Dim dev As DeviceBase.IDevice = DeviceBase.DefaultDevice.GetNewDevice(PlugInFolder("001_My/src", "device.dll"))
+        Assert.Equal("SymbolDevice.DeviceSymbol", dev.GetType.FullName)
+        Assert.Equal("SymbolDevice.Scanner", dev.GetNewScanner(Nothing).GetType.FullName)
+
+        Dim none As DeviceBase.IDevice = DeviceBase.DefaultDevice.GetNewDevice(TestFiles.NewFolder)
+        Assert.IsType(Of DeviceBase.DefaultDevice)(none)
+        Assert.IsType(Of DeviceBase.DefaultScanner)(none.GetNewScanner(Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub GetNewScannerLoadsThePlugInOrFallsBack()
+        Dim sc As ScannerBase.IScanner = ScannerBase.DefaultScanner.GetNewScanner(PlugInFolder("012_My/src/DolphinMW6Scanner", "Scanner.dll"))
+        Assert.Equal("DolphinMW6Scanner.Scanner", sc.GetType.FullName)
+        Assert.IsType(Of ScannerBase.DefaultScanner)(ScannerBase.DefaultScanner.GetNewScanner(TestFiles.NewFolder))
+    End Sub
+
+    <Fact>
+    Public Sub PlugInScannerRaisesScanOnlyWhileEnabled()
+        Dim dev As DeviceBase.IDevice = DeviceBase.DefaultDevice.GetNewDevice(PlugInFolder("001_My/src", "device.dll"))
+        Dim scanner As DeviceBase.IScanner = dev.GetNewScanner(Nothing)
+        Dim got As New List(Of String)
+        AddHandler scanner.Scan, Sub(s, e) got.Add(e.Scan)
+
+        StandIn.Hardware.Scan("0001")
+        scanner.Enabled = True
+        StandIn.Hardware.Scan("0123456789012")
+        StandIn.Hardware.Scan("0456")
+        scanner.Enabled = False
+        StandIn.Hardware.Scan("0789")
+        scanner.Dispose()
+
+        Assert.Equal(New String() {"0123456789012", "0456"}, got.ToArray)
+    End Sub
+End Class
