@@ -1,13 +1,11 @@
 Imports System.IO
+Imports System.Runtime.CompilerServices
 
 ''' <summary>Folders for the tests: the repository's root and fresh temporary folders.</summary>
 Friend Module TestFiles
-    Function RepoRoot() As String
-        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not File.Exists(Path.Combine(d, "Directory.Build.props"))
-            d = Path.GetDirectoryName(d)
-        End While
-        Return d
+    ''' <summary>The repository's root: the folder above this source file's.</summary>
+    Function RepoRoot(<CallerFilePath> Optional ByVal source As String = "") As String
+        Return Path.GetDirectoryName(Path.GetDirectoryName(source))
     End Function
 
     Function NewFolder() As String
