@@ -201,7 +201,7 @@ Public Class Main
         Return GetAppInfo(New Guid(id))
     End Function
     Private Overloads Function GetAppInfo(ByVal id As Guid) As AppsList.AppInfo
-        Dim appinfo As AppsList.AppInfo = m_Apps.Value.Item(id)
+        Dim appinfo As AppsList.AppInfo = m_Apps.Value.App(id)
         Dim appVer As Integer = 20
         Dim reg As New BausRegisterLib2005.ComRegister(appinfo.Name, appVer, appinfo.Version, False)
         ' The string is empty only when both the visible and the hidden "Once" values are empty.

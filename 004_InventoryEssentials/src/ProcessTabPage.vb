@@ -43,9 +43,10 @@ Public Class ProcessTabPage
         tabpage.Padding = New Padding(3)
         tabpage.Text = name
         tabpage.UseVisualStyleBackColor = True
-        tab.TabPages.Add(tabpage)
-        ' The key selects the tab's icon from the tab control's image list.
+        ' The key selects the tab's icon from the tab control's image list. It is set before the
+        ' page is added, because adding the first page may already raise Selected, which reads it.
         tabpage.ImageKey = id.ToString()
+        tab.TabPages.Add(tabpage)
         tabpage.ToolTipText = longname
         tab.SelectedTab = tabpage
 
