@@ -14,6 +14,7 @@ Partial Friend Class FrmProperties
 
     Public Sub New()
         MyBase.New()
+        base = Globals.base
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()

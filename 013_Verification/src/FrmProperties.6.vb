@@ -86,7 +86,7 @@ Partial Friend Class FrmProperties
                 ' Every row is copied, not only the changed ones. Row.Index selects the column
                 ' entry to update.
                 For Each row As PropertiesData.ListGridRow In DsPropertiesData.ListGrid.Rows
-                    With ListCols(row.Index)
+                    With My.Settings.ListCols(row.Index)
                         .order = row.Order
                         .visible = row.Shown
                     End With
@@ -94,7 +94,7 @@ Partial Friend Class FrmProperties
             End If
             If DsPropertiesData.DetailGrid.GetChanges IsNot Nothing Then
                 For Each row As PropertiesData.DetailGridRow In DsPropertiesData.DetailGrid.Rows
-                    With DetailCols(row.Index)
+                    With My.Settings.DetailCols(row.Index)
                         .order = row.Order
                         .visible = row.Shown
                     End With
@@ -126,7 +126,7 @@ Partial Friend Class FrmProperties
                 Dim tmp As PropertiesData.LineItemsRow = DsPropertiesData.LineItems.Rows(0)
                 ' Line item options are applied through SetLIMode rather than written to settings
                 ' here.
-                SetLIMode(tmp.Serial, tmp.LotNumber, tmp.AutoPrompt)
+                base.SetLIMode(tmp.Serial, tmp.LotNumber, tmp.AutoPrompt)
             End If
             If DsPropertiesData.Scanner.GetChanges IsNot Nothing Then
                 Dim tmp As PropertiesData.ScannerRow = DsPropertiesData.Scanner.Rows(0)
@@ -158,13 +158,13 @@ Partial Friend Class FrmProperties
             If DsPropertiesData.SiteFilter.GetChanges IsNot Nothing Then
                 ' The list is rebuilt from scratch from every remaining row, not only changed
                 ' ones. Empty ListIDs are skipped, as they are when loading.
-                SiteFilter.Clear()
+                base.SiteFilter.Clear()
                 ' Select("") returns current rows and leaves out deleted ones, so removed sites
                 ' drop out of the rebuilt list without reading a deleted row.
                 For Each row As PropertiesData.SiteFilterRow In DsPropertiesData.SiteFilter.Select("")
                     Dim str As String = row.ListID
                     If Not String.IsNullOrEmpty(str) Then
-                        SiteFilter.Add(str)
+                        base.SiteFilter.Add(str)
                     End If
                 Next
             End If
@@ -200,7 +200,7 @@ Partial Friend Class FrmProperties
 
                 ' With HasUpc the Barcode column carries Other 1, as set in Load. Without it,
                 ' Other2 is not written back.
-                If HasUpc Then
+                If base.HasUpc Then
                     My.Settings.Other1 = tmp.Barcode
                     My.Settings.Other2 = tmp.Other2
                 Else
@@ -360,23 +360,23 @@ Partial Friend Class FrmProperties
         tmpIFRow.ItemInv = My.Settings.INV
         tmpIFRow.ItemNInv = My.Settings.NINV
         tmpIFRow.ItemSer = My.Settings.SER
-        ChFilterOther.Visible = Not HideOtherType
+        ChFilterOther.Visible = Not base.HideOtherType
         tmpIFRow.ItemOther = My.Settings.OTHER
-        ChFilterAsm.Visible = Not HideAsmType
+        ChFilterAsm.Visible = Not base.HideAsmType
         tmpIFRow.ItemAsm = My.Settings.ASM
-        ChFilterAsset.Visible = Not HideAssetType
+        ChFilterAsset.Visible = Not base.HideAssetType
         tmpIFRow.ItemFAs = My.Settings.FAS
         tmpIFRow.ItemGroup = My.Settings.GROUP
         DsPropertiesData.ItemFilter.AddItemFilterRow(tmpIFRow)
         ' Replaces placeholders in designer text with values for this run: #DATE#, ## and #M#.
-        ChFilterShipDate.Text = ChFilterShipDate.Text.Replace("#DATE#", [Date])
-        Label28.Text = Label28.Text.Replace("#DATE#", [Date])
-        ChFilterShipVia.Text = ChFilterShipVia.Text.Replace("##", TxnShort).Replace("#M#", ShipMethodName)
-        ChFilterTBPrint.Text = ToBePrintedPrompt.Replace("##", TxnShort)
-        LblColorCompleted.Text = LblColorCompleted.Text.Replace("##", Completed)
-        HelpProvider.SetHelpString(LblColorCompleted, HelpProvider.GetHelpString(LblColorCompleted).Replace("##", Completed))
-        RBFilterGroup.Text = RBFilterGroup.Text.Replace("##", GroupName)
-        RBFilterScanSub.Text = RBFilterScanSub.Text.Replace("##", GroupName)
+        ChFilterShipDate.Text = ChFilterShipDate.Text.Replace("#DATE#", base.[Date])
+        Label28.Text = Label28.Text.Replace("#DATE#", base.[Date])
+        ChFilterShipVia.Text = ChFilterShipVia.Text.Replace("##", base.TxnShort).Replace("#M#", base.ShipMethodName)
+        ChFilterTBPrint.Text = base.ToBePrintedPrompt.Replace("##", base.TxnShort)
+        LblColorCompleted.Text = LblColorCompleted.Text.Replace("##", base.Completed)
+        HelpProvider.SetHelpString(LblColorCompleted, HelpProvider.GetHelpString(LblColorCompleted).Replace("##", base.Completed))
+        RBFilterGroup.Text = RBFilterGroup.Text.Replace("##", base.GroupName)
+        RBFilterScanSub.Text = RBFilterScanSub.Text.Replace("##", base.GroupName)
 
         'Colors Tab
 
@@ -399,7 +399,7 @@ Partial Friend Class FrmProperties
         tmpFltRow.TBPrintDir = My.Settings.TBPrintDir
         tmpFltRow.ShipDateOn = My.Settings.ShowFilterShipDate
         tmpFltRow.ShipDateDef = My.Settings.DefaultShipDate
-        If HasSites Then
+        If base.HasSites Then
             ChFilterSites.Enabled = True
             tmpFltRow.SiteOn = My.Settings.SitesOn
             tmpFltRow.SiteUnknown = My.Settings.SiteUnk
@@ -410,8 +410,8 @@ Partial Friend Class FrmProperties
         End If
         GrFiterSite.Enabled = tmpFltRow.SiteOn
         DsPropertiesData.Filter.AddFilterRow(tmpFltRow)
-        If SiteFilter IsNot Nothing Then
-            For Each site As String In SiteFilter
+        If base.SiteFilter IsNot Nothing Then
+            For Each site As String In base.SiteFilter
                 If Not String.IsNullOrEmpty(site) Then
                     DsPropertiesData.SiteFilter.AddSiteFilterRow(site)
                 End If
@@ -420,14 +420,14 @@ Partial Friend Class FrmProperties
         SetFilterTab()
 
         'Data Collection Tab
-        ChDataUseLastFetch.Text = ChDataUseLastFetch.Text.Replace("##", TxnShort)
-        LblTxn.Text = LblTxn.Text.Replace("##", TxnShort)
+        ChDataUseLastFetch.Text = ChDataUseLastFetch.Text.Replace("##", base.TxnShort)
+        LblTxn.Text = LblTxn.Text.Replace("##", base.TxnShort)
         Dim tmpDCRow As PropertiesData.DataCFRow = DsPropertiesData.DataCF.NewDataCFRow
         tmpDCRow.SavePer = My.Settings.SavePeriod
         tmpDCRow.SaveFreq = My.Settings.SaveFreq
         tmpDCRow.TxnFetchPer = My.Settings.TxnPer
         tmpDCRow.UseLastFetch = My.Settings.UseLastFetch
-        If HasUpc Then
+        If base.HasUpc Then
             PanOth2.Visible = True
             tmpDCRow.Barcode = My.Settings.Other1
             Label17.Text = "Other 1:"
@@ -486,7 +486,7 @@ Partial Friend Class FrmProperties
 
         Dim tmpUsRow As PropertiesData.UserSetRow = DsPropertiesData.UserSet.NewUserSetRow
         ' Login is stored as 1 or 0. It is on only when users exist and the setting is on.
-        tmpUsRow.Login = If(HasUsers AndAlso My.Settings.LoginOn, 1, 0)
+        tmpUsRow.Login = If(base.HasUsers AndAlso My.Settings.LoginOn, 1, 0)
         tmpUsRow.Password = My.Settings.PasswordOn
         ' The setting must fit a Byte (0 to 255), or the conversion throws and loading stops here.
         tmpUsRow.DspCnt = CType(My.Settings.UserDspCnt, Byte)

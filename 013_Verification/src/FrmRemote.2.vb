@@ -1,10 +1,10 @@
-Imports BausSerialPortLib
+Imports IxrorelSerialPortLib
 Imports System.Data.OleDb
 Imports System.Windows.Forms
 Imports System.Drawing.Drawing2D
 Imports LitS3Desktop
 Imports System.Convert
-Imports BausRegisterLib
+Imports IxrorelRegisterLib
 Imports SmartScanApplicationUpdater.UpdaterOp
 
 

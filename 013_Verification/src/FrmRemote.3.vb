@@ -401,7 +401,7 @@ Partial Public Class FrmRemote
         End If
         If Not BtFilled.Checked Then
             sb.Append("Status <> ")
-            sb.Append(CByte(Status.Filled))
+            sb.Append(CByte(Status.Completed))
             sb.Append(" AND ")
         End If
         If Not BtOver.Checked Then
@@ -414,10 +414,10 @@ Partial Public Class FrmRemote
             sb.Append(CByte(Status.Closed))
             sb.Append(" AND ")
         End If
-        ' This is always appended, so Completed and later statuses never show whatever the buttons
+        ' This is always appended, so CheckedOut and later statuses never show whatever the buttons
         ' say. Each unchecked button adds one more exclusion ahead of it.
         sb.Append("Status < ")
-        sb.Append(CByte(Status.Completed))
+        sb.Append(CByte(Status.CheckedOut))
         If TxnFilter <> "" Then
             sb.Append(" AND ")
             sb.Append(TxnFilter)

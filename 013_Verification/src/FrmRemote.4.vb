@@ -116,7 +116,7 @@ Partial Public Class FrmRemote
             End Try
             DsDeviceData.CheckedOut.AddCheckedOutRow(CheckedOutRow)
             base.CheckOutTxn(CheckedOutRow)
-            TxnRow.Status = State.pulled
+            TxnRow.Status = QBData.TxnStatus.CheckedOut
             ' AcceptChanges marks every row in qbd unchanged, including the pulled status and any
             ' other pending edits. Nothing here writes them to the database.
             qbd.AcceptChanges()
@@ -207,7 +207,7 @@ Partial Public Class FrmRemote
             sb.Append(ControlChars.CrLf)
             Dim TxnLineRow As QBData.TxnLineRow
             ' Only open lines with RemQty above zero and a status other than Filled are sent.
-            For Each dr As DataRow In qbd.TxnLine.Select("TxnID = '" & lvi.SubItems.Item(0).Text & "' And IsClosed = 0 And RemQty > 0 And Status <> " & State.Filled)
+            For Each dr As DataRow In qbd.TxnLine.Select("TxnID = '" & lvi.SubItems.Item(0).Text & "' And IsClosed = 0 And RemQty > 0 And Status <> " & QBData.TxnStatus.Complete)
                 TxnLineRow = dr
                 ' TxnEmpty is cleared before the site filter runs. A transaction whose open lines
                 ' are all filtered out is still exported with only its HD record and is still

@@ -278,7 +278,7 @@ sk:         Next
         End Try
 
         If Not Txn Is Nothing Then
-            Txn.Status = TxnStatus.CheckedIn
+            Txn.Status = QBData.TxnStatus.CheckedIn
             base.SetTxnStatus(Txn, qbd)
             ' AcceptChanges commits every pending change in qbd, not only this row.
             qbd.AcceptChanges()

@@ -1,4 +1,4 @@
-Imports BausRapiLib
+Imports IxrorelRapiLib
 Imports LitS3CFDesktop
 
 Partial Public Class FrmS3Remote
@@ -196,8 +196,8 @@ Partial Public Class FrmS3Remote
         End If
     End Sub
     Public Shared Function GetIsDemo() As Boolean
-        Dim code As BausRegisterLib2005.ComRegister
-        code = New BausRegisterLib2005.ComRegister(My.Application.Info.ProductName, 15, CType(My.Application.Info.Version.Major, Byte), False)
+        Dim code As IxrorelRegisterLib2005.ComRegister
+        code = New IxrorelRegisterLib2005.ComRegister(My.Application.Info.ProductName, 15, CType(My.Application.Info.Version.Major, Byte), False)
         ' The result is set before the key reads, so the registration state is still returned if
         ' they fail.
         GetIsDemo = Not code.IsRegistered
@@ -408,7 +408,7 @@ Partial Public Class FrmS3Remote
         End If
         If Not BtFilled.Checked Then
             sb.Append("Status <> ")
-            sb.Append(CByte(Globals.Status.Filled))
+            sb.Append(CByte(Globals.Status.Completed))
             sb.Append(" AND ")
         End If
         If Not BtOver.Checked Then
@@ -418,13 +418,13 @@ Partial Public Class FrmS3Remote
         End If
         If Not BtClosed.Checked Then
             sb.Append("Status <> ")
-            sb.Append(CByte(Globals.Status.Done))
+            sb.Append(CByte(Globals.Status.Closed))
             sb.Append(" AND ")
         End If
         ' This term is always appended, so the trailing " AND " left by each unchecked status is
-        ' always followed by something, and statuses from Received upward never show.
+        ' always followed by something, and statuses from CheckedOut upward never show.
         sb.Append("Status < ")
-        sb.Append(CByte(Globals.Status.Received))
+        sb.Append(CByte(Globals.Status.CheckedOut))
         If TxnFilter <> "" Then
             sb.Append(" AND ")
             sb.Append(TxnFilter)

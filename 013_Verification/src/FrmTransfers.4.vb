@@ -1,14 +1,14 @@
 Imports System.Text
 
-Imports BausRegisterLib2005.RegisterBaus
-Imports BausInterProcessCommunication.BausCrossAppComs
+Imports IxrorelRegisterLib2005.RegisterBaus
+Imports IxrorelInterProcessCommunication.IxrorelCrossAppComs
 Imports System.Data.OleDb
 Imports System.Threading
 
 Partial Friend Class FrmTransfers
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents objRapi As BausRapiLib.Rapi
+    Private WithEvents objRapi As IxrorelRapiLib.Rapi
 
     Sub ClearAction()
         TxtAction.Text = ""
@@ -247,14 +247,14 @@ Partial Friend Class FrmTransfers
         ActionTimer_Tick(sender, e)
         DisplayTimer.Enabled = False
         Select Case objRapi.ConnectionStatus
-            Case BausRapiLib.Rapi.Status.Connected
+            Case IxrorelRapiLib.Rapi.Status.Connected
                 TxtAction.Text &= "Disconnecting . "
                 objRapi.Close()
-            Case BausRapiLib.Rapi.Status.Connecting
+            Case IxrorelRapiLib.Rapi.Status.Connecting
                 TxtAction.Text &= "Disconnecting . "
                 Application.DoEvents()
                 objRapi.Abort()
-            Case BausRapiLib.Rapi.Status.Disconnected
+            Case IxrorelRapiLib.Rapi.Status.Disconnected
                 TxtAction.Text &= "Connecting . "
                 Application.DoEvents()
                 objRapi.Open()
@@ -283,27 +283,27 @@ Partial Friend Class FrmTransfers
     Private Sub sync_Connection_Change()
         ' A Static local keeps its value between calls. It starts as Disconnected, so a
         ' Disconnected event with no Connecting seen before it is reported as "Failed".
-        Static PrevStat As BausRapiLib.Rapi.Status = BausRapiLib.Rapi.Status.Disconnected
+        Static PrevStat As IxrorelRapiLib.Rapi.Status = IxrorelRapiLib.Rapi.Status.Disconnected
 
         Select Case objRapi.ConnectionStatus
-            Case BausRapiLib.Rapi.Status.Connected
+            Case IxrorelRapiLib.Rapi.Status.Connected
                 LblStatus.Text = "Connected"
                 LblStatus.Refresh()
                 Connect.Text = "Disconnect"
                 TxtAction.Text &= "Connected"
                 DisplayDevice()
                 LblStatus.Refresh()
-            Case BausRapiLib.Rapi.Status.Connecting
+            Case IxrorelRapiLib.Rapi.Status.Connecting
                 LblStatus.Text = "Connecting"
                 LblStatus.Refresh()
                 Connect.Text = "Stop Connecting"
-            Case BausRapiLib.Rapi.Status.Disconnected
+            Case IxrorelRapiLib.Rapi.Status.Disconnected
                 Select Case PrevStat
-                    Case BausRapiLib.Rapi.Status.Connecting
+                    Case IxrorelRapiLib.Rapi.Status.Connecting
                         TxtAction.Text &= "Connection Aborted"
-                    Case BausRapiLib.Rapi.Status.Connected
+                    Case IxrorelRapiLib.Rapi.Status.Connected
                         TxtAction.Text &= "Disconnected"
-                    Case BausRapiLib.Rapi.Status.Disconnected
+                    Case IxrorelRapiLib.Rapi.Status.Disconnected
                         TxtAction.Text &= "Failed"
                 End Select
                 IsLoaded = False

@@ -552,7 +552,5 @@ Partial Friend Class FrmTransfers
         End Try
     End Sub
 
-    Public Delegate Sub ConChange()
-    Public Delegate Sub FileStep(ByVal at As Integer)
     Private Delegate Sub adel()
 End Class

@@ -416,7 +416,7 @@ Public Class Ftp
         Dim c As Integer, h As IntPtr, z As New FIND_DATA, elem As Integer
         ' Starts as an empty array, so a search with no matches returns zero elements, never
         ' Nothing.
-        GetFilesOrDirectories = New String() {}
+        Dim found As String() = New String() {}
         Err.Clear()
         h = FtpFindFirstFile(hFtp, srch, z.Data, 0, Nothing)
         If Not h.Equals(IntPtr.Zero) Then
@@ -427,8 +427,8 @@ Public Class Ftp
                 ' directories are kept.
                 If z.IsDirectory <> isfile Then
                     ' Grows the result by one slot per match; elem is the next free index.
-                    ReDim Preserve GetFilesOrDirectories(elem)
-                    GetFilesOrDirectories(elem) = z.FileName
+                    ReDim Preserve found(elem)
+                    found(elem) = z.FileName
                     elem += 1
                 End If
             Loop While InternetFindNextFile(h, z.Data)
@@ -450,6 +450,7 @@ Public Class Ftp
                     Throw New WindowsException(c)
             End Select
         End If
+        Return found
     End Function
     Public Sub PutFile(ByVal src As String, ByVal des As String, _
                         Optional ByVal FtpTransferType As FtpTranferTypes = FtpTranferTypes.ASCII)

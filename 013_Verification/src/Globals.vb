@@ -118,7 +118,11 @@ Public Module Globals
   Private m_cs() As DataGridViewCellStyle = {New DataGridViewCellStyle, New DataGridViewCellStyle, New DataGridViewCellStyle, New DataGridViewCellStyle, New DataGridViewCellStyle, New DataGridViewCellStyle, New DataGridViewCellStyle}
   Public isClosing As Boolean = False
   Public Sub PCBeep()
-    Beep(1000, 100)
+    Try
+      Beep(1000, 100)
+    Catch ex As DllNotFoundException
+      ' Off Windows there is no kernel32 to beep with.
+    End Try
   End Sub
 
   Public Sub SetBrushes()
@@ -354,7 +358,11 @@ Public Module Globals
   Public Sub VMain()
     ' Set first, so Windows does not show its own critical-error dialog boxes for the rest of
     ' start-up.
-    SetErrorMode(ErrorModes.SEM_FAILCRITICALERRORS)
+    Try
+      SetErrorMode(ErrorModes.SEM_FAILCRITICALERRORS)
+    Catch ex As DllNotFoundException
+      ' Off Windows there is no kernel32, and no such dialog boxes to suppress.
+    End Try
     ' Copies settings from the previous version once; clearing and saving the flag stops it from
     ' running again.
     If My.Settings.UpgradeSettings Then

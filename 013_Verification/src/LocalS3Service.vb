@@ -77,7 +77,7 @@ Public Class LocalS3Service
     Private WithEvents m_sstream As StringStream
     Private m_user As String
     Private m_nodes As Dictionary(Of String, Node)
-    Private m_loadresult As LoadResult
+    Private m_loadresult As TryLoadingStatus
 
     Public ReadOnly Property Root() As String
         Get
@@ -210,7 +210,7 @@ Public Class LocalS3Service
         My.Settings.Save()
     End Sub
 
-    Public ReadOnly Property LoadResult() As LoadResult
+    Public ReadOnly Property LoadResult() As TryLoadingStatus
         Get
             Return Me.m_loadresult
         End Get

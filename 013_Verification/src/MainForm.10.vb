@@ -3,9 +3,9 @@ Imports IxrorelRapiLib
 Imports IxrorelRapiLib.RapiErrorClass
 Imports IxrorelInterProcessCommunication.IxrorelInterProcess
 Imports System.Data.OleDb
-Imports VerificationBase.VerificationBase.AccountBaseClass
+Imports Verification.AccountBaseClass
 Imports System.IO.Ports
-Imports VerificationTypes.qbData
+Imports Verification.QBData
 
 
 Partial Friend Class MainForm
@@ -54,7 +54,7 @@ Partial Friend Class MainForm
         str.Append("' AND Value = '")
         str.Append(lival.Replace("'", "''"))
         str.Append("'"c)
-        Dim ScanErrorRows As qbData.ScanErrorsRow() = CType(DsQbData.ScanErrors.Select(str.ToString), VerificationTypes.qbData.ScanErrorsRow())
+        Dim ScanErrorRows As qbData.ScanErrorsRow() = CType(DsQbData.ScanErrors.Select(str.ToString), QBData.ScanErrorsRow())
         For i As Integer = 0 To ScanErrorRows.Length - 1
             ScanErrorRows(i).Delete()
         Next
@@ -542,14 +542,14 @@ Partial Friend Class MainForm
     ''' </summary>
     Private Sub base_Resume() Handles base.Resume
         If m_scannersuspended Then
-            Me.Scanner(ComScannerDetail) = True
+            Me.ScannerOn(ComScannerDetail) = True
         End If
     End Sub
 
     Private Sub base_Suspend() Handles base.Suspend
-        If Me.Scanner(ComScannerDetail) Then
+        If Me.ScannerOn(ComScannerDetail) Then
             m_scannersuspended = True
-            Me.Scanner(ComScannerDetail) = False
+            Me.ScannerOn(ComScannerDetail) = False
         End If
     End Sub
 

@@ -485,6 +485,8 @@ Partial Class MainForm
         Me.TabPageList.ResumeLayout(False)
         CType(Me.BSBin, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DsQbData, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Set once the bin list's data source is initialized (Mono checks the sort columns at once).
+        Me.BSBin.Sort = "Ord,Name"
         CType(Me.GridList, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DVList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPageDetail.ResumeLayout(False)

@@ -59,28 +59,28 @@ Partial Friend Class MainForm
     Private WithEvents PanTxnStatus As Panel
 
     'Labels
-    Private WithEvents LblNameLab, LblName, LblDateLab, LblDate As Label
+    Private WithEvents LblNameLab, LblDateLab As Label
     ''' <summary>
     ''' In a statement with several names, WithEvents and the type apply to every name.
     ''' </summary>
-    Private WithEvents LblRefNumLab, LblRefNum, LblStatusLab, LblStatus As Label
-    Private WithEvents LblClassLab, LblClass As Label
-    Private WithEvents LblAddrLab1, LblAddr1, LblAddr2, LblAddr3, LblAddr4, LblAddr5 As Label
-    Private WithEvents LblAddr10, LblAddr9, LblAddr8, LblAddr7, LblAddr6 As Label
+    Private WithEvents LblRefNumLab As Label
+    Private WithEvents LblClassLab As Label
+    Private WithEvents LblAddrLab1 As Label
+    Private WithEvents LblAddr10 As Label
     Private WithEvents LblAddrLab2 As Label
 
     'Menu Items
     Private WithEvents MuFile As ToolStripMenuItem
     Private WithEvents MuExit As ToolStripMenuItem
     ''' <summary>
-    ''' This one statement declares a button and a menu item. Both are WithEvents, so one handler
-    ''' can list both in its Handles clause.
+    ''' The button's menu item MuGetTxns is declared in MainForm.7.vb. Both are WithEvents, so one
+    ''' handler can list both in its Handles clause.
     ''' </summary>
-    Private WithEvents BtGetTxns As Button, MuGetTxns As ToolStripMenuItem
-    Private WithEvents LblFromDateLab, LblToDateLab, LblToDate, LblFromDate As Label
-    Private WithEvents ChShowOpen, ChShowOver, ChShowShort, ChShowFilled As CheckBox
-    Private WithEvents ChCheckedOut, ChShowClosed As CheckBox
-    Private WithEvents BtDone, BtCancel As Button
+    Private WithEvents BtGetTxns As Button
+    Private WithEvents LblFromDateLab As Label
+    Private WithEvents ChShowOpen As CheckBox
+    Private WithEvents ChCheckedOut As CheckBox
+    Private WithEvents BtDone As Button
 
     'Labels
     Private WithEvents Label2 As Label

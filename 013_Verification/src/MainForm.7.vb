@@ -12,8 +12,6 @@ Partial Friend Class MainForm
 
 #End Region
 
-    Private WithEvents LblDateLab As System.Windows.Forms.Label
-
     ''' <summary>
     ''' Builds and disposes a throwaway report and viewer so that a missing or broken Crystal
     ''' Reports install shows up at startup. Any failure is logged, the user is shown the log path,

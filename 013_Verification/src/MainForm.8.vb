@@ -65,7 +65,7 @@ Partial Friend Class MainForm
         Else
             Dim p As String = LookUpLink
             Dim s As String = "-q"
-            If File.Exists(p) AndAlso p.ToLower.EndsWith(".exe") Then
+            If IO.File.Exists(p) AndAlso p.ToLower.EndsWith(".exe") Then
                 Try
                     m_searchp = Process.Start(p, s)
                 Catch ex As Exception

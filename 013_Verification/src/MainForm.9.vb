@@ -9,7 +9,7 @@ Partial Friend Class MainForm
 
         ' On the detail tab, rows flagged by base.LIMode are not counted here. They become ItemRow
         ' and the line-item tab is opened instead.
-        If Tabs.SelectedTab Is TabPageDetail AndAlso row(base.LIMode) Then
+        If Tabs.SelectedTab Is TabPageDetail AndAlso row.isAutoPrompt(base.LIMode) Then
             ItemRow = row
             Tabs.SelectedTab = TabPageLineItems
             Exit Sub
@@ -279,7 +279,7 @@ Partial Friend Class MainForm
         DVScanErrors.Table = DsQbData.ScanErrors
 
         TxtScanCode.Focus()
-        EnableScanner(Me.ComScannerDetail) = True
+        ScannerOn(Me.ComScannerDetail) = True
 
         If ItemRow IsNot Nothing Then
             Try
@@ -315,7 +315,7 @@ Partial Friend Class MainForm
         DVScanErrors.Table = Nothing
         ' The scanner stays enabled when moving between the detail and line-item tabs.
         If Tabs.SelectedTab IsNot TabPageLineItems Then
-            EnableScanner(Me.ComScannerDetail) = False
+            ScannerOn(Me.ComScannerDetail) = False
         End If
     End Sub
 
@@ -562,7 +562,7 @@ Partial Friend Class MainForm
         DVScanChanges.Table = Nothing
         DVScanErrors.Table = Nothing
         If Tabs.SelectedTab IsNot TabPageDetail Then
-            EnableScanner(Me.ComScannerDetail) = False
+            ScannerOn(Me.ComScannerDetail) = False
         End If
     End Sub
 
@@ -574,7 +574,7 @@ Partial Friend Class MainForm
         NUDLIQty.Value = 1
         TxtLIScan.Text = String.Empty
         SetLIFocus()
-        EnableScanner(Me.ComScannerDetail) = True
+        ScannerOn(Me.ComScannerDetail) = True
     End Sub
 
     Private Sub GridLineItem_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridLineItem.SelectionChanged

@@ -270,7 +270,6 @@ Partial Class MainForm
         Me.BSBin.DataMember = "Sites"
         Me.BSBin.DataSource = Me.DsQbData
         Me.BSBin.Filter = "PID = '##ERROR##'"
-        Me.BSBin.Sort = "Ord,Name"
         '
         'DsQbData
         '

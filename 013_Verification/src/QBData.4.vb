@@ -607,13 +607,13 @@ Partial Public Class QBData
         End Sub
 
         ''' <summary>
-        ''' Default indexed property, so a row can be read as row(LI). It returns True only when LI
+        ''' Read as row.isAutoPrompt(LI). It returns True only when LI
         ''' asks for auto-prompt and the row and LI both carry serial tracking, or both carry lot
         ''' tracking. A row with HasSerial only and an LI with IsLot only returns False. HasSerial
         ''' is read first and HasLot only if that check fails; a DBNull in whichever flag gets read
         ''' throws StrongTypingException.
         ''' </summary>
-        Friend Default ReadOnly Property isAutoPrompt(ByVal LI As LineItemDetailType) As Boolean
+        Friend ReadOnly Property isAutoPrompt(ByVal LI As LineItemDetailType) As Boolean
             Get
                 If LI.IsAutoPrompt Then
                     If HasSerial AndAlso LI.IsSerial Then Return True

@@ -479,25 +479,14 @@ Partial Public Class QBData
         End Property
 
         ''' <summary>
-        ''' GetChanges returns Nothing when nothing has changed since the last AcceptChanges, which
-        ''' gives the early exit. Otherwise it returns a separate table that holds only the added,
-        ''' modified and deleted rows. Select("") then skips the deleted ones, so deletions never
-        ''' reach UpdateTxnItems. The rows handled here belong to that separate table, not to this
-        ''' one.
+        ''' Only the rows added or modified since the last AcceptChanges are handled; deletions
+        ''' never reach UpdateTxnItems. The rows are this table's own, so each finds the
+        ''' transaction lines of its data set.
         ''' </summary>
         Public Sub UpdateTxnItems()
-            Dim DT As DataTable
-            DT = Me.GetChanges()
-            If DT Is Nothing Then
-                Exit Sub
-            Else
-                For Each DR As ItemListRow In DT.Select("")
-                    DR.UpdateTxnItems()
-                Next
-                ' The change table is a separate copy and is only needed for the loop above.
-                DT.Dispose()
-                DT = Nothing
-            End If
+            For Each DR As ItemListRow In Me.Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+                DR.UpdateTxnItems()
+            Next
         End Sub
 
     End Class
