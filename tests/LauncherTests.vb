@@ -103,6 +103,9 @@ Public Class LauncherTests
             End If
         Next
         apps.Save()
+        ' Messages an earlier test left for the frame would reach this one: the frame starts afresh.
+        Dim inbox As String = IO.Path.Combine(IO.Path.GetTempPath, "ProcMsg", ProcMsg.AsmMsgID(GetType(Main).Assembly).ToString)
+        If IO.Directory.Exists(inbox) Then IO.Directory.Delete(inbox, True)
 
         Dim frm As New Main
         frm.Show()

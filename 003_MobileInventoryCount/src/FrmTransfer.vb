@@ -45,7 +45,7 @@ Public Class FrmTransfer
 
         End Try
 
-        For Each file As String In IO.Directory.GetFiles(DataDir, "ICNT*.txt")
+        For Each file As String In IO.Directory.GetFiles(DataDir, "ICNT*.TXT")
             Try
                 IO.File.Move(file, outdir & "\temp\" & IO.Path.GetFileName(file))
             Catch ex As Exception
@@ -69,7 +69,7 @@ Public Class FrmTransfer
             End Try
         End Try
         Cursor.Current = Cursors.Default
-        MuCreateFiles.Enabled = (IO.Directory.GetFiles(DataDir, "ICNT*.txt").Length > 0)
+        MuCreateFiles.Enabled = (IO.Directory.GetFiles(DataDir, "ICNT*.TXT").Length > 0)
         RefreshMe = True
         StatusVisible = False
         ReFocus()
@@ -208,7 +208,7 @@ Public Class FrmTransfer
         tranDirs.Clear()
         tranDirs = Nothing
 
-        MuCreateFiles.Enabled = (IO.Directory.GetFiles(DataDir, "ICNT*.txt").Length > 0)
+        MuCreateFiles.Enabled = (IO.Directory.GetFiles(DataDir, "ICNT*.TXT").Length > 0)
         RefreshMe = True
     End Sub
     Private Sub DeleteDir(ByVal s As String)

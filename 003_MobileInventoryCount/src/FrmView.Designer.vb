@@ -99,7 +99,6 @@ Partial Class FrmView
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DG.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.DG.ContextMenu = Me.CMu
-        Me.DG.DataSource = Me.BS
         Me.DG.Location = New System.Drawing.Point(3, 43)
         Me.DG.Name = "DG"
         Me.DG.RowHeadersVisible = False

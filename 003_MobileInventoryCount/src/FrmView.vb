@@ -13,6 +13,8 @@ Public Class FrmView
         ' Voided rows are hidden rather than deleted, so BS indices and BS.Count cover only live
         ' entries, and voiding a row removes it from the list.
         BS.Filter = "Void = False"
+        ' The grid is bound once BS is set up, as its current row cannot move before it has a handle.
+        DG.DataSource = BS
 
     End Sub
 

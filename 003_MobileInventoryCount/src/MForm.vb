@@ -240,7 +240,7 @@ Partial Public Class MForm
         Dim sb As New StringBuilder(256)
         ' The return value is ignored. If nothing is written, sb is empty and the result is False.
         ' The match is exact and case-sensitive.
-        SystemParamtersInfo(257, sb.Capacity, sb, 0) 'Get the OSVersion from the Platform
+        Try : SystemParamtersInfo(257, sb.Capacity, sb, 0) : Catch ex As DllNotFoundException : End Try 'Get the OSVersion from the Platform
         If sb.ToString = "PocketPC" Then 'Is it PocketPC?
             Return True
         Else

@@ -45,7 +45,7 @@ Partial Public Class StartUp
         sp.Show()
         sp.Refresh()
         This = New StartUp
-        Device = DefaultDevice.GetNewDevice(Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase))
+        Device = DefaultDevice.GetNewDevice(AppDir)
         LoadData()
         ' The order of this array must match the FormsType values, because ShowForm and Bind index
         ' it by the enum's integer value.
@@ -199,7 +199,7 @@ Partial Public Class StartUp
     End Property
     Public Shared ReadOnly Property AppDir() As String
         Get
-            Return Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+            Return Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
         End Get
     End Property
 
@@ -219,6 +219,7 @@ Partial Public Class StartUp
 End Class ' end StartUp
 
 Public Enum FormsType
+    FromDefault = -2
     None = -1
     Main = 0
     Login = 1

@@ -16,7 +16,12 @@ Module SingleInstance
 
         ' The handle is kept so CloseProgram can release it. The caller owns the mutex only when
         ' no earlier instance created it.
-        hMutex = CreateMutex(IntPtr.Zero, True, AppName)
+        Try
+            hMutex = CreateMutex(IntPtr.Zero, True, AppName)
+        Catch ex As DllNotFoundException
+            ' Off the handheld there is no Coredll, and no other instance can be known.
+            Return False
+        End Try
 
         ' This must be read straight after CreateMutex, because any later native call can
         ' overwrite the last error.

@@ -30,7 +30,7 @@ Public Class QBBaseClass
     Private Const MAX_ITEMS As Integer = 100
     Protected Const MAX_TXNS As Integer = 50
     Private Const MPN_NAME As String = "Manufacturer Part #"
-    Private Const BARCODE_NAME As String = "Barcode Value"
+    Protected Const BARCODE_NAME As String = "Barcode Value"
 
 #Region "Get Txns"
 

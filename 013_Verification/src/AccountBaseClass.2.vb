@@ -100,8 +100,8 @@ Partial Public Class AccountBaseClass
             Dim l As QBData.TxnLineRow = CType(dr, QBData.TxnLineRow)
             Dim t As QBData.TxnLineTotalRow = QBD.TxnLineTotal.FindScanableRow(l.TxnID, l.Name)
             If t Is Nothing Then
-                t = QBD.TxnLineTotal.AddTxnLineTotalRow(l.TxnID, l.Name, l("Description"), l.Type, l("Other1"), l("Other2"), l.Status, l.IsClosed, l("Location"), l("Barcode"), l.Button, _
-                    l.LineQty, l.PrevQty, l.ScanQty, l.RemQty, l.HasSerial, l.HasLot, l.Unit, l.Conversion, l("SName"), m_bin, m_binname)
+                t = QBD.TxnLineTotal.AddTxnLineTotalRow(l.TxnID, l.Name, Convert.ToString(l("Description")), l.Type, Convert.ToString(l("Other1")), Convert.ToString(l("Other2")), l.Status, l.IsClosed, Convert.ToString(l("Location")), Convert.ToString(l("Barcode")), l.Button, _
+                    l.LineQty, l.PrevQty, l.ScanQty, l.RemQty, l.HasSerial, l.HasLot, l.Unit, l.Conversion, Convert.ToString(l("SName")), m_bin, m_binname)
             Else
                 If t.Conversion <> l.Conversion Then
                     t.LineQty *= t.Conversion : t.PrevQty *= t.Conversion : t.ScanQty *= t.Conversion : t.RemQty *= t.Conversion
@@ -188,21 +188,44 @@ Partial Public Class AccountBaseClass
             SetLineStatus(l)
         Next
         For Each t As QBData.TransactionRow In QBD.Transaction.Rows
-            If m_checkedout.Contains(t.TxnID) Then t.Status = Status.CheckedOut
+            If CheckedOutTxns.Contains(t.TxnID) Then t.Status = Status.CheckedOut
             SetTxnStatus(t, QBD)
         Next
         LoadTotals(QBD)
     End Sub
 
-    Private m_checkedout As New List(Of String)
+    Private m_checkedout As List(Of String)
+
+    ''' <summary>The transactions checked out to a device: at first those of the CheckedOut table, which the transfer screens keep.</summary>
+    Private ReadOnly Property CheckedOutTxns() As List(Of String)
+        Get
+            If m_checkedout Is Nothing Then
+                m_checkedout = New List(Of String)
+                Dim wasopen As Boolean = DbConn.State = ConnectionState.Open
+                If Not wasopen Then DbConn.Open()
+                Try
+                    Using cmd As OleDbCommand = Command("SELECT TxnID FROM CheckedOut")
+                        Using r As IDataReader = cmd.ExecuteReader()
+                            While r.Read()
+                                m_checkedout.Add(r.GetString(0))
+                            End While
+                        End Using
+                    End Using
+                Finally
+                    If Not wasopen Then DbConn.Close()
+                End Try
+            End If
+            Return m_checkedout
+        End Get
+    End Property
 
     ''' <summary>A transaction was sent to a device; it stays CheckedOut until checked in.</summary>
     Public Sub CheckOutTxn(ByVal row As DeviceData.CheckedOutRow)
-        If Not m_checkedout.Contains(row.TxnID) Then m_checkedout.Add(row.TxnID)
+        If Not CheckedOutTxns.Contains(row.TxnID) Then CheckedOutTxns.Add(row.TxnID)
     End Sub
 
     Public Sub CheckInTxn(ByVal txnid As String)
-        m_checkedout.Remove(txnid)
+        CheckedOutTxns.Remove(txnid)
     End Sub
 
 #End Region
@@ -244,6 +267,8 @@ Partial Public Class AccountBaseClass
             If l.HasVersion(DataRowVersion.Original) Then qty -= CDbl(l(lines.ScanQtyColumn, DataRowVersion.Original))
             If FixFloat(qty) <> 0 Then AddScanDataLine(QBD, txnid, l.Name, qty, l.Conversion, l.Site, l.Bin, False)
         Next
+        Dim t As QBData.TransactionRow = QBD.Transaction.FindByTxnID(txnid)
+        If t IsNot Nothing Then SetTxnStatus(t, QBD)
     End Sub
 
     ''' <summary>
@@ -265,10 +290,19 @@ Partial Public Class AccountBaseClass
         End If
     End Sub
 
-    ''' <summary>Adds the recorded scans to the loaded transactions' lines.</summary>
+    ''' <summary>
+    ''' Adds the recorded scans to the loaded transactions' lines, and reads their recorded serial
+    ''' and lot values (LineDetailData) again.
+    ''' </summary>
     Public Sub LoadScanData(ByVal QBD As QBData)
         DbConn.Open()
         Try
+            Using da As New OleDbDataAdapter
+                da.SelectCommand = Command("SELECT Item, Qty, TStamp, TxnID, [Value], RefN, Entity, Class, Site, SiteName, TxnDeleted, Bin, BinName FROM LineDetailData")
+                da.TableMappings.Add("Table", "LineDetailData").ColumnMappings.Add("Item", "_Item")
+                da.Fill(QBD)
+            End Using
+            QBD.LineDetailData.AcceptChanges()
             Using cmd As OleDbCommand = Command("SELECT TxnID, Item, Site, Bin, SUM(Qty) FROM ScanData GROUP BY TxnID, Item, Site, Bin")
                 Using r As IDataReader = cmd.ExecuteReader()
                     While r.Read()
@@ -345,6 +379,7 @@ Partial Public Class AccountBaseClass
         Dim ref As String = String.Empty, ent As String = String.Empty
         GetTxnEntRef(QBD, Nothing, txnid, ref, ent)
         StartReport()
+        Dim detailed As New List(Of String)
         For Each dr As DataRow In QBD.TxnLine.Select("TxnID = '" & txnid.Replace("'", "''") & "'")
             Dim l As QBData.TxnLineRow = CType(dr, QBData.TxnLineRow)
             Dim qty As Double = l.ScanQty
@@ -354,7 +389,11 @@ Partial Public Class AccountBaseClass
             s.Site = l.Site : s.Name = QBD.Sites.SiteName(l.Site)
             b.Site = l.Bin : b.Name = QBD.Sites.SiteName(l.Bin)
             Dim id As Integer = AddReportLine(QBD, ref, l.Name, qty, ent, txnid, user, l.Unit, l.Conversion, s, site, QBD.ItemList.ItemType(l.Name), b, bin)
-            For Each d As DataRow In QBD.LineDetailData.Select("TxnID = '" & txnid.Replace("'", "''") & "' AND _Item = '" & l.Name.Replace("'", "''") & "' AND Site = '" & l.Site.Replace("'", "''") & "' AND Bin = '" & l.Bin.Replace("'", "''") & "'")
+            ' The serial/lot values were scanned at the current site and bin (no site: spread over
+            ' the item's lines); they go with the item's first update line.
+            If detailed.Contains(l.Name) Then Continue For
+            detailed.Add(l.Name)
+            For Each d As DataRow In QBD.LineDetailData.Select("TxnID = '" & txnid.Replace("'", "''") & "' AND _Item = '" & l.Name.Replace("'", "''") & "' AND Site = '" & If(site, "").Replace("'", "''") & "' AND Bin = '" & If(bin, "").Replace("'", "''") & "'")
                 If d.RowState = DataRowState.Added OrElse d.RowState = DataRowState.Modified Then
                     AddReportLineData(QBD, id, l.Name, CType(d, QBData.LineDetailDataRow).Value, CType(d, QBData.LineDetailDataRow).Qty)
                 End If
@@ -363,8 +402,8 @@ Partial Public Class AccountBaseClass
     End Sub
 
     ''' <summary>
-    ''' Reports the selected update lines the way the Properties say (UpdateType): as a to-do of
-    ''' the accounting system, or as new transactions the transaction class creates; reported
+    ''' Reports the selected update lines the way the Properties say (UpdateType): printed, as a
+    ''' to-do of the accounting system, or as new transactions the transaction class creates; reported
     ''' lines are removed.
     ''' </summary>
     Public Sub ReportUpdate(ByVal QBD As QBData)
@@ -374,17 +413,20 @@ Partial Public Class AccountBaseClass
         Next
         If rows.Count = 0 Then Exit Sub
         Dim done As Boolean = False
-        Select Case CType(My.Settings.UpdateType, UpdateType)
-            Case UpdateType.ToDo
-                Dim sb As New System.Text.StringBuilder
-                For Each r As QBData.UpdateRow In rows
-                    sb.AppendLine(r.RefN & vbTab & r.Entity & vbTab & r._Item & vbTab & r.Qty & " " & r.Unit)
-                    If My.Settings.SLOnToDo Then
-                        For Each li As QBData.UpdateLIRow In QBD.UpdateLI.GetRows(r.ID)
-                            sb.AppendLine(vbTab & SerialLotTypeToLabel(li.SLType) & " " & li.Value & vbTab & li.Qty)
-                        Next
-                    End If
+        Dim type As UpdateType = CType(My.Settings.UpdateType, UpdateType)
+        Dim sb As New System.Text.StringBuilder
+        For Each r As QBData.UpdateRow In rows
+            sb.AppendLine(r.RefN & vbTab & r.Entity & vbTab & r._Item & vbTab & r.Qty & " " & r.Unit)
+            If My.Settings.SLOnToDo OrElse type = UpdateType.Print Then
+                For Each li As QBData.UpdateLIRow In QBD.UpdateLI.GetRows(r.ID)
+                    sb.AppendLine(vbTab & SerialLotTypeToLabel(li.SLType) & " " & li.Value & vbTab & li.Qty)
                 Next
+            End If
+        Next
+        Select Case type
+            Case UpdateType.Print
+                done = PrintUpdate(sb.ToString)
+            Case UpdateType.ToDo
                 If Open(QBD.QBFileInfo(0).QBFilePath, QBD.QBFileInfo(0).QBFileID) Then
                     done = SendToDo(sb.ToString, QBD)
                     Close()
@@ -399,6 +441,35 @@ Partial Public Class AccountBaseClass
             Next
         End If
     End Sub
+
+    ''' <summary>Prints the update lines on the printer the user chooses; False when not printed.</summary>
+    Private Function PrintUpdate(ByVal text As String) As Boolean
+        Dim lines As String() = text.TrimEnd.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
+        Dim at As Integer = 0
+        Using doc As New Drawing.Printing.PrintDocument, dlg As New PrintDialog, fmt As New StringFormat
+            doc.DocumentName = TxnLong & " Updates"
+            fmt.SetTabStops(0, New Single() {80, 160, 160})
+            AddHandler doc.PrintPage, Sub(sender As Object, e As Drawing.Printing.PrintPageEventArgs)
+                                          Dim y As Single = e.MarginBounds.Top
+                                          Dim h As Single = Font.GetHeight(e.Graphics)
+                                          While at < lines.Length AndAlso y + h <= e.MarginBounds.Bottom
+                                              e.Graphics.DrawString(lines(at), Font, Brushes.Black, e.MarginBounds.Left, y, fmt)
+                                              y += h
+                                              at += 1
+                                          End While
+                                          e.HasMorePages = at < lines.Length
+                                      End Sub
+            dlg.Document = doc
+            If dlg.ShowDialog() <> DialogResult.OK Then Return False
+            Try
+                doc.Print()
+                Return True
+            Catch ex As Exception
+                MsgBox("Could Not Print" & vbCrLf & ex.Message, MsgBoxStyle.Critical, ProgramName)
+                Return False
+            End Try
+        End Using
+    End Function
 
     ''' <summary>
     ''' Enters update lines as new transactions (NewTxnName); the transaction class that can
@@ -458,17 +529,22 @@ Partial Public Class AccountBaseClass
     End Sub
 
     ''' <summary>
-    ''' The report of that name over the data set: the item list (with as many custom-field
-    ''' columns as there are custom fields) or the current transaction's packing slip.
+    ''' The report of that name: the item list (with as many custom-field columns as there are
+    ''' custom fields) over the transactions in Selector2, or the current transaction's packing
+    ''' slip (saved to the Reports folder too when BackUpPack). Its data set holds the tables the
+    ''' report reads and the company header (GetReportData).
     ''' </summary>
     Public Overridable Function GetReport(ByVal QBD As QBData, ByVal name As String) As ReportDocument
         Dim rpt As ReportDocument
+        Dim ds As QBData = CType(QBD.Clone, QBData)
         If name = "Packing Slip" Then
             rpt = New PackingSlip
-            rpt.SetDataSource(QBD)
+            ds.Packslip.Merge(QBD.Packslip)
+            ds.PackSlipLines.Merge(QBD.PackSlipLines)
+            ds.PackSlipLIDetail.Merge(QBD.PackSlipLIDetail)
             rpt.SetParameterValue("Grey", My.Settings.GreyRpt)
             rpt.SetParameterValue("LIDetail", LIMode.IsSerial OrElse LIMode.IsLot)
-            rpt.SetParameterValue("BackOrder", My.Settings.BackUpPack)
+            rpt.SetParameterValue("BackOrder", QBD.PackSlipLines.Select("LineQty - PrevQty - ScanQty > 0").Length > 0)
             rpt.SetParameterValue("PackSlipBackrpt_Grey", My.Settings.GreyRpt)
             rpt.SetParameterValue("PackSlipHeadrpt_TxnShort", TxnShort)
             rpt.SetParameterValue("PackSlipHeadrpt_Entity", Entity)
@@ -478,14 +554,30 @@ Partial Public Class AccountBaseClass
         Else
             Dim cfs As DataRow() = QBD.CustomFields.Select("", "Index")
             Dim n As Integer = Math.Min(cfs.Length, 17)
-            rpt = CType(Activator.CreateInstance(Type.GetType("Verification.ItemList" & n)), ReportDocument)
-            rpt.SetDataSource(QBD)
+            rpt = CType(Activator.CreateInstance(GetType(ItemList0).Assembly.GetType("Verification.ItemList" & n)), ReportDocument)
+            ds.CustomFields.Merge(QBD.CustomFields)
+            For Each s As QBData.Selector2Row In QBD.Selector2
+                ds.Selector2.ImportRow(s)
+                If QBD.Transaction.FindByTxnID(s.TxnID) IsNot Nothing Then ds.Transaction.ImportRow(QBD.Transaction.FindByTxnID(s.TxnID))
+                For Each l As QBData.TxnLineTotalRow In QBD.TxnLineTotal.Select("TxnID = '" & s.TxnID.Replace("'", "''") & "'" & If(My.Settings.PrintNS, "", " AND Type <> 'Non-Scannable'"))
+                    ds.TxnLineTotal.ImportRow(l)
+                    If QBD.ItemList.FindByName(l.Name) IsNot Nothing AndAlso ds.ItemList.FindByName(l.Name) Is Nothing Then ds.ItemList.ImportRow(QBD.ItemList.FindByName(l.Name))
+                Next
+            Next
             For i As Integer = 1 To n
                 rpt.SetParameterValue("CF" & i, CType(cfs(i - 1), QBData.CustomFieldsRow).Name)
             Next
             rpt.SetParameterValue("Grey", My.Settings.GreyRpt)
         End If
+        ds.Tables.Add(GetReportData.ReportHeader.Copy)
+        rpt.SetDataSource(ds)
         rpt.SummaryInfo.ReportTitle = name
+        If name = "Packing Slip" AndAlso My.Settings.BackUpPack AndAlso QBD.Packslip.Count > 0 Then
+            ' Kept SaveRep days: the main window deletes older copies by the time after the last "_".
+            Dim dir As String = IO.Path.Combine(AppPath, "Reports")
+            IO.Directory.CreateDirectory(dir)
+            rpt.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.RichText, IO.Path.Combine(dir, "PackingSlip_" & QBD.Packslip(0).RefN & "_" & Now.ToString("yyMMddHHmmss") & ".rtf"))
+        End If
         Return rpt
     End Function
 
@@ -495,7 +587,9 @@ Partial Public Class AccountBaseClass
     Public Function GetPrintFile(ByVal title As String) As String
         m_lasttitle = If(title, String.Empty)
         If m_printfile.ContainsKey(m_lasttitle) Then Return m_printfile(m_lasttitle)
-        Return IO.Path.Combine(IO.Path.Combine(AppPath, "Reports"), m_lasttitle.Replace(" ", "") & ".rtf")
+        Dim dir As String = IO.Path.Combine(AppPath, "Reports")
+        IO.Directory.CreateDirectory(dir)
+        Return IO.Path.Combine(dir, m_lasttitle.Replace(" ", "") & ".rtf")
     End Function
     Private m_lasttitle As String = String.Empty
 
@@ -510,7 +604,7 @@ Partial Public Class AccountBaseClass
         Dim shipdate As Date = If(shipdatesrc = 1 OrElse txn.IsDDateNull, Now.Date, txn.DDate)
         QBD.Packslip.AddPackslipRow(txn.RefN, txn("Name").ToString, txn("Class").ToString, txn("Addr1City").ToString, txn("Addr1Line1").ToString, txn("Addr1Line2").ToString, txn("Addr1Line3").ToString, txn("Addr1Line4").ToString, txn("Addr1State").ToString, txn("Addr1Zip").ToString, _
             txn("Addr2City").ToString, txn("Addr2Line1").ToString, txn("Addr2Line2").ToString, txn("Addr2Line3").ToString, txn("Addr2Line4").ToString, txn("Addr2State").ToString, txn("Addr2Zip").ToString, shipdate, If(txn.IsDueDateNull, shipdate, txn.DueDate), txn("ShipMethod").ToString, txn("Msg").ToString, txn("PON").ToString)
-        For Each dr As DataRow In QBD.TxnLine.Select("TxnID = '" & txn.TxnID.Replace("'", "''") & "' AND Type <> 'Non-Scannable'")
+        For Each dr As DataRow In QBD.TxnLine.Select("TxnID = '" & txn.TxnID.Replace("'", "''") & "'" & If(My.Settings.PrintNS, "", " AND Type <> 'Non-Scannable'"))
             Dim l As QBData.TxnLineRow = CType(dr, QBData.TxnLineRow)
             QBD.PackSlipLines.Add(l.Name, l.LineQty, l.PrevQty, l("Description").ToString, l.ScanQty, l.Unit)
         Next
@@ -531,11 +625,59 @@ Partial Public Class AccountBaseClass
 
 #End Region
 
+#Region "Frame program"
+
+    Private WithEvents m_frameipc As IxrorelIPC.ProcMsg
+    Private m_frame As Guid = Guid.Empty
+    Private m_framesync As Threading.SynchronizationContext
+
     ''' <summary>
-    ''' A message to the frame program this one runs in (as an MDI child); it runs on its own
-    ''' here, so there is no frame to tell.
+    ''' Starts taking the messages of the frame program (the launcher) this program may run in:
+    ''' it sends "suspend" when another of its programs comes to the front and "resume" when this
+    ''' one does, which suspend and resume the screens' scanners. Called on the screens' thread.
+    ''' </summary>
+    Public Sub ListenToFrame()
+        Dim asm As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly
+        If asm Is Nothing OrElse m_frameipc IsNot Nothing Then Exit Sub
+        m_framesync = Threading.SynchronizationContext.Current
+        m_frameipc = New IxrorelIPC.ProcMsg(IxrorelIPC.ProcMsg.AsmMsgID(asm))
+    End Sub
+
+    Private Sub m_frameipc_MsgReceived(ByVal Src As Guid, ByVal msg As String) Handles m_frameipc.MsgReceived
+        If m_framesync Is Nothing Then
+            FrameMsg(New Object() {Src, msg})
+        Else
+            m_framesync.Post(AddressOf FrameMsg, New Object() {Src, msg})
+        End If
+    End Sub
+
+    Private Sub FrameMsg(ByVal state As Object)
+        Dim m As Object() = CType(state, Object())
+        m_frame = CType(m(0), Guid)
+        Select Case CStr(m(1))
+            Case "suspend"
+                RaiseEvent Suspend()
+            Case "resume"
+                RaiseEvent [Resume]()
+        End Select
+    End Sub
+
+    ''' <summary>True once a frame program has sent this one a message.</summary>
+    Public ReadOnly Property InFrame() As Boolean
+        Get
+            Return m_frame <> Guid.Empty
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A message to the frame program this one runs in ("lookup": open the look-up program);
+    ''' nothing without a frame.
     ''' </summary>
     Public Overridable Sub SendFrameMsg(ByVal msg As String)
+        If m_frame = Guid.Empty Then Exit Sub
+        IxrorelIPC.ProcMsg.Send(msg, IxrorelIPC.ProcMsg.AsmMsgID(Reflection.Assembly.GetEntryAssembly), m_frame)
     End Sub
+
+#End Region
 
 End Class

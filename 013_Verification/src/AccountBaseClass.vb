@@ -301,6 +301,31 @@ Partial Public MustInherit Class AccountBaseClass
 
 #Region "Item loading settings"
 
+    ''' <summary>
+    ''' The custom fields the lines' Barcode, Location, Other 1 and Other 2 columns show (Properties,
+    ''' Data Collection); with HasUpc the Barcode column shows the UPC and Other 1 a custom field.
+    ''' </summary>
+    Public ReadOnly Property BarcodeField() As String
+        Get
+            Return My.Settings.Barcode
+        End Get
+    End Property
+    Public ReadOnly Property LocationField() As String
+        Get
+            Return My.Settings.Location
+        End Get
+    End Property
+    Public ReadOnly Property Other1Field() As String
+        Get
+            Return My.Settings.Other1
+        End Get
+    End Property
+    Public ReadOnly Property Other2Field() As String
+        Get
+            Return My.Settings.Other2
+        End Get
+    End Property
+
     ''' <summary>Next GetItems loads every item, not only those changed since LastItem.</summary>
     Public Property ReloadItems() As Boolean
         Get
@@ -384,16 +409,10 @@ Partial Public MustInherit Class AccountBaseClass
     End Property
 
     ''' <summary>
-    ''' The Properties item filter changed: store it, and load every item on the next fetch.
+    ''' The Properties item filter changed: load every item on the next fetch. The filter itself
+    ''' is stored when the dialog is saved (it calls this before its values are loaded, too).
     ''' </summary>
     Public Sub ItemFilterChange(ByVal QBD As QBData, ByVal inv As Boolean, ByVal ninv As Boolean, ByVal ser As Boolean, ByVal other As Boolean, ByVal asm As Boolean, ByVal asset As Boolean, ByVal group As Boolean)
-        My.Settings.INV = inv
-        My.Settings.NINV = ninv
-        My.Settings.SER = ser
-        My.Settings.OTHER = other
-        My.Settings.ASM = asm
-        My.Settings.FAS = asset
-        My.Settings.GROUP = group
         ReloadItems = True
     End Sub
 

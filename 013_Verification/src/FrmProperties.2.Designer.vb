@@ -967,7 +967,6 @@ Partial Class FrmProperties
         Me.BSAccList.AllowNew = False
         Me.BSAccList.DataMember = "AccList"
         Me.BSAccList.DataSource = Me.DsAccount
-        Me.BSAccList.Sort = "Display"
         '
         'DsAccount
         '
@@ -979,7 +978,6 @@ Partial Class FrmProperties
         Me.BSAccount.AllowNew = False
         Me.BSAccount.DataMember = "TxnAccounts"
         Me.BSAccount.DataSource = Me.DsAccount
-        Me.BSAccount.Sort = "Currency"
         '
         'CmbShipDateSrc
         '

@@ -34,7 +34,6 @@ Partial Class FrmProperties
         Me.BSAccListFiltered.AllowNew = False
         Me.BSAccListFiltered.DataMember = "AccList"
         Me.BSAccListFiltered.DataSource = Me.DsAccount
-        Me.BSAccListFiltered.Sort = "Display"
         '
         'DASite
         '
@@ -68,7 +67,6 @@ Partial Class FrmProperties
         Me.BSSites.DataMember = "Sites"
         Me.BSSites.DataSource = Me.DsQbData
         Me.BSSites.Filter = ""
-        Me.BSSites.Sort = "Ord, Name"
         '
         'FrmProperties
         '
@@ -160,6 +158,11 @@ Partial Class FrmProperties
         Me.PanUserPer.ResumeLayout(False)
         CType(Me.BSAccListFiltered, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BSSites, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Sorted once the binding sources are initialized (Mono checks the sort columns at once).
+        Me.BSAccList.Sort = "Display"
+        Me.BSAccount.Sort = "Currency"
+        Me.BSAccListFiltered.Sort = "Display"
+        Me.BSSites.Sort = "Ord, Name"
         Me.ResumeLayout(False)
 
     End Sub

@@ -284,6 +284,7 @@ Partial Friend Class FrmProperties
                         If base.UsesMultiCurrency Then
                             ' Saved accounts are filled before the live list, and currencies
                             ' are updated last.
+                            If My.Settings.TxnAccounts Is Nothing Then My.Settings.TxnAccounts = New Specialized.StringDictionary
                             DsAccount.Fill(My.Settings.TxnAccounts)
                             DsAccount.Fill(base.GetAccountList(DsQbData))
                             DsAccount.UpdateCurrencies(base.GetCurrencyList(DsQbData))

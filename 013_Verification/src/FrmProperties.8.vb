@@ -16,14 +16,15 @@ Partial Friend Class FrmProperties
                     BtScanTest.Text = "Stop"
                 Else
                     Dim ScanInfo = DsPropertiesData.Scanner(0)
-                    ComPort.Handshake = IIf(ScanInfo.Flow, IO.Ports.Handshake.XOnXOff, IO.Ports.Handshake.None)
-                    ComPort.PortName = ScanInfo.Port
-                    ComPort.BaudRate = ScanInfo.BaudRate
-                    ComPort.DataBits = ScanInfo.DataBit
-                    ComPort.Parity = ScanInfo.Parity
-                    ComPort.StopBits = ScanInfo.StopBit
-                    ComPort.ReadTimeout = 1500
+                    ' A port name or setting the port refuses (none chosen) fails as the open does.
                     Try
+                        ComPort.Handshake = IIf(ScanInfo.Flow, IO.Ports.Handshake.XOnXOff, IO.Ports.Handshake.None)
+                        ComPort.PortName = ScanInfo.Port
+                        ComPort.BaudRate = ScanInfo.BaudRate
+                        ComPort.DataBits = ScanInfo.DataBit
+                        ComPort.Parity = ScanInfo.Parity
+                        ComPort.StopBits = ScanInfo.StopBit
+                        ComPort.ReadTimeout = 1500
                         ComPort.Open()
                         ' Discards bytes that arrived before the test started, so they are not
                         ' shown as a scan.

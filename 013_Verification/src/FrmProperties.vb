@@ -145,10 +145,11 @@ Partial Friend Class FrmProperties
 #End Region
 
     ''' <summary>
-    ''' Until they are assigned, the Boolean fields below read False and the String reads Nothing,
-    ''' so code that runs before they are set sees those defaults.
+    ''' loading starts True, so the change handlers that InitializeComponent raises write nothing;
+    ''' the constructor clears it. Until they are assigned, the other Boolean fields below read
+    ''' False and the String reads Nothing.
     ''' </summary>
-    Private loading As Boolean
+    Private loading As Boolean = True
     Private m_saved As Boolean
     Private m_canshow As Boolean
     Private m_test As Boolean

@@ -105,7 +105,7 @@ Partial Public Class FrmS3Remote
     End Sub
     Public Function GetDeviceIndex(ByVal d As String) As Integer
         For i As Integer = 0 To Me.CmbDevice.Items.Count - 1
-            If CType(me.CmbDevice.Items(i), RemoteDevice).Serial = d Then
+            If CType(me.CmbDevice.Items(i), CloudDevice).Serial = d Then
                 Return i
             End If
         Next

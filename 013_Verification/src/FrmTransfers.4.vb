@@ -497,8 +497,8 @@ Partial Friend Class FrmTransfers
         If run <> "" Then Return " Ver. " & run Else Return String.Empty
     End Function
     Private Function GetFileName(ByVal path As String) As String
-        Dim sp As String() = path.Split("\")
-        ' This returns the text after the last backslash, or the whole string if there is none.
+        Dim sp As String() = path.Split("\"c, "/"c)
+        ' This returns the text after the last backslash (or slash: Mono's file listings end in one), or the whole string if there is none.
         Return sp(sp.GetLength(0) - 1)
     End Function
 

@@ -216,10 +216,10 @@ Partial Friend Class MainForm
 
         ' Nothing is written when there are no update messages, no line detail changes and no
         ' serial or lot changes for this transaction. In that case, ItemList and UOM edits by
-        ' themselves do not reach the database here.
+        ' themselves do not reach the database here; the saved scans are still accepted.
         If DsQbData.Update.GetChanges Is Nothing AndAlso _
         DsQbData.LineDetailData.GetChanges Is Nothing AndAlso _
-           Not DsQbData.TxnLine.SerialLotHasChanges(txn) Then Exit Sub
+           Not DsQbData.TxnLine.SerialLotHasChanges(txn) Then GoTo saved
 
         'update item lists 
         DsQbData.TxnLine.UpdateItemList(txn)
@@ -242,6 +242,7 @@ Partial Friend Class MainForm
         End If
 
         DbConn.Close()
+saved:
         ' AcceptChanges comes only after every adapter has written. It clears the Original
         ' versions, so later GetChanges calls and the delete quantity in BtLIDelete_Click count
         ' only edits made after this save.

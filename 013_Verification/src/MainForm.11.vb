@@ -53,9 +53,49 @@ Partial Friend Class MainForm
                 End With
             End If
         Next
+        ' Each column in turn, by its place, is moved behind all the others, which leaves them in
+        ' that order. Past the last place where the grid takes it (Mono, which does not shift the
+        ' column already there), else to the last place.
+        Dim placed As New List(Of DataGridViewColumn)
         For Each c As DataGridViewColumn In grid.Columns
-            c.DisplayIndex = Math.Min(Math.Max(cols(c.Name).order, 0), grid.Columns.Count - 1)
+            placed.Add(c)
         Next
+        placed.Sort(Function(a, b) cols(a.Name).order.CompareTo(cols(b.Name).order))
+        For Each c As DataGridViewColumn In placed
+            Try
+                c.DisplayIndex = grid.Columns.Count
+            Catch ex As ArgumentOutOfRangeException
+                c.DisplayIndex = grid.Columns.Count - 1
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The Properties dialog: lists the grids' columns (header, name, shown, place) for the column
+    ''' tabs and works on the window's data set; once saved, the window takes the new settings. The
+    ''' scanner port is let go while the dialog is open (its scan test uses it) and opens again
+    ''' with the saved port settings.
+    ''' </summary>
+    Private Sub MuProperties_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MuProperties.Click
+        Dim scanner As Boolean = ScannerOn(ComScannerDetail)
+        ScannerOn(ComScannerDetail) = False
+        Using f As New FrmProperties
+            For Each c As DataGridViewColumn In GridList.Columns
+                If c.HeaderText <> "" Then f.DsPropertiesData.ListGrid.AddListGridRow(c.HeaderText, c.Name, c.Visible, c.DisplayIndex)
+            Next
+            For Each c As DataGridViewColumn In GridDetail.Columns
+                If c.HeaderText <> "" Then f.DsPropertiesData.DetailGrid.AddDetailGridRow(c.HeaderText, c.Name, c.Visible, c.DisplayIndex)
+            Next
+            f.DsQb = DsQbData
+            f.ShowDialog(Me)
+            If f.Saved Then
+                LoadSettings()
+                LoadSites()
+                GridList.Invalidate()
+                GridDetail.Invalidate()
+            End If
+        End Using
+        ScannerOn(ComScannerDetail) = scanner
     End Sub
 
     ''' <summary>
@@ -119,6 +159,9 @@ Partial Friend Class MainForm
         New String() {"ScanData", "[TxnID] VARCHAR(50)", "[Item] VARCHAR(159)", "[Qty] DOUBLE", "[TStamp] DATETIME", "[Site] VARCHAR(50)", "[Bin] VARCHAR(50)"}, _
         New String() {"UOM", "[ListID] VARCHAR(50)", "[UnitName] VARCHAR(31)", "[Abbreviation] VARCHAR(31)", "[Qty] DOUBLE"}, _
         New String() {"Sites", "[ListID] VARCHAR(50) PRIMARY KEY", "[Name] VARCHAR(31)", "[PID] VARCHAR(50)", "[Ord] INTEGER"}, _
+        New String() {"DeviceList", "[ID] VARCHAR(255) PRIMARY KEY", "[Name] VARCHAR(25)"}, _
+        New String() {"CheckedOut", "[TxnID] VARCHAR(50) PRIMARY KEY", "[RefN] VARCHAR(25)", "[DeviceID] VARCHAR(255)", "[Entity] VARCHAR(209)", "[OldStatus] BYTE", "[Class] VARCHAR(159)", "[Addr1City] VARCHAR(31)", "[Addr1Line1] VARCHAR(41)", "[Addr1Line2] VARCHAR(41)", "[Addr1Line3] VARCHAR(41)", "[Addr1Line4] VARCHAR(41)", "[Addr1State] VARCHAR(21)", "[Addr1Zip] VARCHAR(13)", "[Addr2City] VARCHAR(31)", "[Addr2Line1] VARCHAR(41)", "[Addr2Line2] VARCHAR(41)", "[Addr2Line3] VARCHAR(41)", "[Addr2Line4] VARCHAR(41)", "[Addr2State] VARCHAR(21)", "[Addr2Zip] VARCHAR(13)", "[DDate] DATETIME", "[DueDate] DATETIME", "[ShipMethod] VARCHAR(15)", "[Msg] VARCHAR(101)", "[PON] VARCHAR(25)"}, _
+        New String() {"CheckedOutLines", "[TxnID] VARCHAR(50)", "[Item] VARCHAR(159)", "[LineQty] DOUBLE", "[PrevQty] DOUBLE", "[Description] VARCHAR(255)", "[Unit] VARCHAR(31)", "[Conversion] DOUBLE", "[Site] VARCHAR(50)", "[Bin] VARCHAR(50)"}, _
         New String() {"Users", "[Name] VARCHAR(50) PRIMARY KEY", "[Password] INTEGER", "[ListSet] BIT", "[DetailSet] BIT", "[LISet] BIT", "[UpdateSet] BIT", "[ScannerSet] BIT", "[FilterSet] BIT", "[DataSet] BIT", "[UserSet] BIT"}}
 
     ''' <summary>
@@ -163,6 +206,13 @@ Partial Friend Class MainForm
         Cursor.Current = Cursors.Default
         pr.ShowDialog(Me)
         pr.Dispose()
+    End Sub
+
+    ''' <summary>The report header dialog, over the open company file when there is one.</summary>
+    Private Sub MuReportHeader_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MuReportHeader.Click
+        Using f As New FrmReportHeader(If(DsQbData.QBFileInfo.Count > 0, DsQbData.QBFileInfo(0), Nothing))
+            f.ShowDialog(Me)
+        End Using
     End Sub
 
 End Class

@@ -169,6 +169,8 @@ Partial Friend Class MainForm
                 ' The connection is opened once, so every delete and Fill below shares it instead
                 ' of each opening and closing it.
                 .Open()
+                ' The tables are made first: a new database has none to delete from.
+                UpdateDBTables() 'Update tables
                 If delrec Then 'Delete records here
                     ' Both deletes reuse the one positional parameter set above, so only the
                     ' command text changes between them.
@@ -177,8 +179,6 @@ Partial Friend Class MainForm
                     ComDelete.CommandText = "Delete FROM LineDetailData WHERE TStamp < ?"
                     ComDelete.ExecuteNonQuery()
                 End If
-                ' The tables are updated before any of them is read.
-                UpdateDBTables() 'Update tables
                 DACustomFields.Fill(DsQbData) 'Fill Custom Field table
                 DAItemList.Fill(DsQbData) 'Fill the item list
 

@@ -58,9 +58,10 @@ Partial Friend Class MainForm
     End Sub
 
     Private Sub MuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuSearch.Click
-        ' An MDI child asks its frame for the lookup. Standalone, the lookup exe starts with "-q"
-        ' only if it exists and ends in ".exe", and start failures are ignored.
-        If IsMdiChild Then
+        ' Inside a frame program (an MDI child, or a module of the launcher) the frame is asked
+        ' for the lookup. Standalone, the lookup exe starts with "-q" only if it exists and ends
+        ' in ".exe", and start failures are ignored.
+        If IsMdiChild OrElse [base].InFrame Then
             [base].SendFrameMsg("lookup")
         Else
             Dim p As String = LookUpLink

@@ -652,7 +652,7 @@ Partial Friend Class MainForm
         Try ' Remove the Error on Zero Error message
             errorRem = DsQbData.ScanErrors.Select("TxnID = '" & txn & _
                                                         "' AND ItemName = '" & ItemRow.Name.Replace("'", "''") & _
-                                                        "' AND Type = " & ScanErrorCode.LIMissing)(0)
+                                                        "' AND Type = " & ScanErrorCode.LIOver)(0)
         Catch ex As Exception
             ' Do nothing if there are em all ready
         End Try

@@ -164,8 +164,10 @@ Partial Public Class FrmS3Remote
         ' on top of it.
         ShipDateOn = My.Settings.ShowFilterShipDate
         BSDevice.DataSource = m_devices
-        ' Devices are grouped by registration state and then ordered by display name.
-        BSDevice.Sort = "Registered, Display"
+        ' Asks for devices grouped by registration state, then by display name. The device list
+        ' cannot sort, which .NET ignores and Mono's BindingSource refuses, so it is asked only of
+        ' a list that can.
+        If BSDevice.SupportsSorting Then BSDevice.Sort = "Registered, Display"
         CmbDevice.DisplayMember = "Display"
         ' Clear the selection first, so that setting the saved device below always counts as a
         ' change of selection.

@@ -35,6 +35,8 @@ Namespace CrystalDecisions.Windows.Forms
             Else
                 m_text.Text = String.Join(vbCrLf, rpt.Listing.ToArray)
             End If
+            ' shown from its start, nothing selected
+            m_text.Select(0, 0)
         End Sub
     End Class
 End Namespace

@@ -37,8 +37,14 @@ Public Class ProcMsg
         SyncLock m_receivers
             If m_receivers.ContainsKey(myId) Then m_receivers(myId).m_timer.Dispose()
             m_receivers(myId) = Me
-            If Directory.Exists(m_dir) Then Directory.Delete(m_dir, True)
+            ' A message sent since this program started (a launcher's first "resume" to the
+            ' module it has just started) is kept; names begin with the time they were sent.
             Directory.CreateDirectory(m_dir)
+            Dim started As Long = Process.GetCurrentProcess.StartTime.ToUniversalTime.Ticks
+            For Each f As String In Directory.GetFiles(m_dir)
+                Dim sent As Long
+                If Not Long.TryParse(Path.GetFileName(f).Split("-"c)(0), sent) OrElse sent < started Then File.Delete(f)
+            Next
             m_timer = New Timer(AddressOf Receive, Nothing, 100, Timeout.Infinite)
         End SyncLock
     End Sub
