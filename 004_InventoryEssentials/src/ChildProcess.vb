@@ -44,6 +44,9 @@ Public Class ChildProcess
     ''' </summary>
     Public Sub New(ByVal path As String, ByVal params As String, ByVal window As String, ByVal type As AppsList.AppInfo.AppType, ByVal parent As Control)
         m_process = New Process
+        ' The saved paths use "\": elsewhere the started program would look for its libraries in
+        ' the wrong folder.
+        path = path.Replace("\"c, IO.Path.DirectorySeparatorChar)
         m_process.StartInfo = New ProcessStartInfo(path, params)
         m_process.StartInfo.WorkingDirectory = IO.Path.GetDirectoryName(path)
         m_process.EnableRaisingEvents = True
