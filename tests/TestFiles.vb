@@ -1,6 +1,9 @@
 Imports System.IO
 Imports System.Runtime.CompilerServices
 
+' The programs' windows share one display and one drawing library: the tests run one at a time.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>Folders for the tests: the repository's root and fresh temporary folders.</summary>
 Friend Module TestFiles
     ''' <summary>The repository's root: the folder above this source file's.</summary>
