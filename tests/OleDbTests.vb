@@ -79,6 +79,8 @@ Public Class OleDbTests
             Assert.Equal(recent.ToString("s"), ds.LineDetailData(0).TStamp.ToString("s"))
         End Using
         Assert.Equal(1L, CLng(Run("SELECT COUNT(*) FROM LineDetailData")))
+        cfg("SaveFreq") = CByte(0) ' the defaults again: a window that closes keeps its settings
+        cfg("SavePeriod") = 1
     End Sub
 
     <Fact>

@@ -283,6 +283,8 @@ Partial Public Class AccountBaseClass
         Execute("INSERT INTO ScanData (TxnID, Item, Qty, TStamp, Site, Bin) VALUES (?, ?, ?, ?, ?, ?)", txnid, item, qty * conv, Now, If(site, String.Empty), If(bin, String.Empty))
         If toline Then
             Dim l As QBData.TxnLineRow = QBD.TxnLine.FindRow(txnid, item, If(site, String.Empty), If(bin, String.Empty))
+            ' As LoadScanData does: a scan from no site (or another) counts on the item's first line.
+            If l Is Nothing AndAlso QBD.TxnLine.FindRows(txnid, item).Length > 0 Then l = QBD.TxnLine.FindRows(txnid, item)(0)
             If l IsNot Nothing Then
                 l.ScanQty += qty * conv / l.Conversion
                 SetLineStatus(l)

@@ -72,9 +72,9 @@ Partial Friend Class MainForm
 
     ''' <summary>
     ''' The Properties dialog: lists the grids' columns (header, name, shown, place) for the column
-    ''' tabs and works on the window's data set; once saved, the window takes the new settings. The
-    ''' scanner port is let go while the dialog is open (its scan test uses it) and opens again
-    ''' with the saved port settings.
+    ''' tabs, opens the pages the user may change, and works on the window's data set; once saved,
+    ''' the window takes the new settings. The scanner port is let go while the dialog is open (its
+    ''' scan test uses it) and opens again with the saved port settings.
     ''' </summary>
     Private Sub MuProperties_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MuProperties.Click
         Dim scanner As Boolean = ScannerOn(ComScannerDetail)
@@ -87,6 +87,13 @@ Partial Friend Class MainForm
                 If c.HeaderText <> "" Then f.DsPropertiesData.DetailGrid.AddDetailGridRow(c.HeaderText, c.Name, c.Visible, c.DisplayIndex)
             Next
             f.DsQb = DsQbData
+            ' The user's permissions are the dialog's pages, in their order (list ... users); Admin,
+            ' whose permissions the dialog does not let anyone change, has them all.
+            If m_Permitions IsNot Nothing AndAlso User <> "Admin" Then
+                For i As Integer = 0 To Math.Min(f.Tabs.TabCount, m_Permitions.Length) - 1
+                    f.Tabs(i) = m_Permitions(i)
+                Next
+            End If
             f.ShowDialog(Me)
             If f.Saved Then
                 LoadSettings()

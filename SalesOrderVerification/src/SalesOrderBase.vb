@@ -37,6 +37,13 @@ Public Class SalesOrderBase
         End Get
     End Property
 
+    ''' <summary>The handheld sales-order program's own bucket, so that both sides meet in the cloud.</summary>
+    Public Overrides ReadOnly Property S3BucketName() As String
+        Get
+            Return New Mobile_Sales_Order_Verification.SalesOrderBase().S3Bucket
+        End Get
+    End Property
+
 #End Region
 
 #Region "Get Txns"
