@@ -16,36 +16,6 @@ Imports Xunit
 Public Class CloudTransferTests
     Implements IDisposable
 
-    ''' <summary>The desktop's transaction class: sales orders, in the handheld program's bucket.</summary>
-    Private Class SalesOrders
-        Inherits QBAccountBase.QBBaseClass
-        Public Overrides ReadOnly Property TxnShort() As String
-            Get
-                Return "S.O."
-            End Get
-        End Property
-        Public Overrides ReadOnly Property TxnLong() As String
-            Get
-                Return "Sales Order"
-            End Get
-        End Property
-        Public Overrides ReadOnly Property Completed() As String
-            Get
-                Return "Filled"
-            End Get
-        End Property
-        Public Overrides ReadOnly Property HasPackingSlip() As Boolean
-            Get
-                Return True
-            End Get
-        End Property
-        Public Overrides ReadOnly Property S3BucketName() As String
-            Get
-                Return New Handheld("").S3Bucket
-            End Get
-        End Property
-    End Class
-
     ''' <summary>The handheld program in a folder of its own.</summary>
     Private Class Handheld
         Inherits Mobile_Sales_Order_Verification.SalesOrderBase
@@ -78,7 +48,7 @@ Public Class CloudTransferTests
         Directory.CreateDirectory(Globals.AppPath)
         Dim t As Type = GetType(Globals).GetField("DbConn").FieldType
         Globals.DbConn = CType(Activator.CreateInstance(t, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(Globals.AppPath, "Verification.mdb")), DbConnection)
-        Globals.base = New SalesOrders
+        Globals.base = New SalesOrderVerification.SalesOrderBase
         m_main = CType(Activator.CreateInstance(GetType(Globals).Assembly.GetType("Verification.MainForm"), True), Form)
         m_qbd = CType(Member(m_main, "DsQbData"), QBData)
 
