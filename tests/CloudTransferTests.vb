@@ -112,22 +112,6 @@ Public Class CloudTransferTests
         Run(o, handler, Nothing, EventArgs.Empty)
     End Sub
 
-    Private Shared Function Settings() As Configuration.ApplicationSettingsBase
-        Dim t As Type = GetType(Globals).Assembly.GetType("Verification.My.MySettings")
-        Return CType(t.GetProperty("Default", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing, Nothing), Configuration.ApplicationSettingsBase)
-    End Function
-
-    Private Shared Function Scalar(ByVal sql As String) As Object
-        Dim c As DbCommand = Globals.DbConn.CreateCommand()
-        c.CommandText = sql
-        Globals.DbConn.Open()
-        Try
-            Return c.ExecuteScalar()
-        Finally
-            Globals.DbConn.Close()
-        End Try
-    End Function
-
     ''' <summary>Opens the screen as the main window's Cloud Connected Device menu does.</summary>
     Private Function Open() As Form
         m_form = CType(Activator.CreateInstance(GetType(Globals).Assembly.GetType("Verification.FrmS3Remote"), _

@@ -100,23 +100,6 @@ Public Class LocalTransferTests
         Return CType(Member(m_form, name), ListView)
     End Function
 
-    Private Shared Function Scalar(ByVal sql As String) As Object
-        Dim c As DbCommand = Globals.DbConn.CreateCommand()
-        c.CommandText = sql
-        Globals.DbConn.Open()
-        Try
-            Return c.ExecuteScalar()
-        Finally
-            Globals.DbConn.Close()
-        End Try
-    End Function
-
-    ''' <summary>My.Settings of 013 (Friend there), through the settings base class.</summary>
-    Private Shared Function Settings() As Configuration.ApplicationSettingsBase
-        Dim t As Type = GetType(Globals).Assembly.GetType("Verification.My.MySettings")
-        Return CType(t.GetProperty("Default", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing, Nothing), Configuration.ApplicationSettingsBase)
-    End Function
-
     Private Sub Export()
         List("LVTxns").Items(0).Selected = True
         Click(m_form, "Export_Click")

@@ -20,12 +20,6 @@ Public Class MainWindowTests
 
 #Region "The window, as the program starts it"
 
-    ''' <summary>My.Settings of 013, set through the settings base class.</summary>
-    Private Shared Function Settings() As Configuration.ApplicationSettingsBase
-        Dim t As Type = GetType(Globals).Assembly.GetType("Verification.My.MySettings")
-        Return CType(t.GetProperty("Default", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing, Nothing), Configuration.ApplicationSettingsBase)
-    End Function
-
     ''' <summary>The settings the tests change, at their defaults before and after each test.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim cfg As Configuration.ApplicationSettingsBase = Settings()
@@ -158,17 +152,6 @@ Public Class MainWindowTests
         Return CType(Data(f).TxnLineTotal.Select("Name = '" & item & "'")(0), QBData.TxnLineTotalRow)
     End Function
 
-    Private Shared Function Sql(ByVal text As String) As Object
-        Dim c As DbCommand = Globals.DbConn.CreateCommand()
-        c.CommandText = text
-        Globals.DbConn.Open()
-        Try
-            Return c.ExecuteScalar()
-        Finally
-            Globals.DbConn.Close()
-        End Try
-    End Function
-
     Private Shared Function Locked(ByVal f As Form) As Boolean
         Return CBool(Member(f, "ScanLock"))
     End Function
@@ -201,16 +184,16 @@ Public Class MainWindowTests
         Assert.Equal(CByte(ScanErrorCode.ScanNotFound), err.Type)
         Answer(Sub(w) Press(w, "OK"))
         Click(f, "BtDone_Click")
-        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM ScanData")))
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM ScanData")))
         Answer(Sub(w) Press(w, "OK"))
         [Call](f, "GridErrors_CellClick", Member(f, "GridErrors"), New DataGridViewCellEventArgs(0, 0))
         Assert.Equal(CByte(ScanStatus.Ack), err.Status)
 
         Click(f, "BtDone_Click")
         Assert.False(Locked(f))
-        Assert.Equal(4.0, CDbl(Sql("SELECT SUM(Qty) FROM ScanData WHERE Item = 'Hardware:Hammer'")))
+        Assert.Equal(4.0, CDbl(Scalar("SELECT SUM(Qty) FROM ScanData WHERE Item = 'Hardware:Hammer'")))
         ' the update message of the scan, and the order's status from its lines
-        Assert.Equal("Hardware:Hammer", Sql("SELECT Item FROM [Update]"))
+        Assert.Equal("Hardware:Hammer", Scalar("SELECT Item FROM [Update]"))
         Assert.Equal(CByte(Globals.Status.Short), Data(f).Transaction.FindByTxnID("1001").Status)
         f.Close()
 
@@ -256,8 +239,8 @@ Public Class MainWindowTests
 
         Click(f, "BtDone_Click")
         Assert.False(Locked(f))
-        Assert.Equal(2L, CLng(Sql("SELECT COUNT(*) FROM LineDetailData WHERE Item = 'Hardware:Hammer' AND TxnID = '1001'")))
-        Assert.Equal(2L, CLng(Sql("SELECT COUNT(*) FROM UpdateLI")))
+        Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM LineDetailData WHERE Item = 'Hardware:Hammer' AND TxnID = '1001'")))
+        Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM UpdateLI")))
         f.Close()
 
         f = Start(folder)
@@ -308,7 +291,7 @@ Public Class MainWindowTests
         Click(f, "BtReportSend_Click")
 
         Assert.Empty(Data(f).Update)
-        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM [Update]")))
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM [Update]")))
         Dim todo As XElement = Assert.Single(XDocument.Load(Path.Combine(folder, "Company.xml")).Root.Element("ToDos").Elements("ToDo"))
         Assert.Contains("1001" & vbTab & "Acme Builders" & vbTab & "Hardware:Hammer" & vbTab & "1", todo.ToString.Replace("&#x9;", vbTab))
         f.Close()
@@ -329,8 +312,8 @@ Public Class MainWindowTests
         Click(f, "BtReportDelete_Click")
 
         Assert.Empty(Data(f).Update)
-        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM [Update]")))
-        Assert.Equal(0.0, CDbl(Sql("SELECT SUM(Qty) FROM ScanData")))
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM [Update]")))
+        Assert.Equal(0.0, CDbl(Scalar("SELECT SUM(Qty) FROM ScanData")))
         Assert.Equal(0.0, Data(f).TxnLine.FindRow("1001", "Hardware:Hammer", "Main Warehouse", "").ScanQty)
         f.Close()
     End Sub
@@ -376,7 +359,7 @@ Public Class MainWindowTests
         Click(f, "BtDone_Click")
         Assert.False(Locked(f))
         Click(f, "BtDone_Click")
-        Assert.Equal(1.0, CDbl(Sql("SELECT SUM(Qty) FROM ScanData")))
+        Assert.Equal(1.0, CDbl(Scalar("SELECT SUM(Qty) FROM ScanData")))
         Assert.Empty(Data(f).Update)
         f.Close()
     End Sub
@@ -472,7 +455,7 @@ Public Class MainWindowTests
         Assert.True(CType(Member(f, "LblFromDateLab"), Label).Visible)
 
         ' users and log-in on: a user of the Users table, with that user's permissions
-        Sql("INSERT INTO Users (Name, [Password], ListSet, DetailSet, LISet, UpdateSet, ScannerSet, FilterSet, DataSet, UserSet) VALUES ('clerk', 0, 1, 0, 0, 0, 0, 0, 0, 0)")
+        Scalar("INSERT INTO Users (Name, [Password], ListSet, DetailSet, LISet, UpdateSet, ScannerSet, FilterSet, DataSet, UserSet) VALUES ('clerk', 0, 1, 0, 0, 0, 0, 0, 0, 0)")
         Settings()("LoginOn") = True
         Answer(Sub(w)
                    For Each c As Control In w.Controls

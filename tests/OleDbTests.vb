@@ -18,22 +18,6 @@ Public Class OleDbTests
         Return CType(Activator.CreateInstance(t, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file), DbConnection)
     End Function
 
-    Private Shared Function Run(ByVal sql As String, ParamArray ByVal values() As Object) As Object
-        Dim c As DbCommand = Globals.DbConn.CreateCommand()
-        c.CommandText = sql
-        For Each v As Object In values
-            Dim p As DbParameter = c.CreateParameter()
-            p.Value = v
-            c.Parameters.Add(p)
-        Next
-        Globals.DbConn.Open()
-        Try
-            Return c.ExecuteScalar()
-        Finally
-            Globals.DbConn.Close()
-        End Try
-    End Function
-
     ''' <summary>A WithEvents member of the form (a property in Visual Basic).</summary>
     Private Shared Function Field(ByVal form As Object, ByVal name As String) As Object
         Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form, Nothing)
@@ -50,12 +34,6 @@ Public Class OleDbTests
         Return CType(Activator.CreateInstance(t, True), Form)
     End Function
 
-    ''' <summary>My.Settings of 013 (Friend there), set through the settings base class.</summary>
-    Private Shared Function Settings() As Configuration.ApplicationSettingsBase
-        Dim t As Type = GetType(Globals).Assembly.GetType("Verification.My.MySettings")
-        Return CType(t.GetProperty("Default", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing, Nothing), Configuration.ApplicationSettingsBase)
-    End Function
-
     <Fact>
     Public Sub StartLoadsTheStoreAndDropsOldLineDetails()
         Dim folder As String = TestFiles.NewFolder()
@@ -64,9 +42,9 @@ Public Class OleDbTests
         cfg("SaveFreq") = CByte(4) ' days
         cfg("SavePeriod") = 30
         Dim old As Date = Now.AddYears(-5), recent As Date = Now.AddMinutes(-5)
-        Run("INSERT INTO ItemList (Name, Type, HasSerial, HasLot, UOM) VALUES (?, ?, ?, ?, ?)", "Widget", "Inventory", True, False, "")
-        Run("INSERT INTO LineDetailData (Item, Qty, TStamp, TxnID, [Value], Site, Bin) VALUES (?, ?, ?, ?, ?, ?, ?)", "Widget", 1.0, old, "T1", "SN-OLD", "", "")
-        Run("INSERT INTO LineDetailData (Item, Qty, TStamp, TxnID, [Value], Site, Bin) VALUES (?, ?, ?, ?, ?, ?, ?)", "Widget", 1.0, recent, "T1", "SN-NEW", "", "")
+        Scalar("INSERT INTO ItemList (Name, Type, HasSerial, HasLot, UOM) VALUES (?, ?, ?, ?, ?)", "Widget", "Inventory", True, False, "")
+        Scalar("INSERT INTO LineDetailData (Item, Qty, TStamp, TxnID, [Value], Site, Bin) VALUES (?, ?, ?, ?, ?, ?, ?)", "Widget", 1.0, old, "T1", "SN-OLD", "", "")
+        Scalar("INSERT INTO LineDetailData (Item, Qty, TStamp, TxnID, [Value], Site, Bin) VALUES (?, ?, ?, ?, ?, ?, ?)", "Widget", 1.0, recent, "T1", "SN-NEW", "", "")
 
         Using form As Form = NewMainForm(folder)
             Dim ds As QBData = CType(Field(form, "DsQbData"), QBData)
@@ -78,7 +56,7 @@ Public Class OleDbTests
             Assert.Equal("SN-NEW", ds.LineDetailData(0).Value)
             Assert.Equal(recent.ToString("s"), ds.LineDetailData(0).TStamp.ToString("s"))
         End Using
-        Assert.Equal(1L, CLng(Run("SELECT COUNT(*) FROM LineDetailData")))
+        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM LineDetailData")))
         cfg("SaveFreq") = CByte(0) ' the defaults again: a window that closes keeps its settings
         cfg("SavePeriod") = 1
     End Sub
@@ -88,7 +66,7 @@ Public Class OleDbTests
         Dim folder As String = TestFiles.NewFolder()
         Using form As Form = NewMainForm(folder)
             Dim ds As QBData = CType(Field(form, "DsQbData"), QBData)
-            Run("INSERT INTO [Update] (Entity, Item, Qty, TxnID) VALUES (?, ?, ?, ?)", "earlier", "Gadget", 1.0, "T0")
+            Scalar("INSERT INTO [Update] (Entity, Item, Qty, TxnID) VALUES (?, ?, ?, ?)", "earlier", "Gadget", 1.0, "T0")
             Dim first As QBData.UpdateRow = ds.Update.AddUpdateRow(False, "Cust", "Widget", 2, "R1", Now, "T1", "me", "ea", 1, "", "", "", "Inventory", "", "", "")
             Dim second As QBData.UpdateRow = ds.Update.AddUpdateRow(False, "Cust", "Widget", 1, "R1", Now, "T1", "me", "ea", 1, "", "", "", "Inventory", "", "", "")
             ds.UpdateLI.AddUpdateLIRow(first.ID, "SN1", 1, SerialLotType.Serial)
@@ -103,8 +81,8 @@ Public Class OleDbTests
 
             Assert.Equal(2, first.ID)
             Assert.Equal(3, second.ID)
-            Assert.Equal("SN2", Run("SELECT [Value] FROM UpdateLI WHERE ID = ?", 3))
-            Assert.Equal("Widget", Run("SELECT Item FROM [Update] WHERE ID = ?", 2))
+            Assert.Equal("SN2", Scalar("SELECT [Value] FROM UpdateLI WHERE ID = ?", 3))
+            Assert.Equal("Widget", Scalar("SELECT Item FROM [Update] WHERE ID = ?", 2))
         End Using
     End Sub
 End Class

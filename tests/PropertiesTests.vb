@@ -36,11 +36,6 @@ Public Class PropertiesTests
         o.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, New Object() {Nothing, EventArgs.Empty})
     End Sub
 
-    Private Shared Function Settings() As Configuration.ApplicationSettingsBase
-        Dim t As Type = GetType(Globals).Assembly.GetType("Verification.My.MySettings")
-        Return CType(t.GetProperty("Default", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing, Nothing), Configuration.ApplicationSettingsBase)
-    End Function
-
     ''' <summary>The main window on a database in a fresh folder (its start makes the tables).</summary>
     Private Shared Function NewMainForm() As Form
         Dim folder As String = NewFolder()

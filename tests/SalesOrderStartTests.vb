@@ -57,7 +57,7 @@ Public Class SalesOrderStartTests
         File.Copy(Example, company)
         Environment.SetEnvironmentVariable("QB_COMPANY_FILE", company)
         ' no log-on (My.Settings are kept between runs, and another test turns it on)
-        CType(GetType(Globals).Assembly.GetType("Verification.My.MySettings").GetProperty("Default", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing, Nothing), Configuration.ApplicationSettingsBase)("LoginOn") = False
+        Settings()("LoginOn") = False
         Dim err As Exception = Nothing
         For Each answer As DialogResult In New DialogResult() {DialogResult.OK, DialogResult.None}
             Dim t As New Thread(Sub()
