@@ -28,6 +28,26 @@ Public Class LauncherTests
         Return ids
     End Function
 
+    ''' <summary>The folder of the messages sent to the launcher.</summary>
+    Private Shared ReadOnly FrameInbox As String = Path.Combine(Path.GetTempPath, "ProcMsg", ProcMsg.AsmMsgID(GetType(Main).Assembly).ToString)
+
+    ''' <summary>
+    ''' A fresh module list in which the module with the tab label given is /bin/sleep 60 (any
+    ''' program serves as a module), and no message waiting for the launcher; the module's id.
+    ''' </summary>
+    Private Shared Function FreshFrame(ByVal label As String) As Guid
+        Dim dir As String = TestFiles.NewFolder
+        Dim apps As CommonSettings(Of AppsList) = ModuleList(dir)
+        apps.Save()
+        Dim id As Guid = SavedIds(dir).Find(Function(i) apps.Value(i).TabLabel = label)
+        apps.Value(id).path = "/bin/sleep"
+        apps.Value(id).Params = "60"
+        apps.Save()
+        ' Messages an earlier test left for the frame would reach this one: the frame starts afresh.
+        If Directory.Exists(FrameInbox) Then Directory.Delete(FrameInbox, True)
+        Return id
+    End Function
+
     ''' <summary>Pumps the window messages until the condition holds or the seconds pass.</summary>
     Private Shared Function WaitFor(ByVal cond As Func(Of Boolean), Optional ByVal seconds As Integer = 5) As Boolean
         Dim until As Date = Now.AddSeconds(seconds)
@@ -88,25 +108,52 @@ Public Class LauncherTests
         Assert.Equal(major, CInt(loaded.Value(id).Version))
     End Sub
 
+    ''' <summary>The grid's picture column takes an Image only, the fallback picture too.</summary>
+    <Fact>
+    Public Sub OptionsListShowsAPictureForEveryModule()
+        Using frm As New FrmOptions(ModuleList(TestFiles.NewFolder))
+            frm.Show()
+            Dim dg As DataGridView = CType(frm.Controls.Find("DG", True)(0), DataGridView)
+            Assert.Equal(7, dg.Rows.Count)
+            For Each r As DataGridViewRow In dg.Rows
+                Assert.IsAssignableFrom(Of Image)(r.Cells(0).FormattedValue)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Messages waiting when the launcher starts: a look-up asked for by a program that still
+    ''' runs (sent before the launcher started) is answered; a lock left by a program that has
+    ''' exited is not.
+    ''' </summary>
+    <Fact>
+    Public Sub WaitingMessagesCountWhileTheirSenderRuns()
+        Dim lookUp As Guid = FreshFrame("Look Up")
+        Directory.CreateDirectory(FrameInbox)
+        Dim leave = Sub(sender As Process, hoursAgo As Integer, src As Guid, msg As String) File.WriteAllText(Path.Combine(FrameInbox,
+            String.Format("{0:D19}-{1:D10}-{2:D10}.msg", Date.UtcNow.AddHours(-hoursAgo).Ticks, sender.Id, 1)), src.ToString & vbLf & msg)
+        Dim gone As Process = Process.Start("true")
+        gone.WaitForExit()
+        Using running As Process = Process.Start("sleep", "30")
+            leave(running, 2, Guid.NewGuid, "lookup")
+            leave(gone, 1, lookUp, "lock")
+            Using frm As New Main
+                frm.Show()
+                Dim tabs As TabControl = CType(frm.Controls.Find("Tabs", True)(0), TabControl)
+                Assert.True(WaitFor(Function() tabs.TabPages.Count = 1))
+                Assert.False(WaitFor(Function() frm.IsAppLocked, 1))
+                frm.Close()
+            End Using
+            running.Kill()
+        End Using
+    End Sub
+
     ''' <summary>
     ''' The launcher with the sales-order module running in its tab, started as a click on its
-    ''' button starts it. Any program serves as the module: here /bin/sleep.
+    ''' button starts it.
     ''' </summary>
     Private Shared Function FrameWithModule(ByRef tabs As TabControl) As Main
-        Dim dir As String = TestFiles.NewFolder
-        Dim apps As CommonSettings(Of AppsList) = ModuleList(dir)
-        apps.Save()
-        For Each id As Guid In SavedIds(dir)
-            If apps.Value(id).TabLabel = "S.O." Then
-                apps.Value(id).path = "/bin/sleep"
-                apps.Value(id).Params = "60"
-            End If
-        Next
-        apps.Save()
-        ' Messages an earlier test left for the frame would reach this one: the frame starts afresh.
-        Dim inbox As String = IO.Path.Combine(IO.Path.GetTempPath, "ProcMsg", ProcMsg.AsmMsgID(GetType(Main).Assembly).ToString)
-        If IO.Directory.Exists(inbox) Then IO.Directory.Delete(inbox, True)
-
+        FreshFrame("S.O.")
         Dim frm As New Main
         frm.Show()
         tabs = CType(frm.Controls.Find("Tabs", True)(0), TabControl)

@@ -29,21 +29,24 @@ Public Class ProcMsg
     End Function
 
     ''' <summary>
-    ''' Starts receiving the messages sent to myId; messages left from an earlier run are dropped,
-    ''' and an earlier receiver of this id in this program stops.
+    ''' Starts receiving the messages sent to myId; messages left by programs that have exited
+    ''' are dropped, and an earlier receiver of this id in this program stops.
     ''' </summary>
     Public Sub New(ByVal myId As Guid)
         m_dir = Folder(myId)
         SyncLock m_receivers
             If m_receivers.ContainsKey(myId) Then m_receivers(myId).m_timer.Dispose()
             m_receivers(myId) = Me
-            ' A message sent since this program started (a launcher's first "resume" to the
-            ' module it has just started) is kept; names begin with the time they were sent.
+            ' A message whose sender still runs is kept (a launcher's "resume" to the module it is
+            ' starting); one from a program that has exited is dropped. Names carry the sender's
+            ' process id after the time they were sent.
             Directory.CreateDirectory(m_dir)
-            Dim started As Long = Process.GetCurrentProcess.StartTime.ToUniversalTime.Ticks
             For Each f As String In Directory.GetFiles(m_dir)
-                Dim sent As Long
-                If Not Long.TryParse(Path.GetFileName(f).Split("-"c)(0), sent) OrElse sent < started Then File.Delete(f)
+                Try
+                    Process.GetProcessById(Integer.Parse(Path.GetFileName(f).Split("-"c)(1))).Dispose()
+                Catch ex As Exception
+                    File.Delete(f)
+                End Try
             Next
             m_timer = New Timer(AddressOf Receive, Nothing, 100, Timeout.Infinite)
         End SyncLock

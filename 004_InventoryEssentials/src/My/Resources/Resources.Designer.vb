@@ -51,12 +51,12 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized resource of type System.Drawing.Icon.
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property app() As System.Drawing.Icon
+        Friend ReadOnly Property app() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("app", resourceCulture)
-                Return CType(obj,System.Drawing.Icon)
+                Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
         
