@@ -454,8 +454,8 @@ Public Class MainWindowTests
         CType(Member(f, "LblFromDate"), Label).Text = "12/1/2026"
         Assert.True(CType(Member(f, "LblFromDateLab"), Label).Visible)
 
-        ' users and log-in on: a user of the Users table, with that user's permissions
-        Scalar("INSERT INTO Users (Name, [Password], ListSet, DetailSet, LISet, UpdateSet, ScannerSet, FilterSet, DataSet, UserSet) VALUES ('clerk', 0, 1, 0, 0, 0, 0, 0, 0, 0)")
+        ' users and log-in on: a user of the Users table, typed in any case, with that user's permissions
+        Scalar("INSERT INTO Users (Name, [Password], ListSet, DetailSet, LISet, UpdateSet, ScannerSet, FilterSet, DataSet, UserSet) VALUES ('Clerk', 0, 1, 0, 0, 0, 0, 0, 0, 0)")
         Settings()("LoginOn") = True
         Answer(Sub(w)
                    For Each c As Control In w.Controls
@@ -464,7 +464,7 @@ Public Class MainWindowTests
                    Press(w, "OK")
                End Sub)
         Click(f, "MuLogOff_Click")
-        Assert.EndsWith(" As clerk", f.Text)
+        Assert.EndsWith(" As Clerk", f.Text)
         Assert.Equal(New Boolean() {True, False, False, False, False, False, False, False}, CType(Member(f, "m_Permitions"), Boolean()))
 
         ' closing keeps the list filters

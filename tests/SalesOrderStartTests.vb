@@ -125,7 +125,7 @@ Public Class SalesOrderStartTests
         Dim order As QBData.TransactionRow = Assert.Single(qbd.Transaction)
         Assert.Equal("1001", order.RefN)
         Assert.Equal("Acme Builders", order.Name)
-        Assert.Equal(#12/1/2026#, order.DDate)
+        Assert.Equal(#12/4/2026#, order.DDate) ' its ship date, not its order date (12/1)
         Assert.Equal("1 Main St", order.Addr1Line2)
         Assert.Equal("Brewer", order.Addr2City)
         Assert.Equal("PO-77", order.PON)
@@ -155,6 +155,7 @@ Public Class SalesOrderStartTests
             so.GetTxns("1002", "1002", qbd)
             Dim order As QBData.TransactionRow = Assert.Single(qbd.Transaction)
             Assert.Equal("1002", order.RefN)
+            Assert.Equal(#12/3/2026#, order.DDate) ' no ship date: the order date
             ' the group counts as one item (the Properties' default); the nails, in each and in boxes
             ' of 12, make one line in each
             Assert.Equal(5, qbd.TxnLine.Count)

@@ -31,6 +31,13 @@ Public Class SalesOrderBase
         End Get
     End Property
 
+    ''' <summary>What DDate holds for sales orders: the ship date (the order date where there is none).</summary>
+    Public Overrides ReadOnly Property [Date]() As String
+        Get
+            Return "Ship Date"
+        End Get
+    End Property
+
     Public Overrides ReadOnly Property HasPackingSlip() As Boolean
         Get
             Return True
@@ -142,7 +149,9 @@ Public Class SalesOrderBase
         If (elm.CustomerRef IsNot Nothing) Then row.Name = elm.CustomerRef.FullName.GetValue
         If (elm.ClassRef IsNot Nothing) Then row._Class = elm.ClassRef.FullName.GetValue
         If (elm.TimeModified IsNot Nothing) Then row.ModDate = elm.TimeModified.GetValue
-        If (elm.TxnDate IsNot Nothing) Then row.DDate = elm.TxnDate.GetValue
+        ' DDate is the ship date; an order without one ships on its order date, as QuickBooks shows it.
+        Dim ddate As IQBDateType = If(elm.ShipDate, elm.TxnDate)
+        If (ddate IsNot Nothing) Then row.DDate = ddate.GetValue
         If (elm.DueDate IsNot Nothing) Then row.DueDate = elm.DueDate.GetValue
         SetAddress(True, row, elm.BillAddress, QBD.QBFileInfo(0).Country)
         SetAddress(False, row, elm.ShipAddress, QBD.QBFileInfo(0).Country)

@@ -210,15 +210,18 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Access SQL as SQLite reads it. SQLite already takes ? parameters and [bracketed] names;
-        ''' what differs is Access's last autonumber (SELECT @@IDENTITY) and its autonumber column
+        ''' what differs is Access's last autonumber (SELECT @@IDENTITY), its autonumber column
         ''' type in table definitions (COUNTER or AUTOINCREMENT, with an optional (seed, step) and
-        ''' primary key), which become SQLite's last_insert_rowid() and an autoincrement key.
+        ''' primary key), which become SQLite's last_insert_rowid() and an autoincrement key, and
+        ''' its text columns, which compare and sort without regard to case (COLLATE NOCASE).
         ''' </summary>
         Friend Shared Function Translate(ByVal sql As String) As String
             sql = Regex.Replace(sql, "@@IDENTITY\b", "last_insert_rowid()", RegexOptions.IgnoreCase)
             If Regex.IsMatch(sql, "^\s*(CREATE|ALTER)\s+TABLE\b", RegexOptions.IgnoreCase) Then
                 sql = Regex.Replace(sql, "(?<!KEY\s+)\b(COUNTER|AUTOINCREMENT)\b(\s*\(\s*\d+\s*,\s*\d+\s*\))?(\s+(CONSTRAINT\s+\S+\s+)?PRIMARY\s+KEY)?", _
                                     "INTEGER PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase)
+                sql = Regex.Replace(sql, "\[[^\]]*\]|\b(VARCHAR|CHAR|TEXT|MEMO|LONGTEXT)\b(\s*\(\s*\d+\s*\))?", _
+                                    Function(m) If(m.Groups(1).Success, m.Value & " COLLATE NOCASE", m.Value), RegexOptions.IgnoreCase)
             End If
             Return sql
         End Function
