@@ -111,6 +111,19 @@ Public Class PropertiesTests
     End Sub
 
     <Fact>
+    Public Sub LineColoursAtTheirDefaultAndChangedAreKeptAfterSavesAndRestarts()
+        Dim cfg As Configuration.ApplicationSettingsBase = Settings()
+        cfg("CFore") = Color.Navy
+        cfg.PropertyValues("CBack").SerializedValue = Nothing ' never saved: the default
+        For i As Integer = 1 To 2 ' closing saves, the next start reads them
+            cfg.Save()
+            cfg.Reload()
+        Next
+        Assert.Equal(Color.PaleGreen, cfg("CBack"))
+        Assert.Equal(Color.Navy, cfg("CFore"))
+    End Sub
+
+    <Fact>
     Public Sub AColumnHiddenAndMovedInTheDialogIsHiddenAndMovedOnTheGrid()
         Settings()("ListCols") = Nothing ' the columns as the designer lays them out
         Using main As Form = NewMainForm()

@@ -356,14 +356,15 @@ Partial Class FrmProperties
                 Select Case Me.m_cred.UpdatePassword
                     ' Results of 1 or below count as done and show no message.
                     Case Is <= 1
-
+                        Me.TxtPassword.Text = Me.m_newpassword
+                        ' Mono's EndCurrentEdit does not read bound boxes: Save must find it in DataCF.
+                        Me.TxtPassword.DataBindings("Text").WriteValue()
                     Case Else
                         ' The default cursor is restored while the message box is open, then the
                         ' wait cursor comes back for the cleanup.
                         Me.Cursor = Cursors.Default
                         MsgBox("Failed to Update Password!", MsgBoxStyle.Critical)
                         Me.Cursor = Cursors.WaitCursor
-                        Me.TxtPassword.Text = Me.m_newpassword
                 End Select
 
 

@@ -35,6 +35,7 @@ Friend Class Splash
         End If
         Show()
         Refresh()
+        Application.DoEvents() ' paints it before the main window is built on this thread
         If Not m_run Then
             MsgBox("The demo period of " & Globals.base.ProgramName & " has ended." & vbCrLf & "Please register this copy to continue using it.", MsgBoxStyle.Exclamation, Globals.base.ProgramName)
         End If

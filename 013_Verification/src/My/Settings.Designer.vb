@@ -20,6 +20,15 @@ Namespace My
             End Get
         End Property
 
+        ' Mono saves a setting still at its default as an empty value, which reads back as Color.Empty
+        ' (or ""): every setting is given its value before saving, so the file holds it.
+        Public Overrides Sub Save()
+            For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(p.Name) = Me(p.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
