@@ -25,6 +25,7 @@ Public Class PlugInTests
     Public Sub GetNewScannerLoadsThePlugInOrFallsBack()
         Dim sc As ScannerBase.IScanner = ScannerBase.DefaultScanner.GetNewScanner(PlugInFolder("012_My/src/DolphinMW6Scanner", "Scanner.dll"))
         Assert.Equal("DolphinMW6Scanner.Scanner", sc.GetType.FullName)
+        sc.Dispose() ' else its decoder would press the scan key on later tests' forms
         Assert.IsType(Of ScannerBase.DefaultScanner)(ScannerBase.DefaultScanner.GetNewScanner(TestFiles.NewFolder))
     End Sub
 
@@ -44,5 +45,33 @@ Public Class PlugInTests
         scanner.Dispose()
 
         Assert.Equal(New String() {"0123456789012", "0456"}, got.ToArray)
+    End Sub
+
+    ''' <summary>DolphinMW6Scanner, whose scan key the stand-in presses on the form, and CL9700Scanner, which waits on the reader's semaphore.</summary>
+    <Fact>
+    Public Sub ScanKeyAndCL9700PlugInsRaiseScanOnlyWhileEnabled()
+        Dim frm As New Form
+        frm.Show()
+        Dim mw6 As ScannerBase.IScanner = ScannerBase.DefaultScanner.GetNewScanner(PlugInFolder("012_My/src/DolphinMW6Scanner", "Scanner.dll"))
+        ' By its file: the loader would hand back the Scanner.dll loaded first.
+        Dim cl9700 As Reflection.Assembly = Reflection.Assembly.LoadFile(Path.Combine(PlugInFolder("012_My/src", "Scanner.dll"), "Scanner.dll"))
+        For Each sc As ScannerBase.IScanner In New ScannerBase.IScanner() {mw6, CType(cl9700.CreateInstance("CL9700Scanner.Scanner"), ScannerBase.IScanner)}
+            Dim got As New List(Of String)
+            AddHandler sc.Scan, Sub(s, e) got.Add(e.Scan)
+            Dim serial As String = sc.SerialNumber ' read on loading, as the programs do
+
+            StandIn.Hardware.Scan("0001")
+            sc.Enabled(frm) = True
+            Threading.Thread.Sleep(1000) ' CL9700's listener opens the reader after 100 ms
+            StandIn.Hardware.Scan("0123456789012")
+            Threading.Thread.Sleep(300)
+            sc.Enabled(frm) = False
+            StandIn.Hardware.Scan("0789")
+            Threading.Thread.Sleep(300)
+            sc.Dispose()
+
+            Assert.Equal(New String() {"0123456789012"}, got.ToArray)
+        Next
+        frm.Dispose()
     End Sub
 End Class

@@ -1,6 +1,13 @@
 ' Stand-in for the Cipherlab 9700 SDK (Cipherlab.Reader, Cipherlab.SystemAPI): the members that the
 ' CL9700Scanner plug-in calls. While the reader is open, scans from StandIn.Hardware queue up and
-' GetDecodeData hands them out.
+' GetDecodeData hands them out. The reader's handle is a POSIX semaphore, posted once for each scan.
+' The plug-in waits on it through WaitForSingleObject of Windows CE's coredll.dll, which this file
+' also stands in for: Mono's dllmap sends that call to libc's sem_trywait (0 when a scan is waiting,
+' else -1, after which the plug-in sleeps 10 ms and waits again). The map is made when the serial
+' number is first read, as the programs do on loading the plug-in: Mono binds the call when it
+' compiles the plug-in's listener, before that calls into this SDK. (A Scanner.dll.config beside the
+' plug-in would not be read: the loaders open it as <folder>\Scanner.dll.)
+Imports System.Runtime.InteropServices
 Imports StandIn
 
 Namespace Cipherlab.Reader
@@ -9,6 +16,15 @@ Namespace Cipherlab.Reader
         Private Shared m_hook As Hardware.ScannedEventHandler
         Private Shared m_handle As IntPtr = IntPtr.Zero
         Private Shared m_error As Integer
+        ''' <summary>The reader's data-ready semaphore (a sem_t: 32 bytes on 64-bit Linux).</summary>
+        Friend Shared ReadOnly Ready As IntPtr = Marshal.AllocHGlobal(32)
+
+        Private Declare Function sem_init Lib "libc" (ByVal sem As IntPtr, ByVal pshared As Integer, ByVal value As UInteger) As Integer
+        Private Declare Function sem_post Lib "libc" (ByVal sem As IntPtr) As Integer
+
+        Shared Sub New()
+            sem_init(Ready, 0, 0)
+        End Sub
 
         Private Sub New()
         End Sub
@@ -17,7 +33,10 @@ Namespace Cipherlab.Reader
             If m_hook Is Nothing Then
                 m_hook = Hardware.Subscribe(Sub(code As String)
                                                 SyncLock Waiting
-                                                    If m_handle <> IntPtr.Zero Then Waiting.Enqueue(code)
+                                                    If m_handle <> IntPtr.Zero Then
+                                                        Waiting.Enqueue(code)
+                                                        sem_post(m_handle)
+                                                    End If
                                                 End SyncLock
                                             End Sub)
             End If
@@ -37,7 +56,7 @@ Namespace Cipherlab.Reader
                     m_error = 8
                     Return -1
                 End If
-                m_handle = New IntPtr(1)
+                m_handle = Ready
                 handle = m_handle
                 m_error = 0
                 Return 0
@@ -82,6 +101,13 @@ Namespace Cipherlab.SystemAPI
         Private Sub New()
         End Sub
 
+        ''' <summary>Adds to Mono's dllmap for all assemblies (assembly Zero), as a config file's dllentry.</summary>
+        Private Declare Sub mono_dllmap_insert Lib "__Internal" (ByVal assembly As IntPtr, ByVal dll As String, ByVal func As String, ByVal tdll As String, ByVal tfunc As String)
+
+        Shared Sub New()
+            mono_dllmap_insert(IntPtr.Zero, "coredll.dll", "WaitForSingleObject", "libc.so.6", "sem_trywait")
+        End Sub
+
         Public Class SysInfo
             Public SerialNumReadOnly As String = ""
         End Class
@@ -93,7 +119,7 @@ Namespace Cipherlab.SystemAPI
 
         ''' <summary>A warm boot frees the reader.</summary>
         Public Shared Sub SystemSoftReset()
-            Cipherlab.Reader.ReaderEngineAPI.FreeReaderHandle(New IntPtr(1))
+            Cipherlab.Reader.ReaderEngineAPI.FreeReaderHandle(Cipherlab.Reader.ReaderEngineAPI.Ready)
         End Sub
     End Class
 End Namespace

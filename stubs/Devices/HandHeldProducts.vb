@@ -1,6 +1,8 @@
 ' Stand-in for the Dolphin WM6 SDK (HandHeldProducts.Embedded): the members that the HHPD7600WM6
-' and DolphinMW6Scanner plug-ins call. ScanBarcode starts a scan; the next scan from
-' StandIn.Hardware is decoded and raised as DecodeEvent; CancelScanBarcode stops it.
+' and DolphinMW6Scanner plug-ins call. ScanBarcode starts a scan; CancelScanBarcode stops it. A scan
+' from StandIn.Hardware is the handheld's scan key (Keys.Print) pressed on the active form: its
+' KeyDown, the decode (raised as DecodeEvent while a scan is started), then its KeyUp.
+Imports System.Reflection
 Imports StandIn
 
 Namespace HandHeldProducts.Embedded.Utility
@@ -147,9 +149,33 @@ Namespace HandHeldProducts.Embedded.Decoding
         End Sub
 
         Private Sub OnHardware(ByVal code As String)
-            If Not m_scanning Then Return
-            m_scanning = False
-            RaiseEvent DecodeEvent(Me, New DecodeEventArgs(ResultCodes.Success, code))
+            ' The active form, else (when no window of this program has the focus) the last one shown.
+            Dim frm As Form = Form.ActiveForm
+            If frm Is Nothing Then
+                For Each f As Form In Application.OpenForms
+                    If f.Visible Then frm = f
+                Next
+            End If
+            If frm Is Nothing Then Return
+            If frm.InvokeRequired Then
+                frm.BeginInvoke(New Action(Of Form, String)(AddressOf PressScanKey), frm, code)
+            Else
+                PressScanKey(frm, code)
+            End If
+        End Sub
+
+        Private Sub PressScanKey(ByVal frm As Form, ByVal code As String)
+            ScanKey(frm, "OnKeyDown")
+            If m_scanning Then
+                m_scanning = False
+                RaiseEvent DecodeEvent(Me, New DecodeEventArgs(ResultCodes.Success, code))
+            End If
+            ScanKey(frm, "OnKeyUp")
+        End Sub
+
+        ''' <summary>Raises the form's KeyDown or KeyUp for the scan key.</summary>
+        Private Shared Sub ScanKey(ByVal frm As Form, ByVal method As String)
+            GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, New Object() {New KeyEventArgs(Keys.Print)})
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
