@@ -50,6 +50,7 @@ namespace NETCF.Cryptography
 				{
 					// for some reason when you put something in the stream that 
 					// it can't encrypt and VS finds the exception this hangs.  The throw doesn't.
+					throw;
 				}
 
 				dataArray = stream.ToArray();
