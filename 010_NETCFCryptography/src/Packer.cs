@@ -21,12 +21,12 @@ namespace NETCF.Cryptography
 			this.Key = key.ToLower();
 		}
 
-		string cf;
+		string key;
 
 		protected string Key
 		{
-			get { return cf; }
-			set { cf = value; }
+			get { return key; }
+			set { key = value; }
 		}
 
 		public string Pack(string data)
