@@ -73,7 +73,7 @@ Partial Friend Class MainForm
     Private WithEvents MuFile As ToolStripMenuItem
     Private WithEvents MuExit As ToolStripMenuItem
     ''' <summary>
-    ''' The button's menu item MuGetTxns is declared in MainForm.7.vb. Both are WithEvents, so one
+    ''' The button's menu item MuGetTxns is declared in MainForm.LoadOnce.vb. Both are WithEvents, so one
     ''' handler can list both in its Handles clause.
     ''' </summary>
     Private WithEvents BtGetTxns As Button
