@@ -107,9 +107,9 @@ Partial Public Class FrmOptions
     End Sub
     Private Sub UpdateWindow(ByVal r As DSOptions.ModuleRow)
         If String.IsNullOrEmpty(r.Window) Then
-            r.Type = 0
+            r.Type = AppsList.AppInfo.AppType.MainWindow
         Else
-            r.Type = 1
+            r.Type = AppsList.AppInfo.AppType.FindWindow
         End If
 
     End Sub
@@ -134,9 +134,9 @@ Partial Public Class FrmOptions
             ' Type is 0 when no window is set and 1 otherwise.
             Case "Window"
                 If String.IsNullOrEmpty(CType(e.ProposedValue, String)) Then
-                    CType(e.Row, DSOptions.ModuleRow).Type = 0
+                    CType(e.Row, DSOptions.ModuleRow).Type = AppsList.AppInfo.AppType.MainWindow
                 Else
-                    CType(e.Row, DSOptions.ModuleRow).Type = 1
+                    CType(e.Row, DSOptions.ModuleRow).Type = AppsList.AppInfo.AppType.FindWindow
                 End If
         End Select
     End Sub
