@@ -36,7 +36,7 @@ Public Class AccountSource
             Try
                 ' If the assembly has no GuidAttribute, indexing the empty array throws and the
                 ' uninitialized Output is returned.
-                Output = (New Guid(CType(CType(Me.Assembly.GetCustomAttributes(GetType(System.Runtime.InteropServices.GuidAttribute), False)(0), System.Runtime.InteropServices.GuidAttribute).Value, String)))
+                Output = (New Guid(CType(Me.Assembly.GetCustomAttributes(GetType(System.Runtime.InteropServices.GuidAttribute), False)(0), System.Runtime.InteropServices.GuidAttribute).Value))
             Catch ex As Exception
             End Try
             Return Output
