@@ -55,10 +55,10 @@ Public Class CloudTransferTests
         ' Two sales orders, as the QuickBooks back end loads them.
         m_qbd.ItemList.AddItemListRow("Widget", "Inventory", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, False, False, False, "")
         m_qbd.ItemList.AddItemListRow("Gloves", "NonInventory", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, False, False, False, "")
-        m_qbd.Transaction.AddTransactionRow("80-123", "Acme Corp", "1001", "", Now, Today, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Today, "UPS", False, False, "", "", 0, 3, 30, "", "")
-        m_qbd.TxnLine.AddTxnLineRow("80-123", "Widget", "Blue widget", "Inventory", "", "", 0, False, "A1", "0123456789012", False, 3, 0, 0, 3, False, False, "ea", 1, "Widget", "", "", "", "")
-        m_qbd.Transaction.AddTransactionRow("80-124", "Baker Homes", "1002", "", Now, Today, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Today, "", False, False, "", "", 0, 10, 20, "", "")
-        m_qbd.TxnLine.AddTxnLineRow("80-124", "Gloves", "Work gloves", "NonInventory", "", "", 0, False, "", "0456", False, 10, 0, 0, 10, False, False, "ea", 1, "Gloves", "", "", "", "")
+        m_qbd.Transaction.AddTransactionRow("80-123", "Acme Corp", "1001", "", Now, Today, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Today, "UPS", False, False, "", "", Status.Open, 3, 30, "", "")
+        m_qbd.TxnLine.AddTxnLineRow("80-123", "Widget", "Blue widget", "Inventory", "", "", Status.Open, False, "A1", "0123456789012", False, 3, 0, 0, 3, False, False, "ea", 1, "Widget", "", "", "", "")
+        m_qbd.Transaction.AddTransactionRow("80-124", "Baker Homes", "1002", "", Now, Today, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Today, "", False, False, "", "", Status.Open, 10, 20, "", "")
+        m_qbd.TxnLine.AddTxnLineRow("80-124", "Gloves", "Work gloves", "NonInventory", "", "", Status.Open, False, "", "0456", False, 10, 0, 0, 10, False, False, "ea", 1, "Gloves", "", "", "", "")
         m_qbd.AcceptChanges()
 
         ' The cloud user of this unregistered copy (copy number absent: the setting's), its

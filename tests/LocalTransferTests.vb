@@ -58,9 +58,9 @@ Public Class LocalTransferTests
 
         ' A sales order of three widgets, as the QuickBooks back end loads it.
         m_qbd.ItemList.AddItemListRow("Widget", "Inventory", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, False, False, False, "")
-        m_qbd.Transaction.AddTransactionRow(TxnID, "Acme Corp", "1001", "", Now, Today, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Today, "UPS", False, False, "", "", 0, 3, 30, "", "")
+        m_qbd.Transaction.AddTransactionRow(TxnID, "Acme Corp", "1001", "", Now, Today, "", "", "", "", "", "", "", "", "", "", "", "", "", "", Today, "UPS", False, False, "", "", Status.Open, 3, 30, "", "")
         ' No Other 1 and 2: the item lacks the custom fields they show.
-        m_qbd.TxnLine.AddTxnLineRow(TxnID, "Widget", "Blue widget", "Inventory", Nothing, Nothing, 0, False, "A1", "0123456789012", False, 3, 0, 0, 3, False, False, "ea", 1, "Widget", "", "", "", "")
+        m_qbd.TxnLine.AddTxnLineRow(TxnID, "Widget", "Blue widget", "Inventory", Nothing, Nothing, Status.Open, False, "A1", "0123456789012", False, 3, 0, 0, 3, False, False, "ea", 1, "Widget", "", "", "", "")
         m_qbd.AcceptChanges()
     End Sub
 

@@ -25,7 +25,7 @@ Public Class ReportTests
         t.TxnID = id
         t.RefN = "R" & id
         qbd.Transaction.AddTransactionRow(t)
-        qbd.TxnLineTotal.AddTxnLineTotalRow(id, item, "", "Inventory", "", "", 0, False, "", "", False, 2, 0, 1, 1, False, False, "", 1, item, "", "")
+        qbd.TxnLineTotal.AddTxnLineTotalRow(id, item, "", "Inventory", "", "", Status.Open, False, "", "", False, 2, 0, 1, 1, False, False, "", 1, item, "", "")
         If qbd.ItemList.FindByName(item) Is Nothing Then qbd.ItemList.AddItemListRow(item, "Inventory", "Top", "Blue", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", False, False, False, "")
     End Sub
 

@@ -92,9 +92,9 @@ Public Class VerificationDataTests
         Dim qbd As New QBData
         Dim item As QBData.ItemListRow = qbd.ItemList.AddItemListRow("Widget", "Inventory", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, False, False, False, "")
         qbd.ItemList.AddItemListRow("Bolt", "Inventory", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, False, False, False, "")
-        Dim line As QBData.TxnLineRow = qbd.TxnLine.AddTxnLineRow("80-1", "Widget", "", "Inventory", "", "", 0, False, "", "", True, 5, 0, 0, 5, False, False, "ea", 1, "Widget", "", "", "", "")
-        Dim other As QBData.TxnLineRow = qbd.TxnLine.AddTxnLineRow("80-1", "Bolt", "", "Inventory", "", "", 0, False, "", "", True, 5, 0, 0, 5, False, False, "ea", 1, "Bolt", "", "", "", "")
-        Dim total As QBData.TxnLineTotalRow = qbd.TxnLineTotal.AddTxnLineTotalRow("80-1", "Widget", "", "Inventory", "", "", 0, False, "", "", True, 5, 0, 0, 5, False, False, "ea", 1, "Widget", "", "")
+        Dim line As QBData.TxnLineRow = qbd.TxnLine.AddTxnLineRow("80-1", "Widget", "", "Inventory", "", "", Status.Open, False, "", "", True, 5, 0, 0, 5, False, False, "ea", 1, "Widget", "", "", "", "")
+        Dim other As QBData.TxnLineRow = qbd.TxnLine.AddTxnLineRow("80-1", "Bolt", "", "Inventory", "", "", Status.Open, False, "", "", True, 5, 0, 0, 5, False, False, "ea", 1, "Bolt", "", "", "", "")
+        Dim total As QBData.TxnLineTotalRow = qbd.TxnLineTotal.AddTxnLineTotalRow("80-1", "Widget", "", "Inventory", "", "", Status.Open, False, "", "", True, 5, 0, 0, 5, False, False, "ea", 1, "Widget", "", "")
         qbd.AcceptChanges()
 
         item.HasSerial = True
