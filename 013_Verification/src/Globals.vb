@@ -49,17 +49,17 @@ Friend Structure LineItemDetailType
 
   Public ReadOnly Property IsSerial() As Boolean
     Get
-      Return CType((m_value And 1), Byte) > 0
+      Return CType((m_value And Type.Serial), Byte) > 0
     End Get
   End Property
   Public ReadOnly Property IsLot() As Boolean
     Get
-      Return CType((m_value And 2), Byte) > 0
+      Return CType((m_value And Type.Lot), Byte) > 0
     End Get
   End Property
   Public ReadOnly Property IsAutoPrompt() As Boolean
     Get
-      Return CType((m_value And 4), Byte) > 0
+      Return CType((m_value And Type.AutoPrompt), Byte) > 0
     End Get
   End Property
   Public ReadOnly Property IsSerialAndLot() As Boolean
@@ -127,7 +127,7 @@ Public Module Globals
 
   Public Sub SetBrushes()
 
-    With m_cs(1)
+    With m_cs(Status.Closed)
       .ForeColor = My.Settings.CFore
       .SelectionForeColor = My.Settings.CFore
 
@@ -135,7 +135,7 @@ Public Module Globals
       .SelectionBackColor = My.Settings.CBack
     End With
 
-    With m_cs(2)
+    With m_cs(Status.Completed)
       .ForeColor = My.Settings.CFore
       .SelectionForeColor = My.Settings.CFore
 
@@ -143,7 +143,7 @@ Public Module Globals
       .SelectionBackColor = My.Settings.CBack
     End With
 
-    With m_cs(4)
+    With m_cs(Status.Over)
       .ForeColor = My.Settings.OFore
       .SelectionForeColor = My.Settings.OFore
 
@@ -151,7 +151,7 @@ Public Module Globals
       .SelectionBackColor = My.Settings.OBack
     End With
 
-    With m_cs(6)
+    With m_cs(Status.NonScanable)
       .ForeColor = My.Settings.NSFore
       .BackColor = My.Settings.NSBack
     End With
