@@ -208,13 +208,13 @@ Public Class Ftp
 #Region "Open,Close,CWD"
     Public Sub Open()
         Err.Clear()
-        hInet = InternetOpen("IxrorelFtpLib", 1, Nothing, Nothing, 0)
+        hInet = InternetOpen("IxrorelFtpLib", INTERNET_OPEN_TYPE_DIRECT, Nothing, Nothing, 0)
         If hInet = IntPtr.Zero Then
             Throw New WindowsException
         End If
         Err.Clear()
         hFtp = InternetConnect(hInet, m_ip, m_port, m_user, _
-        m_password, 1, m_flags, 0&)
+        m_password, INTERNET_SERVICE_FTP, m_flags, 0&)
         If Not isFtpOpen Then Throw New WindowsException()
         ' This overload created the session handle itself, so the default callback closes it.
         m_callback = AddressOf DefaultCloseCallback
@@ -230,7 +230,7 @@ Public Class Ftp
             m_callback = CloseCallback
         End If
         hFtp = InternetConnect(hInet, m_ip, m_port, m_user, _
-        m_password, 1, m_flags, 0&)
+        m_password, INTERNET_SERVICE_FTP, m_flags, 0&)
     End Sub
     Public Sub Open(ByVal HostIp As String, _
                     ByVal Port As Integer, _
