@@ -261,20 +261,20 @@ Partial Friend Class FrmProperties
 
         ' The numbers are the stored UpdateType codes, not positions. Without the to-do
         ' option, code 2 sits at index 1, so selection is always matched by value.
-        CmbUpdateType.Items.Add(New ReportOpts("Printing Them", CByte(0)))
+        CmbUpdateType.Items.Add(New ReportOpts("Printing Them", UpdateType.Print))
 
         If base.CanToDo Then
             ' m_canshow is only set here when CanToDo is true; otherwise it keeps its earlier
             ' value, and it decides whether ChReportInvoiceTax is shown.
             m_canshow = base.IsCreateNewTxn(major, minor)
-            CmbUpdateType.Items.Add(New ReportOpts("Sending a ToDo Item to " + base.AccountingSystem, CByte(1)))
+            CmbUpdateType.Items.Add(New ReportOpts("Sending a ToDo Item to " + base.AccountingSystem, UpdateType.ToDo))
         End If
 
         If base.IsCreateNewTxn(major, minor) Then
             ' "##" in the designer titles is replaced by the transaction name.
             GrNewTxnAcc.Text = GrNewTxnAcc.Text.Replace("##", base.NewTxnName)
             GrNewTxnAccs.Text = GrNewTxnAccs.Text.Replace("##", base.NewTxnName)
-            CmbUpdateType.Items.Add(New ReportOpts("Creating " + base.NewTxnName + "s In " + base.AccountingSystem, CByte(2)))
+            CmbUpdateType.Items.Add(New ReportOpts("Creating " + base.NewTxnName + "s In " + base.AccountingSystem, UpdateType.[New]))
 
             If base.TxnNeedsAccount Then
                 ' The company file is only opened to load accounts when XmlMajor is above 2.
@@ -447,7 +447,7 @@ Partial Friend Class FrmProperties
         ' chosen. This condition is repeated in ChUpdateOn_CheckedChanged; keep both the same.
         CmbMemoSource.Enabled = ChUpdateOn.Checked AndAlso CmbUpdateType.SelectedItem IsNot Nothing AndAlso _
             TypeOf CmbUpdateType.SelectedItem Is ReportOpts AndAlso _
-            DirectCast(CmbUpdateType.SelectedItem, ReportOpts).Value = CByte(2)
+            DirectCast(CmbUpdateType.SelectedItem, ReportOpts).Value = UpdateType.[New]
 
     End Sub
 
@@ -471,7 +471,7 @@ Partial Friend Class FrmProperties
         LblMemo.Enabled = ChUpdateOn.Checked
         CmbMemoSource.Enabled = ChUpdateOn.Checked AndAlso CmbUpdateType.SelectedItem IsNot Nothing AndAlso _
             TypeOf CmbUpdateType.SelectedItem Is ReportOpts AndAlso _
-            DirectCast(CmbUpdateType.SelectedItem, ReportOpts).Value = CByte(2)
+            DirectCast(CmbUpdateType.SelectedItem, ReportOpts).Value = UpdateType.[New]
     End Sub
 
     ''' <summary>
