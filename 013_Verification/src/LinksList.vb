@@ -77,7 +77,7 @@ Public Class LinksList ' per configuration v3 5/13/11
             Try
                 Dim spoptxntype As String
 
-                spoptxntype = CStr(reader.GetAttribute("popup"))
+                spoptxntype = reader.GetAttribute("popup")
                 ' CanPopUp follows only from whether a popup attribute is present. A missing or
                 ' non-integer value gives -1 and False.
                 If String.IsNullOrEmpty(spoptxntype) = True Then
