@@ -129,7 +129,7 @@ Public Class QBBaseClass
 
         Me.Text = "Getting Units Of Measure"
 
-        Dim ListID, Name, Abbreviation, Relation As String
+        Dim Ratio, Name, Abbreviation, Relation As String
         ' This is the same mark-and-sweep as the item loaders: a full reload flags every row, and
         ' GetUnitItem clears the flag on each unit seen.
         If ReloadUOM = True Then
@@ -179,8 +179,8 @@ Public Class QBBaseClass
                     Else
                         Abbreviation = elm.BaseUnit.Abbreviation.GetValue
                     End If
-                    ListID = (CType(1, Double)).ToString
-                    GetUnitItem(QBD, Name, Relation, Abbreviation, CType(ListID, Double))
+                    Ratio = (CType(1, Double)).ToString
+                    GetUnitItem(QBD, Name, Relation, Abbreviation, CType(Ratio, Double))
                 End If
 
                 If (elm.RelatedUnitList IsNot Nothing) Then
@@ -194,11 +194,11 @@ Public Class QBBaseClass
                                 Abbreviation = item.Abbreviation.GetValue
                             End If
                             Try
-                                ListID = (CType(item.ConversionRatio.GetAsString, Double)).ToString
+                                Ratio = (CType(item.ConversionRatio.GetAsString, Double)).ToString
                             Catch ex As Exception
-                                ListID = (CType(1, Double)).ToString
+                                Ratio = (CType(1, Double)).ToString
                             End Try
-                            GetUnitItem(QBD, Name, Relation, Abbreviation, CType(ListID, Double))
+                            GetUnitItem(QBD, Name, Relation, Abbreviation, CType(Ratio, Double))
                         End If
                     Next
                 End If
