@@ -59,7 +59,7 @@ Partial Class FrmProperties
 
 #Region " User "
 #End Region
-    Private k As Byte
+    Private m_dspcnt As Byte
 
 #Region " Custom Fields "
     Private Sub BtReloadCFData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtReloadCFData.Click
@@ -405,11 +405,11 @@ Partial Class FrmProperties
     Private Sub TxtUserName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtUserName.TextChanged
         If Me.TxtUserName.Text <> StrConv(Me.TxtUserName.Text, VbStrConv.ProperCase) Then
             ' Setting Text moves the caret, so its position is saved and put back.
-            Dim format As Int32 = Me.TxtUserName.SelectionStart
+            Dim selStart As Int32 = Me.TxtUserName.SelectionStart
             ' Setting Text raises this handler again. The second pass is already proper case and
             ' takes the Else branch.
             Me.TxtUserName.Text = StrConv(Me.TxtUserName.Text, VbStrConv.ProperCase)
-            Me.TxtUserName.SelectionStart = format
+            Me.TxtUserName.SelectionStart = selStart
         Else
             If Me.TxtUserName.Text.Trim <> Me.LstUsers.SelectedValue Then
 
@@ -497,9 +497,9 @@ Partial Class FrmProperties
         If Not IsNumeric(Me.TxtUserDisplay.Text) Then
             ' Empty or non-numeric text goes back to the last accepted value, so the box is never
             ' left empty.
-            Me.TxtUserDisplay.Text = CStr(Me.k)
+            Me.TxtUserDisplay.Text = CStr(Me.m_dspcnt)
         Else
-            Me.k = CInt(Me.TxtUserDisplay.Text)
+            Me.m_dspcnt = CInt(Me.TxtUserDisplay.Text)
         End If
     End Sub
 
