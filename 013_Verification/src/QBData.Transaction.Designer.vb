@@ -2,8 +2,9 @@ Option Strict Off
 Option Explicit On
 
 ' The Transaction table's generated chunk (the generator puts it between QBData.Designer.vb and
-' QBData.2.Designer.vb), written again from the TransactionRow accessors in QBData.12/13: the
-' column order is the one those accessors and QBBaseClass.SetAddress rely on.
+' QBData.TxnLineTable.Designer.vb), written again from the TransactionRow accessors in
+' QBData.TransactionRow.Designer.vb and QBData.TxnLineRow.Designer.vb: the column order is the
+' one those accessors and QBBaseClass.SetAddress rely on.
 Partial Public Class QBData
     Inherits Global.System.Data.DataSet
     
