@@ -481,27 +481,27 @@ Partial Friend Class FrmTransfers
 
             If Not BtOpen.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(0))
+                str.Append(CByte(Status.Open))
                 str.Append(" AND ")
             End If
             If Not BtShort.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(3))
+                str.Append(CByte(Status.Short))
                 str.Append(" AND ")
             End If
             If Not BtFilled.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(2))
+                str.Append(CByte(Status.Completed))
                 str.Append(" AND ")
             End If
             If Not BtOver.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(4))
+                str.Append(CByte(Status.Over))
                 str.Append(" AND ")
             End If
             If Not BtClosed.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(1))
+                str.Append(CByte(Status.Closed))
                 str.Append(" AND ")
             End If
 
@@ -510,7 +510,7 @@ Partial Friend Class FrmTransfers
             ' Status <> 1 AND Status < 5". Status 5, set at check-out, is therefore never listed
             ' here.
             str.Append("Status < ")
-            str.Append(CByte(5))
+            str.Append(CByte(Status.CheckedOut))
 
             If TxnFilter <> "" Then
                 str.Append(" AND ")

@@ -267,31 +267,31 @@ Partial Class MainForm
         sfilt.Append("(Not Status is Null)")
         If Not m_ShowNS Then
             sfilt.Append(" AND Status <> ")
-            sfilt.Append(CByte(6))
+            sfilt.Append(CByte(Status.NonScanable))
         End If
         If Not ChCheckedOut.Checked Then
             sfilt.Append(" AND Status <> ")
-            sfilt.Append(CByte(5))
+            sfilt.Append(CByte(Status.CheckedOut))
         End If
         If Not ChShowClosed.Checked Then
             sfilt.Append(" AND Status <> ")
-            sfilt.Append(CByte(1))
+            sfilt.Append(CByte(Status.Closed))
         End If
         If Not ChShowFilled.Checked Then
             sfilt.Append(" AND Status <> ")
-            sfilt.Append(CByte(2))
+            sfilt.Append(CByte(Status.Completed))
         End If
         If Not ChShowOpen.Checked Then
             sfilt.Append(" AND Status <> ")
-            sfilt.Append(CByte(0))
+            sfilt.Append(CByte(Status.Open))
         End If
         If Not ChShowOver.Checked Then
             sfilt.Append(" AND Status <> ")
-            sfilt.Append(CByte(4))
+            sfilt.Append(CByte(Status.Over))
         End If
         If Not ChShowShort.Checked Then
             sfilt.Append(" AND Status <> ")
-            sfilt.Append(CByte(3))
+            sfilt.Append(CByte(Status.Short))
         End If
 
         If ShipViaFilter Then
@@ -327,7 +327,7 @@ Partial Class MainForm
             If Not m_ShowNS Then
                 ' This limits detail rows to the current transaction. When non-scannable rows are
                 ' hidden, it also drops status 6, the same code the list filter drops.
-                DVDetail.RowFilter = "TxnID = '" & txn & "' AND Status <> " & CByte(6)
+                DVDetail.RowFilter = "TxnID = '" & txn & "' AND Status <> " & CByte(Status.NonScanable)
             Else
                 DVDetail.RowFilter = "TxnID = '" & txn & "'"
             End If
