@@ -130,7 +130,7 @@ Partial Friend Class FrmTransfers
 
         If Not txn Is Nothing Then
             ' Check-in always sets status 0, the value the Open filter button selects.
-            txn.Status = 0
+            txn.Status = QBData.TxnStatus.CheckedIn
             base.SetTxnStatus(txn, qbd)
             qbd.AcceptChanges()
         End If
@@ -215,7 +215,7 @@ Partial Friend Class FrmTransfers
             base.CheckOutTxn(hhtxn)
             ' Status 5 is what the filter's "Status < 5" hides. AcceptChanges leaves this change
             ' with no pending state in qbd.
-            txn.Status = 5
+            txn.Status = QBData.TxnStatus.CheckedOut
             qbd.AcceptChanges()
         End If
 

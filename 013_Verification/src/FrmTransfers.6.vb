@@ -55,7 +55,7 @@ Partial Friend Class FrmTransfers
             Dim trowLn As Verification.QBData.TxnLineRow
             ' Only lines that are not closed, have a positive RemQty and do not have status 6 are
             ' exported.
-            For Each rowLn As DataRow In qbd.TxnLine.Select("TxnID = '" & lvi.SubItems(0).Text & "' And IsClosed = 0 And RemQty > 0 And Status <> " & CByte(6))
+            For Each rowLn As DataRow In qbd.TxnLine.Select("TxnID = '" & lvi.SubItems(0).Text & "' And IsClosed = 0 And RemQty > 0 And Status <> " & QBData.TxnStatus.Complete)
                 'Write Detail Line
                 trowLn = CType(rowLn, Verification.QBData.TxnLineRow)
                 ' This is cleared before the site filter runs. A transaction whose open lines are
