@@ -117,7 +117,7 @@ Partial Public Class FrmRemote
             DsDeviceData.CheckedOut.AddCheckedOutRow(CheckedOutRow)
             base.CheckOutTxn(CheckedOutRow)
             TxnRow.Status = QBData.TxnStatus.CheckedOut
-            ' AcceptChanges marks every row in qbd unchanged, including the pulled status and any
+            ' AcceptChanges marks every row in qbd unchanged, including the checked-out status and any
             ' other pending edits. Nothing here writes them to the database.
             qbd.AcceptChanges()
         End If
@@ -206,7 +206,7 @@ Partial Public Class FrmRemote
             sb.Append(ScnPat)
             sb.Append(ControlChars.CrLf)
             Dim TxnLineRow As QBData.TxnLineRow
-            ' Only open lines with RemQty above zero and a status other than Filled are sent.
+            ' Only open lines with RemQty above zero and a status other than Complete are sent.
             For Each dr As DataRow In qbd.TxnLine.Select("TxnID = '" & lvi.SubItems.Item(0).Text & "' And IsClosed = 0 And RemQty > 0 And Status <> " & QBData.TxnStatus.Complete)
                 TxnLineRow = dr
                 ' TxnEmpty is cleared before the site filter runs. A transaction whose open lines

@@ -394,8 +394,8 @@ Partial Public Class FrmS3Remote
         End If
         Dim sb As New System.Text.StringBuilder
         ' Each unchecked status adds an exclusion. With only Open checked the filter reads "Status
-        ' <> Short AND Status <> Filled AND Status <> Over AND Status <> Done AND Status <
-        ' Received", with each status written as its byte value.
+        ' <> Short AND Status <> Completed AND Status <> Over AND Status <> Closed AND Status <
+        ' CheckedOut", with each status written as its byte value.
         If Not BtOpen.Checked Then
             sb.Append("Status <> ")
             sb.Append(CByte(Globals.Status.Open))

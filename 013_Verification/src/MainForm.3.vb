@@ -73,8 +73,8 @@ Partial Friend Class MainForm
     Private WithEvents MuFile As ToolStripMenuItem
     Private WithEvents MuExit As ToolStripMenuItem
     ''' <summary>
-    ''' The button's menu item MuGetTxns is declared in MainForm.7.vb. Both are WithEvents, so one
-    ''' handler can list both in its Handles clause.
+    ''' The button's menu item MuGetTxns is declared in another part of this class. Both are
+    ''' WithEvents, so one handler can list both in its Handles clause.
     ''' </summary>
     Private WithEvents BtGetTxns As Button
     Private WithEvents LblFromDateLab As Label
