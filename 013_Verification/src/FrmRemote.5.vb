@@ -33,123 +33,123 @@ Partial Public Class FrmRemote
         Dim uom As String
         Dim sr As System.IO.StreamReader
         Dim strm As String
-        Dim dey As QBData.PackslipRow
+        Dim slip As QBData.PackslipRow
         Dim row As DeviceData.CheckedOutRow = DsDeviceData.CheckedOut.FindByTxnID(txn)
-        dey = qbd.Packslip.NewPackslipRow
-        dey.RefN = row.RefN
+        slip = qbd.Packslip.NewPackslipRow
+        slip.RefN = row.RefN
         ' Each copy has its own Try because a null typed-dataset column throws on read. A missing
         ' field is then left unset without stopping the remaining fields.
         Try
-            dey.Entity = row.Entity
+            slip.Entity = row.Entity
         Catch ex As Exception
 
         End Try
         Try
-            dey._Class = row._Class
+            slip._Class = row._Class
         Catch ex As Exception
 
         End Try
         Try
-            dey.ShipMethod = row.ShipMethod
+            slip.ShipMethod = row.ShipMethod
         Catch ex As Exception
 
         End Try
         Try
-            dey.DueDate = row.DueDate
+            slip.DueDate = row.DueDate
         Catch ex As Exception
 
         End Try
         Try
             Select Case My.Settings.ShipDateSrc
                 Case 1
-                    dey.DDate = Now
+                    slip.DDate = Now
                 Case Else
-                    dey.DDate = row.DDate
+                    slip.DDate = row.DDate
             End Select
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr1Line1 = row.Addr1Line1
+            slip.Addr1Line1 = row.Addr1Line1
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr1Line2 = row.Addr1Line2
+            slip.Addr1Line2 = row.Addr1Line2
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr1Line3 = row.Addr1Line3
+            slip.Addr1Line3 = row.Addr1Line3
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr1Line4 = row.Addr1Line4
+            slip.Addr1Line4 = row.Addr1Line4
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr1City = row.Addr1City
+            slip.Addr1City = row.Addr1City
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr1State = row.Addr1State
+            slip.Addr1State = row.Addr1State
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr1Zip = row.Addr1Zip
+            slip.Addr1Zip = row.Addr1Zip
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr2Line1 = row.Addr2Line1
+            slip.Addr2Line1 = row.Addr2Line1
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr2Line2 = row.Addr2Line2
+            slip.Addr2Line2 = row.Addr2Line2
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr2Line3 = row.Addr2Line3
+            slip.Addr2Line3 = row.Addr2Line3
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr2Line4 = row.Addr2Line4
+            slip.Addr2Line4 = row.Addr2Line4
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr2City = row.Addr2City
+            slip.Addr2City = row.Addr2City
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr2State = row.Addr2State
+            slip.Addr2State = row.Addr2State
         Catch ex As Exception
 
         End Try
         Try
-            dey.Addr2Zip = row.Addr2Zip
+            slip.Addr2Zip = row.Addr2Zip
         Catch ex As Exception
 
         End Try
         Try
-            dey.Msg = row.Msg
+            slip.Msg = row.Msg
         Catch ex As Exception
 
         End Try
         Try
-            dey.PON = row.PON
+            slip.PON = row.PON
         Catch ex As Exception
 
         End Try
-        qbd.Packslip.AddPackslipRow(dey)
+        qbd.Packslip.AddPackslipRow(slip)
         row = Nothing
         ' When the transaction is not loaded, lines are built in a new table. Otherwise the loaded
         ' lines receive the scan quantities in place.
@@ -333,31 +333,31 @@ Partial Public Class FrmRemote
         Dim num As Double
         '' Warning!!! need to gen item remQty and scanQty updated to GuiltyItemSiteBin quantities in CalcPackSlipAvaillability
         If site.HasSite Then
-            Dim nines() As QBData.TxnLineRow = qbd.TxnLine.FindRows(Tid, iname)
+            Dim txnlines() As QBData.TxnLineRow = qbd.TxnLine.FindRows(Tid, iname)
             ' All lines but the last are filled up to their remaining quantity in turn. When the
             ' loop completes, i equals the last index, so whatever is left lands on the last line,
             ' even past its remaining. Example: qty 10 with remaining 4 and 3 gives 4, 3, and then
             ' 3 on the last line.
-            If nines.Length > 0 Then
-                For i = 0 To nines.Length - 2
-                    num = (nines(i).RemQty - nines(i).ScanQty) * nines(i).Conversion
+            If txnlines.Length > 0 Then
+                For i = 0 To txnlines.Length - 2
+                    num = (txnlines(i).RemQty - txnlines(i).ScanQty) * txnlines(i).Conversion
                     If (num <> 0) Then
                         ' make sure we only fill up an expected negative issue from a negative expected issue
                         ' make sure we only fill up an expected positive return from a positive expected return
-                        If ((nines(i).LineQty >= 0) AndAlso (num >= qty)) OrElse ((nines(i).LineQty <= 0) AndAlso (num <= qty)) Then
-                            nines(i).ScanQty += qty / nines(i).Conversion
-                            BASE.SetLineStatus(nines(i))
+                        If ((txnlines(i).LineQty >= 0) AndAlso (num >= qty)) OrElse ((txnlines(i).LineQty <= 0) AndAlso (num <= qty)) Then
+                            txnlines(i).ScanQty += qty / txnlines(i).Conversion
+                            BASE.SetLineStatus(txnlines(i))
                             Exit For
                         Else
-                            nines(i).ScanQty += num / nines(i).Conversion
+                            txnlines(i).ScanQty += num / txnlines(i).Conversion
                             qty = qty - num
-                            BASE.SetLineStatus(nines(i))
+                            BASE.SetLineStatus(txnlines(i))
                         End If
                     End If
                 Next
-                Value = nines(i).Site
-                nines(i).ScanQty += qty / nines(i).Conversion
-                BASE.SetLineStatus(nines(i))
+                Value = txnlines(i).Site
+                txnlines(i).ScanQty += qty / txnlines(i).Conversion
+                BASE.SetLineStatus(txnlines(i))
 
             End If
         Else
