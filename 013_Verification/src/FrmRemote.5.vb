@@ -21,7 +21,7 @@ Partial Public Class FrmRemote
         BASE.ClearPackSlip(qbd)
         Dim line() As String
         Dim sline() As String
-        Dim iname As String
+        Dim lot As String
         Dim packdata As QBData.TxnLineDataTable
         Dim neweddata As Boolean
         Dim hasSerial As Boolean
@@ -288,7 +288,7 @@ Partial Public Class FrmRemote
                 Case "LI"
                     If BASE.LIMode.IsSerial OrElse BASE.LIMode.IsLot Then
                         'LIDetail Scan
-                        iname = sline(1)
+                        lot = sline(1)
                         Try
                             ' A detail record without a quantity counts as 1, as for a single
                             ' serial.
@@ -297,26 +297,26 @@ Partial Public Class FrmRemote
                             val = 1
                         End Try
 
-                        qbd.PackSlipLIDetail.AddPackSlipLIDetailRow(finame, iname, val)
+                        qbd.PackSlipLIDetail.AddPackSlipLIDetailRow(finame, lot, val)
                         ' A repeated value for the same item, transaction, site and bin adds to
                         ' the existing detail row instead of duplicating it.
-                        If qbd.LineDetailData.FindBy_ItemTxnIDValueSiteBin(finame, txn, iname, st.Site, bn.Site) IsNot Nothing Then
-                            With qbd.LineDetailData.FindBy_ItemTxnIDValueSiteBin(finame, txn, iname, st.Site, bn.Site)
+                        If qbd.LineDetailData.FindBy_ItemTxnIDValueSiteBin(finame, txn, lot, st.Site, bn.Site) IsNot Nothing Then
+                            With qbd.LineDetailData.FindBy_ItemTxnIDValueSiteBin(finame, txn, lot, st.Site, bn.Site)
                                 .Qty += val
                             End With
                         Else
                             Try
                                 With DsDeviceData.CheckedOut.FindByTxnID(txn)
-                                    qbd.LineDetailData.AddLineDetailDataRow(finame, val, Now, txn, iname, .RefN, .Entity, ._Class, False, st.Site, st.Name, 0, bn.Site, bn.Name)
+                                    qbd.LineDetailData.AddLineDetailDataRow(finame, val, Now, txn, lot, .RefN, .Entity, ._Class, False, st.Site, st.Name, 0, bn.Site, bn.Name)
                                 End With
                             Catch
                                 ' Used when the checkout header cannot be read; the detail is
                                 ' still recorded, without reference, entity or class.
-                                qbd.LineDetailData.AddLineDetailDataRow(finame, val, Now, txn, iname, Nothing, Nothing, Nothing, False, st.Site, st.Name, 0, bn.Site, bn.Name)
+                                qbd.LineDetailData.AddLineDetailDataRow(finame, val, Now, txn, lot, Nothing, Nothing, Nothing, False, st.Site, st.Name, 0, bn.Site, bn.Name)
                             End Try
                         End If
                         If CreateReport Then
-                            BASE.AddReportLineData(qbd, report, finame, iname, val)
+                            BASE.AddReportLineData(qbd, report, finame, lot, val)
                         End If
                     End If
             End Select
