@@ -396,38 +396,38 @@ Partial Public Class FrmS3Remote
         Else
             Dim FStat As String
             If dev.InfileExists(Tname) Then
-                Dim Nofile As String = Globals.AppPath & "\Imports\" & Tname
+                Dim destpathfile As String = Globals.AppPath & "\Imports\" & Tname
                 ' AndAlso means the remote in-file is deleted only after the download succeeded.
-                If dev.GetInFile(Tname, Nofile) AndAlso dev.DeleteInFile(Tname) Then
+                If dev.GetInFile(Tname, destpathfile) AndAlso dev.DeleteInFile(Tname) Then
                     Try
                         ' Field 5 of the first line is the header status. An empty file or a short
                         ' line throws and is treated as unknown.
-                        FStat = System.IO.File.ReadAllLines(Nofile)(0).Split(New Char() {ControlChars.Tab})(5).ToLower
+                        FStat = System.IO.File.ReadAllLines(destpathfile)(0).Split(New Char() {ControlChars.Tab})(5).ToLower
                     Catch ex As Exception
                         FStat = "unknown"
                     End Try
                     Select Case FStat
                         Case "unknown"
                             Try
-                                File.Delete(Nofile)
+                                File.Delete(destpathfile)
                             Catch ex As Exception
                             End Try
                             MsgBox("Import Failed:" & ControlChars.CrLf & "Status unknown.", MsgBoxStyle.Critical, "Error")
                         Case "open"
                             CheckInTxn(lvi.SubItems(0).Text)
                             Try
-                                File.Delete(Nofile)
+                                File.Delete(destpathfile)
                             Catch ex As Exception
                             End Try
                         Case Else
                             Try
-                                ReportAndRecordScans(lvi, Nofile)
+                                ReportAndRecordScans(lvi, destpathfile)
                             Catch myex As Exception
                                 Globals.LogError(myex, False)
                                 MsgBox("Import Failed Could Not Be Recorded Correctly:" & ControlChars.CrLf & myex.Message, MsgBoxStyle.Critical, "Error")
-                                dev.PutOutFile(Tname, Nofile)
+                                dev.PutOutFile(Tname, destpathfile)
                                 Try
-                                    File.Delete(Nofile)
+                                    File.Delete(destpathfile)
                                 Catch ex As Exception
                                 End Try
                             End Try
