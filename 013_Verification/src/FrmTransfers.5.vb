@@ -267,14 +267,11 @@ Partial Friend Class FrmTransfers
 
     Private Sub MuRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtName.Click
         Dim newform As frmNewName
-        Dim frm As frmNewName
         Dim SourceDevice As String
 
         SourceDevice = DeviceID
 
-        frm = New frmNewName(SourceDevice, DsDeviceData, False)
-
-        newform = frm
+        newform = New frmNewName(SourceDevice, DsDeviceData, False)
         If newform.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
             Try
                 With DsDeviceData
@@ -403,8 +400,7 @@ Partial Friend Class FrmTransfers
 
         If Not (objRapi.IsConnected) Then
             TxtAction.Text &= "Lost Connection"
-            Dim ex As New Exception("Lost Connecttion")
-            Throw ex
+            Throw New Exception("Lost Connecttion")
         Else
             TxtAction.Text &= "Done"
             PBar.Value = 0

@@ -183,8 +183,8 @@ Partial Friend Class MainForm
                 DAItemList.Fill(DsQbData) 'Fill the item list
 
                 DAUpdates.Fill(DsQbData)
-                Dim j As Integer = DAUpdateLI.Fill(DsQbData)
-                j = DALIDetail.Fill(DsQbData)
+                DAUpdateLI.Fill(DsQbData)
+                DALIDetail.Fill(DsQbData)
                 DAUom.Fill(DsQbData) 'Fill UOM table
                 DASite.Fill(DsQbData)
 
