@@ -159,8 +159,8 @@ Partial Friend Class FrmTransfers
         Dim iname As String = String.Empty
         Dim fromsite As SiteInfo = New SiteInfo
         Dim tosite As SiteInfo = New SiteInfo
-        Dim tobin As String = String.Empty
-        Dim frombin As String = String.Empty
+        Dim origsite As String = String.Empty
+        Dim origbin As String = String.Empty
         Dim ea As String = String.Empty
         Dim tl_id As String = String.Empty
         Dim qty As Double
@@ -278,8 +278,8 @@ Partial Friend Class FrmTransfers
                                 tl.AddTxnLineRow(txn, iname, Items(3), Nothing, Nothing, Nothing, 0, False, Items(4), Items(2), 1, _
                                     .LineQty, .PrevQty, qty, .LineQty - .PrevQty - qty, hasSerial, hasLot, _
                                     .Unit, .Conversion, QBData.GetSName(iname), .Site, .SiteName, .Bin, .BinName)
-                                tobin = .Site
-                                frombin = .Bin
+                                origsite = .Site
+                                origbin = .Bin
                             End With
                         Else
                             ' Zone is under control so only apply scan qty to primary zone
@@ -294,7 +294,7 @@ Partial Friend Class FrmTransfers
                                     rtxn.RemQty -= qty
                                 End If
                             End If
-                            tobin = AddSiteLineScan(txn, iname, fromsite, tosite, conv, qty)
+                            origsite = AddSiteLineScan(txn, iname, fromsite, tosite, conv, qty)
                         End If
 
                         ' check to see if item is serialized or lot tracked
@@ -319,7 +319,7 @@ Partial Friend Class FrmTransfers
                             ' CIndex is kept so the LI lines that follow attach their detail to
                             ' this report line.
                             CIndex = base.AddReportLine(qbd, ea, iname, qty, tl_id, txn, m_user, _
-                                unit, conv, fromsite, tobin, qbd.ItemList.ItemType(iname), tosite, frombin)
+                                unit, conv, fromsite, origsite, qbd.ItemList.ItemType(iname), tosite, origbin)
                         End If
 
                     End If
