@@ -130,7 +130,7 @@ Partial Friend Class FrmTransfers
 
         If Not txn Is Nothing Then
             ' Check-in always sets status 0, the value the Open filter button selects.
-            txn.Status = 0
+            txn.Status = QBData.TxnStatus.CheckedIn
             base.SetTxnStatus(txn, qbd)
             qbd.AcceptChanges()
         End If
@@ -215,7 +215,7 @@ Partial Friend Class FrmTransfers
             base.CheckOutTxn(hhtxn)
             ' Status 5 is what the filter's "Status < 5" hides. AcceptChanges leaves this change
             ' with no pending state in qbd.
-            txn.Status = 5
+            txn.Status = QBData.TxnStatus.CheckedOut
             qbd.AcceptChanges()
         End If
 
@@ -267,14 +267,11 @@ Partial Friend Class FrmTransfers
 
     Private Sub MuRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtName.Click
         Dim newform As frmNewName
-        Dim frm As frmNewName
         Dim SourceDevice As String
 
         SourceDevice = DeviceID
 
-        frm = New frmNewName(SourceDevice, DsDeviceData, False)
-
-        newform = frm
+        newform = New frmNewName(SourceDevice, DsDeviceData, False)
         If newform.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
             Try
                 With DsDeviceData
@@ -403,8 +400,7 @@ Partial Friend Class FrmTransfers
 
         If Not (objRapi.IsConnected) Then
             TxtAction.Text &= "Lost Connection"
-            Dim ex As New Exception("Lost Connecttion")
-            Throw ex
+            Throw New Exception("Lost Connecttion")
         Else
             TxtAction.Text &= "Done"
             PBar.Value = 0
@@ -481,27 +477,27 @@ Partial Friend Class FrmTransfers
 
             If Not BtOpen.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(0))
+                str.Append(CByte(Status.Open))
                 str.Append(" AND ")
             End If
             If Not BtShort.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(3))
+                str.Append(CByte(Status.Short))
                 str.Append(" AND ")
             End If
             If Not BtFilled.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(2))
+                str.Append(CByte(Status.Completed))
                 str.Append(" AND ")
             End If
             If Not BtOver.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(4))
+                str.Append(CByte(Status.Over))
                 str.Append(" AND ")
             End If
             If Not BtClosed.Checked Then
                 str.Append("Status <> ")
-                str.Append(CByte(1))
+                str.Append(CByte(Status.Closed))
                 str.Append(" AND ")
             End If
 
@@ -510,7 +506,7 @@ Partial Friend Class FrmTransfers
             ' Status <> 1 AND Status < 5". Status 5, set at check-out, is therefore never listed
             ' here.
             str.Append("Status < ")
-            str.Append(CByte(5))
+            str.Append(CByte(Status.CheckedOut))
 
             If TxnFilter <> "" Then
                 str.Append(" AND ")
