@@ -2,7 +2,7 @@ Imports System.IO
 Imports AccountingSource
 Imports Xunit
 
-''' <summary>The accounting-source library (009): the connector loader and the registry settings.</summary>
+''' <summary>The accounting-source library (AccountingSource): the connector loader and the registry settings.</summary>
 Public Class AccountingSourceTests
 
     ''' <summary>The folder the test's assemblies were built into (TextBooks.dll is copied there).</summary>

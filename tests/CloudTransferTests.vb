@@ -8,8 +8,8 @@ Imports Verification
 Imports Xunit
 
 ''' <summary>
-''' The cloud device screen (013's FrmS3Remote) as the main window opens it, over the cloud-store
-''' stand-in (S3_ROOT): the handheld sales-order program (Mobile_Verification.Base as 005 runs it)
+''' The cloud device screen (Verification's FrmS3Remote) as the main window opens it, over the cloud-store
+''' stand-in (S3_ROOT): the handheld sales-order program (Mobile_Verification.Base as MobileSalesOrderVerification runs it)
 ''' takes the orders from its device folder and returns them, as on a handheld.
 ''' </summary>
 <Collection("S3_ROOT")>

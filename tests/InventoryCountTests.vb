@@ -9,7 +9,7 @@ Public Class InventoryCountProgramCollection
 End Class
 
 ''' <summary>
-''' The handheld inventory count (003). The program is started by its own StartUp.Main on a thread
+''' The handheld inventory count (MobileInventoryCount). The program is started by its own StartUp.Main on a thread
 ''' of its own, with its DATA folder beside MobileInventoryCount.exe, and driven through its screens.
 ''' </summary>
 <Collection("InventoryCount program")>
@@ -43,7 +43,7 @@ Public Class InventoryCountTests
                 Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(AppDir, f.Key)))
                 File.WriteAllText(Path.Combine(AppDir, f.Key), f.Value)
             Next
-            File.Copy(Path.Combine(PlugInTests.PlugInFolder("001_My/src", "device.dll"), "device.dll"), Path.Combine(AppDir, "device.dll"), True)
+            File.Copy(Path.Combine(PlugInTests.PlugInFolder("Device/src", "device.dll"), "device.dll"), Path.Combine(AppDir, "device.dll"), True)
             m_thread = New Thread(Sub()
                                       Try
                                           StartUp.Main()

@@ -5,7 +5,7 @@ Imports IxrorelIPC
 Imports Xunit
 
 ''' <summary>
-''' The desktop launcher (004): its shared module list, the Options dialog that edits it, and the
+''' The desktop launcher (InventoryEssentials): its shared module list, the Options dialog that edits it, and the
 ''' messages its modules send it. The module list's folder is set by COMMON_SETTINGS_DIR, so tests
 ''' that set it share one collection.
 ''' </summary>

@@ -10,9 +10,9 @@ Public Class RapiDeviceCollection
 End Class
 
 ''' <summary>
-''' The local mobile device screen (013's FrmTransfers) as the sales-order program's main window
+''' The local mobile device screen (Verification's FrmTransfers) as the sales-order program's main window
 ''' opens it, over the ActiveSync stand-in: the handheld is the folder RAPI_DEVICE names, and the
-''' handheld sales-order program (Mobile_Verification.Base as 005 runs it) works in its program
+''' handheld sales-order program (Mobile_Verification.Base as MobileSalesOrderVerification runs it) works in its program
 ''' folder there.
 ''' </summary>
 <Collection("RAPI_DEVICE")>

@@ -3,8 +3,8 @@ Imports Mobile_Verification
 Imports Xunit
 
 ''' <summary>
-''' The handheld verification program (Mobile_Verification.Base) as the sales-order program (005)
-''' runs it, with transaction files in the format the desktop (013) writes and reads. The cloud test
+''' The handheld verification program (Mobile_Verification.Base) as the sales-order program (MobileSalesOrderVerification)
+''' runs it, with transaction files in the format the desktop (Verification) writes and reads. The cloud test
 ''' sets S3_ROOT, so it runs in the collection of the tests that do.
 ''' </summary>
 <Collection("S3_ROOT")>

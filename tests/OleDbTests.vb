@@ -5,13 +5,13 @@ Imports Verification
 Imports Xunit
 
 ''' <summary>
-''' The main window's local store (013, the OleDb adapters of MainForm on the SQLite stand-in): the start
+''' The main window's local store (Verification, the OleDb adapters of MainForm on the SQLite stand-in): the start
 ''' brings the schema up to date and loads the tables, dropping old line details; saved update messages
 ''' take their database IDs and their line items follow.
 ''' </summary>
 Public Class OleDbTests
 
-    ' This assembly sees System.Data.OleDb twice (the framework's and 013's stand-in), so it names no
+    ' This assembly sees System.Data.OleDb twice (the framework's and Verification's stand-in), so it names no
     ' OleDb type: the connection is made from the type of Globals.DbConn and used as a DbConnection.
     Private Shared Function NewConnection(ByVal file As String) As DbConnection
         Dim t As Type = GetType(Globals).GetField("DbConn").FieldType

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>The device (002/001) and scanner (006/012) plug-in loaders and a plug-in's scans.</summary>
+''' <summary>The device (DeviceBase/Device) and scanner (ScannerBase/Scanner) plug-in loaders and a plug-in's scans.</summary>
 Public Class PlugInTests
 
     ''' <summary>The output folder of a built plug-in project, as the loaders look in it.</summary>
@@ -12,7 +12,7 @@ Public Class PlugInTests
 
     <Fact>
     Public Sub GetNewDeviceLoadsThePlugInOrFallsBack()
-        Dim dev As DeviceBase.IDevice = DeviceBase.DefaultDevice.GetNewDevice(PlugInFolder("001_My/src", "device.dll"))
+        Dim dev As DeviceBase.IDevice = DeviceBase.DefaultDevice.GetNewDevice(PlugInFolder("Device/src", "device.dll"))
         Assert.Equal("SymbolDevice.DeviceSymbol", dev.GetType.FullName)
         Assert.Equal("SymbolDevice.Scanner", dev.GetNewScanner(Nothing).GetType.FullName)
 
@@ -23,7 +23,7 @@ Public Class PlugInTests
 
     <Fact>
     Public Sub GetNewScannerLoadsThePlugInOrFallsBack()
-        Dim sc As ScannerBase.IScanner = ScannerBase.DefaultScanner.GetNewScanner(PlugInFolder("012_My/src/DolphinMW6Scanner", "Scanner.dll"))
+        Dim sc As ScannerBase.IScanner = ScannerBase.DefaultScanner.GetNewScanner(PlugInFolder("Scanner/src/DolphinMW6Scanner", "Scanner.dll"))
         Assert.Equal("DolphinMW6Scanner.Scanner", sc.GetType.FullName)
         sc.Dispose() ' else its decoder would press the scan key on later tests' forms
         Assert.IsType(Of ScannerBase.DefaultScanner)(ScannerBase.DefaultScanner.GetNewScanner(TestFiles.NewFolder))
@@ -31,7 +31,7 @@ Public Class PlugInTests
 
     <Fact>
     Public Sub PlugInScannerRaisesScanOnlyWhileEnabled()
-        Dim dev As DeviceBase.IDevice = DeviceBase.DefaultDevice.GetNewDevice(PlugInFolder("001_My/src", "device.dll"))
+        Dim dev As DeviceBase.IDevice = DeviceBase.DefaultDevice.GetNewDevice(PlugInFolder("Device/src", "device.dll"))
         Dim scanner As DeviceBase.IScanner = dev.GetNewScanner(Nothing)
         Dim got As New List(Of String)
         AddHandler scanner.Scan, Sub(s, e) got.Add(e.Scan)
@@ -52,9 +52,9 @@ Public Class PlugInTests
     Public Sub ScanKeyAndCL9700PlugInsRaiseScanOnlyWhileEnabled()
         Dim frm As New Form
         frm.Show()
-        Dim mw6 As ScannerBase.IScanner = ScannerBase.DefaultScanner.GetNewScanner(PlugInFolder("012_My/src/DolphinMW6Scanner", "Scanner.dll"))
+        Dim mw6 As ScannerBase.IScanner = ScannerBase.DefaultScanner.GetNewScanner(PlugInFolder("Scanner/src/DolphinMW6Scanner", "Scanner.dll"))
         ' By its file: the loader would hand back the Scanner.dll loaded first.
-        Dim cl9700 As Reflection.Assembly = Reflection.Assembly.LoadFile(Path.Combine(PlugInFolder("012_My/src", "Scanner.dll"), "Scanner.dll"))
+        Dim cl9700 As Reflection.Assembly = Reflection.Assembly.LoadFile(Path.Combine(PlugInFolder("Scanner/src", "Scanner.dll"), "Scanner.dll"))
         For Each sc As ScannerBase.IScanner In New ScannerBase.IScanner() {mw6, CType(cl9700.CreateInstance("CL9700Scanner.Scanner"), ScannerBase.IScanner)}
             Dim got As New List(Of String)
             AddHandler sc.Scan, Sub(s, e) got.Add(e.Scan)

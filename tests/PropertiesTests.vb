@@ -5,7 +5,7 @@ Imports Verification
 Imports Xunit
 
 ''' <summary>
-''' The Properties dialog (013's FrmProperties) as the main window opens it: what it saves (the
+''' The Properties dialog (Verification's FrmProperties) as the main window opens it: what it saves (the
 ''' settings and the Users table) loads again after a restart, and the main window takes its column
 ''' choices; the serial scan test fails as its own error path does when the port can't be opened.
 ''' </summary>

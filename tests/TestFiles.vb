@@ -11,7 +11,7 @@ Friend Module TestFiles
         Return Path.GetDirectoryName(Path.GetDirectoryName(source))
     End Function
 
-    ''' <summary>My.Settings of 013 (Friend there), through the settings base class.</summary>
+    ''' <summary>My.Settings of Verification (Friend there), through the settings base class.</summary>
     Function Settings() As Configuration.ApplicationSettingsBase
         Dim t As Type = GetType(Verification.Globals).Assembly.GetType("Verification.My.MySettings")
         Return CType(t.GetProperty("Default", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing, Nothing), Configuration.ApplicationSettingsBase)

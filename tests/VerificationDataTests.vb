@@ -2,7 +2,7 @@ Imports Verification
 Imports Xunit
 
 ''' <summary>
-''' The desktop verification program's data layer (013's QBData): the rules the screens and the
+''' The desktop verification program's data layer (Verification's QBData): the rules the screens and the
 ''' QuickBooks back end rest on.
 ''' </summary>
 Public Class VerificationDataTests

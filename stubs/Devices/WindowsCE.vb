@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft.WindowsCE.Forms (the .NET Compact Framework's handheld controls): the
-' members that 003's MForm calls. On the desktop the keyboard is always there and there are no
+' members that MobileInventoryCount's MForm calls. On the desktop the keyboard is always there and there are no
 ' application keys, so InputPanel only keeps its Enabled state (covering no part of the screen) and
 ' says when it changes, and HardwareButton keeps the key and the control it is tied to.
 

@@ -1,5 +1,5 @@
 ' Stand-in for QuickBooks' QBFC 12 COM interop (Interop.QBFC12): the interfaces and enumerations
-' in the shape the QBFC SDK gives them, holding only the members that part 011 (QBBaseClass) and the
+' in the shape the QBFC SDK gives them, holding only the members that QBAccountBase (QBBaseClass) and the
 ' sales-order start call. QuickBooks itself is a host program and is not rebuilt; Session.vb and
 ' CompanyFile.vb answer these calls from a company file in XML.
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The accounting-system side of the verification program. A back end (011's QBBaseClass)
+''' The accounting-system side of the verification program. A back end (QBAccountBase's QBBaseClass)
 ''' inherits it and talks to the accounting system; a transaction class inherits that and names
 ''' the transaction (TxnShort, TxnLong, Entity, ...) and fills the transaction tables. The form
 ''' itself is the status window shown while the accounting system is busy (Show, Text, Hide).

@@ -1,4 +1,4 @@
-' Enums and small types that the verification code and the QuickBooks base (011) use by name.
+' Enums and small types that the verification code and the QuickBooks base (QBAccountBase) use by name.
 
 ''' <summary>
 ''' Serial/lot kind of a line-item value, stored as a Byte (UpdateLI.SLType). The slt names are
