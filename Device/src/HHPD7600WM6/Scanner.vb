@@ -165,6 +165,7 @@ Public Class Scanner
         If Not Me.disposedValue Then
             If disposing Then
                 ' dispose of managed resources
+                m_parent = Nothing
                 m_decoder.Dispose()
             End If
         End If
