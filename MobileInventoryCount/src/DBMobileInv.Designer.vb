@@ -2379,7 +2379,7 @@ Partial Public Class DBMobileInv
                     Dim tbuf() as string 
                     us(message, srd.BaseStream.Position, srd.BaseStream.Length )
                     message &= " "
-                    tbuf = srd.ReadToEnd.Split( chr(9) )
+                    tbuf = srd.ReadToEnd.TrimEnd(chr(13), chr(10)).Split( chr(9) )
                     if tbuf.Length >=3 then
                         if (Rows.Count <=0) then addSettingsRow(false,string.Empty,string.Empty)
                         Try
@@ -2404,7 +2404,7 @@ Partial Public Class DBMobileInv
         Public Function TryGetNBC( byval Bc as String, byRef value As Integer) as Boolean
             If Rows.Count >0 AndAlso CBool(Rows(0)("QtyBC")) AndAlso Bc.StartsWith(CStr(Rows(0)("SW"))) AndAlso Bc.EndsWith(CStr(Rows(0)("EW"))) Then
                 Bc=Bc.Substring(Rows(0)("SW").ToString.Length,Bc.Length-Rows(0)("SW").ToString.Length-Rows(0)("EW").ToString.Length)
-                If IsNumeric(Bc) Then
+                If IsNumeric(Bc) AndAlso Math.Abs(CDbl(Bc)) <= Integer.MaxValue Then
                     value=CInt(Bc)
                     Return True
                 End If
@@ -2519,6 +2519,7 @@ Partial Public Class DBMobileInv
                 sw = New IO.StreamWriter(NextFile)
                 sw.Write(sb.ToString)
             Catch ex as Exception
+                Throw
             Finally
                 If (Not sw Is Nothing) Then
                     sw.Close

@@ -50,7 +50,13 @@ Public Class FrmEndCount
       ' End time and notes go on CurInv before SaveInv, so the saved count includes them.
       .EndTime = Now
       .Note = TxtNotes.Text
-      .SaveInv()
+      Try
+        .SaveInv()
+      Catch ex As Exception
+        ' The count stays in memory and on this screen, so saving can be tried again.
+        MsgBox("Count Not Saved: " & ex.Message, MsgBoxStyle.Exclamation)
+        Return
+      End Try
     End With
 
     Data.RejectChanges()
