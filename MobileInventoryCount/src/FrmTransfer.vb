@@ -286,7 +286,7 @@ Public Class FrmTransfer
                 e.Handled = True
                 TxtIn.Focus()
             Case Keys.Down
-                If TxtIn.SelectionStart = 0 Then
+                If TxtOut.SelectionStart = 0 Then
                     e.Handled = True
                     TxtIn.Focus()
                 Else
@@ -300,7 +300,7 @@ Public Class FrmTransfer
                     e.Handled = True
                     BtDone.MoveTo(e)
                 Else
-                    TxtIn.ScrollToCaret()
+                    TxtOut.ScrollToCaret()
                 End If
         End Select
     End Sub
