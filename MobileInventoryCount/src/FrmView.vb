@@ -61,7 +61,8 @@ Public Class FrmView
         MyBase.Init()
 
         ' A 1x1 bitmap supplies a Graphics object for measuring text without drawing anything.
-        Dim g As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+        Dim bmp As New Bitmap(1, 1)
+        Dim g As Graphics = Graphics.FromImage(bmp)
 
         Dim wItem As Integer = TextMaxWidth(DGCItem.HeaderText, g)
         Dim wBC As Integer = TextMaxWidth(DGCBarcode.HeaderText, g)
@@ -102,6 +103,7 @@ Public Class FrmView
 
         g.Dispose()
         g = Nothing
+        bmp.Dispose()
 
 
         With StartUp.Data.CurInv
