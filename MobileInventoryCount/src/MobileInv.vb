@@ -25,6 +25,7 @@ Partial Public Class StartUp
         ' the move throws, nothing is reported and startup carries on.
         If Not File.Exists(DataDir & "\MobileInv.sdf") Then
             Try
+                Directory.CreateDirectory(DataDir)
                 File.Move(Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase) & "\MobileInv.sdf", DataDir & "\MobileInv.sdf")
             Catch ex As Exception
 
@@ -181,6 +182,7 @@ Partial Public Class StartUp
             n = Registry.LocalMachine.CreateSubKey("Software\ZalleFen\Mobile Inventory Count " & System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Major)
             n.SetValue(key, value)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, key)
 
         Finally
             Try
