@@ -24,6 +24,7 @@ Public Class Splash
                 LblLoading.Text = String.Empty
             Else
                 LblLoading.Text = loadstring
+                loadstring = String.Empty
                 [Next]()
             End If
         End Set
