@@ -78,11 +78,15 @@ Partial Public Class FrmOptions
 
         If OpenFileBox.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             newFile = OpenFileBox.FileName
+            Dim oldPath As String = row.Path
 
             Try
                 row.Path = newFile
             Catch ex As Exception
-
+                loading = True
+                row.Path = oldPath
+                loading = False
+                MsgBox("Could Not Use Program: " & ex.Message, MsgBoxStyle.Critical, "Error")
             End Try
 
         End If
