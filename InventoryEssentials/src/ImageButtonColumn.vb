@@ -104,8 +104,8 @@ Public Class ImageButtonColumn
     End Property
 
     Protected Function GetCell(ByVal row As Integer) As ImageButtonCell
-        ' SharedRow does not unshare the row, so the returned cell may be shared by several rows.
-        Return TryCast(Me.DataGridView.Rows.SharedRow(row).Cells(Me.Index), ImageButtonCell)
+        ' Indexing Rows unshares the row, so the returned cell belongs to this row alone.
+        Return TryCast(Me.DataGridView.Rows(row).Cells(Me.Index), ImageButtonCell)
     End Function
 
     Protected Sub OnButtonPressed(ByVal row As Integer)
@@ -120,7 +120,7 @@ Public Class ImageButtonColumn
     End Sub
 
     Private Sub dgv_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgv.CellContentClick
-        If (e.ColumnIndex = Me.Index) Then
+        If (e.ColumnIndex = Me.Index AndAlso e.RowIndex >= 0) Then
             OnButtonPressed(e.RowIndex)
         End If
     End Sub
@@ -273,7 +273,7 @@ Public Class ImageButtonColumn
             buttonArea.X += 2
             buttonArea.Y += 2
             buttonArea.Width -= 6
-            buttonArea.Width -= 6
+            buttonArea.Height -= 6
             If Not (m_i Is Nothing) Then
 
                 Dim size As Size = m_i.Size
