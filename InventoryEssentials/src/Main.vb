@@ -96,6 +96,8 @@ Public Class Main
                 If m_AppLocked AndAlso Me.HasPage(m_LockingAppID) = False Then
                     m_AppLocked = False
                     m_LockingAppID = Nothing
+                    TSSmall.Enabled = True
+                    TSBig.Enabled = True
                 End If
                 Return m_AppLocked
             End SyncLock
