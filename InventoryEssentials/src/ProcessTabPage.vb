@@ -72,6 +72,7 @@ Public Class ProcessTabPage
                 pParent = Nothing
             End If
         End If
+        MyBase.Dispose(disposing)
     End Sub
 
 
