@@ -143,7 +143,12 @@ Public Class AccountSource
                         Type = Nothing
                         ' The first public, non-abstract type whose interface name matches
                         ' IAccountSource, ignoring case, wins, in the order GetTypes returns them.
-                        RawHandler = CType(Activator.CreateInstance(SourceAssembly.GetType(SourceType.ToString)), IAccountSource)
+                        Try
+                            RawHandler = CType(Activator.CreateInstance(SourceAssembly.GetType(SourceType.ToString)), IAccountSource)
+                        Catch ex As Exception
+                            RawHandler = New AccountSource
+                            GoTo Done
+                        End Try
                         If Not RawHandler Is Nothing Then
                             GoTo Done
                         End If
