@@ -9,7 +9,12 @@ Module Reg
             ' and writes its own separate set of values.
             regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Ixrorel Systems L.L.C.\" & CType(System.Reflection.Assembly.GetExecutingAssembly.GetCustomAttributes(GetType(System.Reflection.AssemblyProductAttribute), False)(0), System.Reflection.AssemblyProductAttribute).Product & "_" & CType(System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Major, String))
             If Section <> "" Then
-                regKey = regKey.OpenSubKey(Section)
+                Dim parentKey As Microsoft.Win32.RegistryKey = regKey
+                Try
+                    regKey = regKey.OpenSubKey(Section)
+                Finally
+                    parentKey.Close()
+                End Try
             End If
             ' Any failure returns Default, including a missing key or a missing section, where
             ' regKey is Nothing and GetValue throws.
@@ -32,7 +37,12 @@ Module Reg
             ' so callers get no sign that nothing was written.
             regKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Ixrorel Systems L.L.C.\" & CType(System.Reflection.Assembly.GetExecutingAssembly.GetCustomAttributes(GetType(System.Reflection.AssemblyProductAttribute), False)(0), System.Reflection.AssemblyProductAttribute).Product & "_" & CType(System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Major, String))
             If Section <> "" Then
-                regKey = regKey.CreateSubKey(Section)
+                Dim parentKey As Microsoft.Win32.RegistryKey = regKey
+                Try
+                    regKey = regKey.CreateSubKey(Section)
+                Finally
+                    parentKey.Close()
+                End Try
             End If
             ' A String value is stored as a registry string.
             regKey.SetValue(Key, value)
