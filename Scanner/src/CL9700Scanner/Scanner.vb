@@ -38,6 +38,7 @@ Public Class Scanner
             m_enabled = value
             If m_enabled Then
                 m_th = New Threading.Thread(AddressOf ThreadWaitFunc)
+                m_thend = False
                 m_th.Start()
             Else
                 ' Abort raises ThreadAbortException in the listener, and its Finally releases the
@@ -75,7 +76,7 @@ Public Class Scanner
             System.Threading.Thread.Sleep(100)
             dwResult = Reader.ReaderEngineAPI.GetReaderHandle(m_rdrhandle)
             ' The budget is ten tries 10 ms apart, about 100 ms, before the user is asked. Only
-            ' error code 8 sleeps and counts down; other codes request the handle again at once.
+            ' error code 8 asks the user; other codes give up once the budget is spent.
             Dim count As Integer = 10
             While dwResult <> 0 AndAlso count <> 0
                 dwResult = Reader.ReaderEngineAPI.GetErrorCode()
@@ -91,9 +92,13 @@ Public Class Scanner
                             Cipherlab.SystemAPI.Member.SystemSoftReset()
                         End If
                     End If
+                Else
+                    System.Threading.Thread.Sleep(10)
+                    count -= 1
                 End If
                 dwResult = Reader.ReaderEngineAPI.GetReaderHandle(m_rdrhandle)
             End While
+            If dwResult <> 0 Then Return
             While True
                 ' The 100 ms timeout brings control back to managed code often, so Abort can be
                 ' delivered. 0 means signalled, -1 means the wait failed, and a timeout just waits
