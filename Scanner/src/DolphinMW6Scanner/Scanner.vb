@@ -147,6 +147,8 @@ Public Class Scanner
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
         If Not Me.disposedValue Then
             If disposing Then
+                m_enabled = False
+                m_parent = Nothing
                 m_decoder.Dispose()
             End If
         End If
