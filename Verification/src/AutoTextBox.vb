@@ -22,6 +22,7 @@ Public Class AutoTextBox
         End Get
         Set(ByVal value As String)
             Dim th2 As Integer
+            MyBase.Text = value
             If String.IsNullOrEmpty(value) Then
                 th2 = 0
             Else
@@ -29,9 +30,8 @@ Public Class AutoTextBox
             End If
             If th2 <> m_th Then
                 m_th = th2
+                RaiseEvent TextHeightChanged()
             End If
-
-            MyBase.Text = value
         End Set
     End Property
 
