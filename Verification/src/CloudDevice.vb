@@ -451,6 +451,7 @@ Public Class CloudDevice
     ''' </summary>
     Public Function PutOutFile(ByVal filename As String, ByVal localname As String) As Boolean
         WritePutFile(GetOutFile(filename), System.IO.File.ReadAllText(localname))
+        Return True
     End Function
 
     Public Function ListOutFiles() As List(Of String)
