@@ -43,7 +43,7 @@ Public Class DataGridViewCStatusTextColumn
 
   Private Sub m_dg_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles m_dg.CellPainting
     ' Header cells paint with a row index of -1.
-    If e.RowIndex < 0 Then Return
+    If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
     If e.RowIndex >= m_dg.Rows.Count Then Return
     ' A Nothing array colours every column, while the default empty array colours none.
     If Not (m_cc Is Nothing) AndAlso Array.IndexOf(m_cc, m_dg.Columns(e.ColumnIndex)) = -1 Then Return
