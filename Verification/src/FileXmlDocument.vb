@@ -134,7 +134,7 @@ Public Class FileXmlDocument
             s = New StreamWriter(pathname, false)
             s.Write(content)
         Catch ex As Exception
-            'do nothing
+            Throw
         Finally
             Try
                 s.Close()
