@@ -51,7 +51,8 @@ Friend Class FrmPrint
                    MsgBoxStyle.Critical, "Printing")
             End Try
         Else
-            ' Both stay 0 when Print All is chosen or the text is empty or does not parse.
+            ' Both stay 0 when Print All is chosen or neither field parses. A missing end page
+            ' prints only the start page.
             Dim topage As Integer
             Dim frompage As Integer
             If RBPages.Checked Then
@@ -63,6 +64,7 @@ Friend Class FrmPrint
                     frompage = CType(TxtFrom.Text, Integer)
                 Catch newException As Exception
                 End Try
+                If topage = 0 Then topage = frompage
             End If
             Try
                 m_report.PrintToPrinter(Convert.ToInt32(NUDQty.Value), ChCollate.Checked, frompage, topage)
