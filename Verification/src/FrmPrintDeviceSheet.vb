@@ -49,6 +49,7 @@ Public Class FrmPrintDeviceSheet
     End Sub
 
     Private Sub Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtClose.Click
+        My.Settings.TranType = CmbType.SelectedIndex
         My.Settings.FtpHost = TxtHost.Text
         My.Settings.FtpUser = TxtUser.Text
         My.Settings.FtpPassword = TxtPass.Text
