@@ -406,7 +406,7 @@ Partial Friend Class FrmProperties
         Else
             tmpFltRow.SiteOn = False
             tmpFltRow.SiteUnknown = False
-            ChFilterSites.Enabled = True
+            ChFilterSites.Enabled = False
         End If
         GrFiterSite.Enabled = tmpFltRow.SiteOn
         DsPropertiesData.Filter.AddFilterRow(tmpFltRow)
