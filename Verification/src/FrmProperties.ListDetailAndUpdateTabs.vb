@@ -280,6 +280,7 @@ Partial Friend Class FrmProperties
                 ' The company file is only opened to load accounts when XmlMajor is above 2.
                 ' Otherwise the multi-currency group is shown without loading anything.
                 If DsQbData.QBFileInfo(0).XmlMajor > 2 Then
+                    Try
                     If base.Open(DsQbData.QBFileInfo(0).QBFilePath, My.Settings.LastCompanyID, False) Then
                         If base.UsesMultiCurrency Then
                             ' Saved accounts are filled before the live list, and currencies
@@ -311,8 +312,12 @@ Partial Friend Class FrmProperties
                         GrNewTxnAccs.Enabled = False
                     End If
 
+                    Catch ex As Exception
+
+                    Finally
                     ' Close is called whether or not Open succeeded.
                     base.Close()
+                    End Try
                 Else
                     GrNewTxnAccs.Visible = True
                     GrNewTxnAcc.Visible = False
