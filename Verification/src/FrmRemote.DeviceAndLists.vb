@@ -426,9 +426,9 @@ Partial Public Class FrmRemote
         ' not including, midnight on the 6th.
         If ShipDateOn AndAlso ChShipDateFilter.Checked Then
             sb.Append(" AND DDate >= #")
-            sb.Append(DPShip.Value.Date.ToString)
+            sb.Append(DPShip.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             sb.Append("# AND DDate < #")
-            sb.Append(DPShip.Value.Date.AddDays(1).ToString)
+            sb.Append(DPShip.Value.Date.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             sb.Append("#")
         End If
         ' RowFilter is set only when the text differs, because each assignment rebuilds the view
@@ -631,9 +631,12 @@ Partial Public Class FrmRemote
             ' before its lines.
             If .HasChanges Then
                 DbConn.Open()
-                DACheckedOut.Update(.CheckedOut)
-                DACheckedOutLines.Update(.CheckedOutLines)
-                DbConn.Close()
+                Try
+                    DACheckedOut.Update(.CheckedOut)
+                    DACheckedOutLines.Update(.CheckedOutLines)
+                Finally
+                    DbConn.Close()
+                End Try
             End If
             .AcceptChanges()
         End With
