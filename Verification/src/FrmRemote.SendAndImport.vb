@@ -147,9 +147,12 @@ Partial Public Class FrmRemote
             If .HasChanges Then
                 ' One connection serves both adapters, and headers are written before their lines.
                 Globals.DbConn.Open()
-                DACheckedOut.Update(.CheckedOut)
-                DACheckedOutLines.Update(.CheckedOutLines)
-                Globals.DbConn.Close()
+                Try
+                    DACheckedOut.Update(.CheckedOut)
+                    DACheckedOutLines.Update(.CheckedOutLines)
+                Finally
+                    Globals.DbConn.Close()
+                End Try
             End If
             .AcceptChanges()
         End With
@@ -295,11 +298,13 @@ Partial Public Class FrmRemote
                 Exit Sub
             Else
                 ' The file is exported before the checkout is recorded. If ExportFile throws, the
-                ' outer Catch swallows it and the transaction stays unchecked-out.
+                ' outer Catch reports it and the transaction stays unchecked-out.
                 m_curdevice.ExportFile(filename, sb.ToString)
                 CheckOutTxn(lvi.SubItems.Item(0).Text)
             End If
         Catch ex As Exception
+            LogError(ex, False)
+            MsgBox("Export Failed:" & ControlChars.NewLine & ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
@@ -415,6 +420,7 @@ Partial Public Class FrmRemote
            qbd.LineDetailData.GetChanges IsNot Nothing OrElse _
            qbd.ItemList.GetChanges IsNot Nothing Then
             DbConn.Open()
+            Try
             If qbd.ItemList.GetChanges IsNot Nothing Then
                 ' UpdateTxnItems runs before the adapter writes the item list.
                 qbd.ItemList.UpdateTxnItems()
@@ -429,7 +435,9 @@ Partial Public Class FrmRemote
             ' Update was being written.
             If qbd.UpdateLI.GetChanges IsNot Nothing Then DAUpdateLI.Update(qbd.UpdateLI)
             If qbd.LineDetailData.GetChanges IsNot Nothing Then DALIDetail.Update(qbd.LineDetailData)
-            DbConn.Close()
+            Finally
+                DbConn.Close()
+            End Try
         End If
         ' Check-in comes after every save, so any earlier exception leaves the transaction checked
         ' out.
