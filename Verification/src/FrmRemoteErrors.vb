@@ -28,9 +28,9 @@ Public Class FrmRemoteErrors
         qbd = dsqbdata
 
         m_pat = filepattern
-        ' m_pstart is one more than the number of '*' characters, and m_plen is the pattern length
-        ' minus one. For a pattern of length 6 with one '*', they are 2 and 5.
-        m_pstart = filepattern.Split("*"c).Length
+        ' m_pstart is the index of the '*' character, and m_plen is the pattern length minus one.
+        ' For a pattern of length 6 with its '*' at index 2, they are 2 and 5.
+        m_pstart = filepattern.IndexOf("*"c)
         m_plen = filepattern.Length - 1
 
         m_remfetch = remfetch
@@ -136,16 +136,20 @@ Public Class FrmRemoteErrors
                 Else
 
                     For Each tmp In IO.Directory.GetDirectories(Globals.AppPath & "\Remote")
-                        If IO.Path.GetFileName(tmp).ToUpper = "TEMP" Then
-                            files = IO.Directory.GetFiles(tmp, tp)
-                            If files.Length > 0 Then
-                                ' This entry uses NotCheckedOutToTerm, so Repair deletes the file
-                                ' and checks the transaction in. GoTo then skips the FileNotFound
-                                ' entry for this row.
+                        files = IO.Directory.GetFiles(tmp, tp)
+                        If files.Length > 0 Then
+                            ' In TEMP this entry uses NotCheckedOutToTerm, so Repair deletes the
+                            ' file and checks the transaction in. In a terminal folder it uses
+                            ' TermNotRecorded, so Repair records that terminal. GoTo then skips
+                            ' the FileNotFound entry for this row.
+                            If IO.Path.GetFileName(tmp).ToUpper = "TEMP" Then
                                 LV.Items.Add(New ListViewItem(New String() {Citr.TxnID, RemoteErrorType.NotCheckedOutToTerm, files(0), Citr.RefN, _
                                     "Checked Out to A Terminal Not Recorded"}))
-                                GoTo sk
+                            Else
+                                LV.Items.Add(New ListViewItem(New String() {Citr.TxnID, RemoteErrorType.TermNotRecorded, files(0), Citr.RefN, _
+                                    "Checked Out to A Terminal Not Recorded"}))
                             End If
+                            GoTo sk
                         End If
                     Next
 
