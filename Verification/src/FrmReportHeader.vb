@@ -62,6 +62,7 @@ Friend Class FrmReportHeader
 
     Private Sub BtSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtSave.Click
         ' Nothing is written to settings unless a value in the data set changed.
+        Me.BindingContext(DsReportData.ReportHeader).EndCurrentEdit()
         If DsReportData.HasChanges = True Then
             With CType(DsReportData.ReportHeader.Rows(0), ReportData.ReportHeaderRow)
                 My.Settings.HDCompany = .Company
