@@ -151,10 +151,13 @@ Partial Public Class FrmS3Remote
             ' saved before their lines.
             If .HasChanges Then
                 Globals.DbConn.Open()
-                Me.DACheckedOut.Update(.CheckedOut)
+                Try
+                    Me.DACheckedOut.Update(.CheckedOut)
 
-                Me.DACheckedOutLines.Update(.CheckedOutLines)
-                Globals.DbConn.Close()
+                    Me.DACheckedOutLines.Update(.CheckedOutLines)
+                Finally
+                    Globals.DbConn.Close()
+                End Try
             End If
             .AcceptChanges()
         End With
@@ -174,12 +177,15 @@ Partial Public Class FrmS3Remote
         Next
 
         'update sites and settings
-        SendSitesAndSettings()
+        Try
+            SendSitesAndSettings()
 
 
-        PBar.Value += 1
-        Busy = False
-        TimerS3Refresh.Enabled = My.Settings.S3Refresh
+            PBar.Value += 1
+        Finally
+            Busy = False
+            TimerS3Refresh.Enabled = My.Settings.S3Refresh
+        End Try
     End Sub
 
     Private Sub SendTxn(ByVal lvi As ListViewItem)
@@ -194,7 +200,7 @@ Partial Public Class FrmS3Remote
             toex.Append(vbTab)
 
             ' If no transaction has this TxnID, indexing throws and the outer Catch ends the send
-            ' silently.
+            ' and reports the error.
             With DirectCast(qbd.Transaction.Select("TxnID = '" & lvi.SubItems(0).Text & "'")(0), QBData.TransactionRow)
                 toex.Append(.TxnID)
                 toex.Append(vbTab)
@@ -324,6 +330,8 @@ Partial Public Class FrmS3Remote
             m_curdevice.ExportFile(Txname, toex.ToString)
             CheckOutTxn(lvi.SubItems(0).Text)
         Catch ex As Exception
+            Globals.LogError(ex, False)
+            MsgBox("Export Failed:" & ControlChars.CrLf & ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
     End Sub
@@ -341,8 +349,6 @@ Partial Public Class FrmS3Remote
     Private Sub SendSitesAndSettings()
         ' This uploads only when the sites or settings text differs from what was last sent.
         If My.Settings.LastS3Settings <> m_settings OrElse My.Settings.LastS3Sites <> m_sitelist Then
-            My.Settings.LastS3Settings = m_settings
-            My.Settings.LastS3Sites = m_sitelist
 
             Dim fxd As New FileXmlDocument(My.Settings.S3UpdateVer)
             'this way each time the documents sent they have a different version number
@@ -356,6 +362,8 @@ Partial Public Class FrmS3Remote
             fxd.AddFile("SETTINGS.txt", m_settings)
 
             m_s3.AddFile(LocalS3Service.PathCombine(m_s3.Root, "officedata.xml"), fxd.ToDocument())
+            My.Settings.LastS3Settings = m_settings
+            My.Settings.LastS3Sites = m_sitelist
         End If
     End Sub
 
@@ -476,25 +484,28 @@ Partial Public Class FrmS3Remote
             'nothing to handle
         Else
             Globals.DbConn.Open()
-            ' UpdateTxnItems runs before ItemList is saved, so its changes are written in the same
-            ' update.
-            If qbd.ItemList.GetChanges IsNot Nothing Then
-                qbd.ItemList.UpdateTxnItems()
-                Me.DAItemList.Update(qbd.ItemList)
-            End If
-            If qbd.Update.GetChanges IsNot Nothing Then
-                Me.DAUpdates.Update(qbd.Update)
-                ' ClearUp runs after the Update table is saved and before UpdateLI is tested, so
-                ' whatever it leaves in UpdateLI is what gets written next.
-                qbd.UpdateLI.ClearUp()
-            End If
-            If qbd.UpdateLI.GetChanges IsNot Nothing Then
-                Me.DAUpdateLI.Update(qbd.UpdateLI)
-            End If
-            If qbd.LineDetailData.GetChanges IsNot Nothing Then
-                Me.DALIDetail.Update(qbd.LineDetailData)
-            End If
-            Globals.DbConn.Close()
+            Try
+                ' UpdateTxnItems runs before ItemList is saved, so its changes are written in the same
+                ' update.
+                If qbd.ItemList.GetChanges IsNot Nothing Then
+                    qbd.ItemList.UpdateTxnItems()
+                    Me.DAItemList.Update(qbd.ItemList)
+                End If
+                If qbd.Update.GetChanges IsNot Nothing Then
+                    Me.DAUpdates.Update(qbd.Update)
+                    ' ClearUp runs after the Update table is saved and before UpdateLI is tested, so
+                    ' whatever it leaves in UpdateLI is what gets written next.
+                    qbd.UpdateLI.ClearUp()
+                End If
+                If qbd.UpdateLI.GetChanges IsNot Nothing Then
+                    Me.DAUpdateLI.Update(qbd.UpdateLI)
+                End If
+                If qbd.LineDetailData.GetChanges IsNot Nothing Then
+                    Me.DALIDetail.Update(qbd.LineDetailData)
+                End If
+            Finally
+                Globals.DbConn.Close()
+            End Try
         End If
 
         qbd.AcceptChanges()
