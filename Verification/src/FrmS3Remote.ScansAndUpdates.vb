@@ -272,6 +272,7 @@ Partial Public Class FrmS3Remote
                         If CoLine Is Nothing Then
                             CoLine = Me.DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, item, String.Empty, String.Empty)
                         End If
+                        If CoLine Is Nothing Then Continue For
 
                         With CoLine
                             qbd.PackSlipLines.Add(item, .LineQty, .PrevQty, .Description, qty, .Unit)
@@ -291,7 +292,7 @@ Partial Public Class FrmS3Remote
                             If Me.base.TestSite(site.Site) Then
                                 Dim nTxnLine = qbd.TxnLineTotal.FindRow(txn, item)
                                 If Not nTxnLine Is Nothing Then
-                                    nTxnLine.ScanQty = qty
+                                    nTxnLine.ScanQty += qty
                                     nTxnLine.RemQty = nTxnLine.RemQty - qty
                                 End If
                             End If
@@ -302,10 +303,10 @@ Partial Public Class FrmS3Remote
                         ' Writes the file's serial and lot flags back to the item list, so later
                         ' lookups use them.
                         Dim ItemRow As QBData.ItemListRow = qbd.ItemList.FindByName(item)
-                        If Not ItemRow.HasSerial = fIsSerial Then
+                        If ItemRow IsNot Nothing AndAlso Not ItemRow.HasSerial = fIsSerial Then
                             ItemRow.HasSerial = fIsSerial
                         End If
-                        If Not ItemRow.HasLot = fIsLot Then
+                        If ItemRow IsNot Nothing AndAlso Not ItemRow.HasLot = fIsLot Then
                             ItemRow.HasLot = fIsLot
                         End If
                         ItemRow = Nothing
@@ -723,6 +724,7 @@ Partial Public Class FrmS3Remote
         BtRefresh_Click(Nothing, Nothing)
         Dim RetrieveList As New List(Of ListViewItem)
         Busy = True
+        Try
         ' Rows are collected first, so the CheckedOut table is not being enumerated while GetTxn
         ' runs.
         For Each row As DeviceData.CheckedOutRow In DsDeviceData.CheckedOut
@@ -741,7 +743,9 @@ Partial Public Class FrmS3Remote
         ' A second reload happens only when something was retrieved.
         If RetrieveList.Count > 0 Then BtRefresh_Click(Nothing, Nothing)
 
-        Busy = False
+        Finally
+            Busy = False
+        End Try
 
     End Sub
     Private Delegate Sub refdel()
@@ -751,14 +755,17 @@ Partial Public Class FrmS3Remote
         TimerS3Refresh.Enabled = False
         Cursor.Current = Cursors.WaitCursor
 
-        If Me.InvokeRequired Then
-            Me.Invoke(New refdel(AddressOf AutoRefreshS3))
-        Else
-            AutoRefreshS3()
-        End If
-        Cursor.Current = Cursors.Default
-        Threading.Thread.Sleep(0)
-        TimerS3Refresh.Enabled = True
+        Try
+            If Me.InvokeRequired Then
+                Me.Invoke(New refdel(AddressOf AutoRefreshS3))
+            Else
+                AutoRefreshS3()
+            End If
+        Finally
+            Cursor.Current = Cursors.Default
+            Threading.Thread.Sleep(0)
+            TimerS3Refresh.Enabled = True
+        End Try
 
     End Sub
 End Class
