@@ -433,9 +433,9 @@ Partial Public Class FrmS3Remote
         ' not including, midnight of the next day.
         If ShipDateOn AndAlso ChShipDateFilter.Checked Then
             sb.Append(" AND DDate >= #")
-            sb.Append(DPShip.Value.Date.ToString)
+            sb.Append(DPShip.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             sb.Append("# AND DDate < #")
-            sb.Append(DPShip.Value.Date.AddDays(1).ToString)
+            sb.Append(DPShip.Value.Date.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             sb.Append("#")
         End If
         ' RowFilter is set only when it changes, because each set raises ListChanged and so
@@ -649,9 +649,12 @@ Partial Public Class FrmS3Remote
             ' CheckedOutLines.
             If .HasChanges Then
                 Globals.DbConn.Open()
-                DACheckedOut.Update(.CheckedOut)
-                DACheckedOutLines.Update(.CheckedOutLines)
-                Globals.DbConn.Close()
+                Try
+                    DACheckedOut.Update(.CheckedOut)
+                    DACheckedOutLines.Update(.CheckedOutLines)
+                Finally
+                    Globals.DbConn.Close()
+                End Try
             End If
             ' Accepting the changes drops the deleted rows so they are not sent again.
             .AcceptChanges()
