@@ -473,7 +473,7 @@ Partial Friend Class FrmTransfers
                 ' instead. If that also fails, the exception reaches the caller.
                 ver = New Version(FileVersionInfo.GetVersionInfo(AppPath & "\Temp\" & f2).FileVersion)
             Catch ex As Exception
-                ver = Reflection.Assembly.LoadFrom(AppPath & "\Temp\" & f2).GetName.Version
+                ver = Reflection.AssemblyName.GetAssemblyName(AppPath & "\Temp\" & f2).Version
             End Try
         Else
             TxtAction.Text &= "Failed"
