@@ -81,6 +81,7 @@ Partial Friend Class FrmTransfers
                         End If
                     End If
                 Catch ex As Exception
+                    MsgBox("Check In Failed:" + vbCrLf + ex.Message, MsgBoxStyle.Critical, "Error")
                 End Try
                 System.Threading.Thread.Sleep(0)
             Next
@@ -145,9 +146,12 @@ Partial Friend Class FrmTransfers
         With DsDeviceData
             If .HasChanges Then
                 Globals.DbConn.Open()
-                DACheckedOut.Update((.CheckedOut))
-                DACheckedOutLines.Update((.CheckedOutLines))
-                Globals.DbConn.Close()
+                Try
+                    DACheckedOut.Update((.CheckedOut))
+                    DACheckedOutLines.Update((.CheckedOutLines))
+                Finally
+                    Globals.DbConn.Close()
+                End Try
             End If
 
             ' AcceptChanges runs after the adapters have written, so deleted rows are dropped and
@@ -242,9 +246,12 @@ Partial Friend Class FrmTransfers
         With DsDeviceData
             If .HasChanges Then
                 Globals.DbConn.Open()
-                DACheckedOut.Update((.CheckedOut))
-                DACheckedOutLines.Update((.CheckedOutLines))
-                Globals.DbConn.Close()
+                Try
+                    DACheckedOut.Update((.CheckedOut))
+                    DACheckedOutLines.Update((.CheckedOutLines))
+                Finally
+                    Globals.DbConn.Close()
+                End Try
             End If
 
             .AcceptChanges()
@@ -277,8 +284,11 @@ Partial Friend Class FrmTransfers
                 With DsDeviceData
                     If .HasChanges Then
                         Globals.DbConn.Open()
-                        DADeviceList.Update((.DeviceList))
-                        Globals.DbConn.Close()
+                        Try
+                            DADeviceList.Update((.DeviceList))
+                        Finally
+                            Globals.DbConn.Close()
+                        End Try
                     End If
                     .AcceptChanges()
                 End With
@@ -516,9 +526,9 @@ Partial Friend Class FrmTransfers
             ' Keeps DDate on the chosen calendar day, whatever its time of day.
             If ShipDateOn AndAlso ChShipDateFilter.Checked Then
                 str.Append(" AND DDate >= #")
-                str.Append(DPShip.Value.Date.ToString)
+                str.Append(DPShip.Value.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
                 str.Append("# AND DDate < #")
-                str.Append(DPShip.Value.Date.AddDays(1).ToString)
+                str.Append(DPShip.Value.Date.AddDays(1).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
                 str.Append("#")
             End If
 
