@@ -143,8 +143,9 @@ Partial Friend Class FrmTransfers
             'Close File
             sw.Close()
         Catch ex As Exception
-            ' Any failure while building or writing the file ends the send silently, without a
-            ' message or a device transfer.
+            ' Any failure while building or writing the file is reported and ends the send
+            ' without a device transfer.
+            MsgBox("Export " & ex.Message, MsgBoxStyle.Critical, "Error")
             Return
         End Try
         'Send New File To Device
@@ -397,10 +398,11 @@ Partial Friend Class FrmTransfers
             End If
             If qbd.UpdateLI.GetChanges IsNot Nothing Then DAUpdateLI.Update(qbd.UpdateLI)
             If qbd.LineDetailData.GetChanges IsNot Nothing Then DALIDetail.Update(qbd.LineDetailData)
-
-            Globals.DbConn.Close()
         Catch ex As Exception
             LogError(ex, "ReportAndRecordScans")
+            Throw
+        Finally
+            Globals.DbConn.Close()
         End Try
 fin:
         qbd.AcceptChanges()
