@@ -264,6 +264,11 @@ Partial Friend Class FrmTransfers
                         End If
 
 
+                        If co Is Nothing Then
+                            LogError("No checked-out line for item " & iname & " in transaction " & txn, "RecordScans")
+                            Continue For
+                        End If
+
                         ' Build the Packing Slip listing
                         With co
                             qbd.PackSlipLines.Add(iname, .LineQty, .PrevQty, .Description, qty, .Unit)
@@ -288,9 +293,9 @@ Partial Friend Class FrmTransfers
                             If base.TestSite(fromsite.Site) Then
                                 Dim rtxn As QBData.TxnLineTotalRow = qbd.TxnLineTotal.FindRow(txn, iname)
                                 If rtxn IsNot Nothing Then
-                                    ' ScanQty is replaced by this scan, while RemQty is reduced
-                                    ' cumulatively across scans.
-                                    rtxn.ScanQty = qty
+                                    ' ScanQty is increased and RemQty is reduced cumulatively
+                                    ' across scans.
+                                    rtxn.ScanQty += qty
                                     rtxn.RemQty -= qty
                                 End If
                             End If
@@ -299,16 +304,18 @@ Partial Friend Class FrmTransfers
 
                         ' check to see if item is serialized or lot tracked
 
-                        With qbd.ItemList.FindByName(iname)
-                            ' The flags read from the file overwrite the item list, so later LI
-                            ' lines and lookups see them.
-                            If .HasSerial <> hasSerial Then
-                                .HasSerial = hasSerial
-                            End If
-                            If .HasLot <> hasLot Then
-                                .HasLot = hasLot
-                            End If
-                        End With
+                        If qbd.ItemList.FindByName(iname) IsNot Nothing Then
+                            With qbd.ItemList.FindByName(iname)
+                                ' The flags read from the file overwrite the item list, so later
+                                ' LI lines and lookups see them.
+                                If .HasSerial <> hasSerial Then
+                                    .HasSerial = hasSerial
+                                End If
+                                If .HasLot <> hasLot Then
+                                    .HasLot = hasLot
+                                End If
+                            End With
+                        End If
 
                         ' Build the Shipping Report data record is 
                         ' and a resubmit will create a second record
@@ -438,7 +445,7 @@ Partial Friend Class FrmTransfers
                     tli = qbd.TxnLine.FindRow(Tid, iname, String.Empty, String.Empty)
                     If tli Is Nothing Then
                         Dim osite As String = qbd.Sites.FindUnspecifiedSite.ListID
-                        tli = qbd.TxnLine.FindRow(Tid, iname, osite, qbd.Sites.FindUnassignedBin(site.Site).ListID)
+                        tli = qbd.TxnLine.FindRow(Tid, iname, osite, qbd.Sites.FindUnassignedBin(osite).ListID)
                     End If
                 End If
             End If
