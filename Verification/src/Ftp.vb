@@ -201,7 +201,7 @@ Public Class Ftp
             Case Is > 0
                 Return path.Substring(0, i)
         End Select
-        Return i
+        Return String.Empty
     End Function
 #End Region
 
@@ -215,7 +215,12 @@ Public Class Ftp
         Err.Clear()
         hFtp = InternetConnect(hInet, m_ip, m_port, m_user, _
         m_password, INTERNET_SERVICE_FTP, m_flags, 0&)
-        If Not isFtpOpen Then Throw New WindowsException()
+        If Not isFtpOpen Then
+            Dim c As Integer = Marshal.GetLastWin32Error
+            InternetCloseHandle(hInet)
+            hInet = IntPtr.Zero
+            Throw New WindowsException(c)
+        End If
         ' This overload created the session handle itself, so the default callback closes it.
         m_callback = AddressOf DefaultCloseCallback
     End Sub
@@ -377,7 +382,7 @@ Public Class Ftp
         End Property
         Public ReadOnly Property FileSize() As Long
             Get
-                Return BitConverter.ToInt32(Data, 28) + (BitConverter.ToInt32(Data, 32) << 32)
+                Return CLng(BitConverter.ToUInt32(Data, 32)) + (CLng(BitConverter.ToUInt32(Data, 28)) << 32)
             End Get
         End Property
         Public ReadOnly Property FileSizeString() As String
@@ -446,6 +451,9 @@ Public Class Ftp
                     Dim msg As String = Space(Length + 1)
                     InternetGetLastResponseInfo(Fault, msg, Length)
                     Throw New Exception(msg)
+                Case 18
+                    ' No more files: nothing matched, so the empty array is returned.
+                    Return found
                 Case Else
                     Throw New WindowsException(c)
             End Select
@@ -488,7 +496,7 @@ Public Class Ftp
         ' is empty or one character long, such as the root.
         If DirectoryExists(path) Then Exit Sub
         If path.Length <= 1 Then Exit Sub
-        FtpMkDir(IO.Path.GetDirectoryName(path))
+        FtpMkDir(GetParrentDirectory(path))
         ' A failed create is ignored, so MkDir on an existing or partly existing tree does not
         ' throw.
         Try
