@@ -104,9 +104,9 @@ Public Class LocalS3Service
             Me.DefaultDelimiter = ";"
         End If
 
-        ' The tree is rebuilt only when the user changes. VB string comparison treats Nothing as
-        ' equal to "".
-        If Me.m_user <> Me.m_cred.User Then
+        ' The tree is rebuilt when the user changes or the tree is empty. VB string comparison
+        ' treats Nothing as equal to "".
+        If Me.m_user <> Me.m_cred.User OrElse Me.m_nodes Is Nothing OrElse Me.m_nodes.Count = 0 Then
             Me.m_user = Me.m_cred.User
             Me.ReloadFileSystem()
         End If
@@ -255,8 +255,8 @@ Public Class LocalS3Service
     End Function
 
     Public Sub AddFile(ByVal pathname As String, ByVal data As String)
-        Me.AddNode(pathname)
         Me.AddObjectString(data, Me.m_bucket, pathname)
+        Me.AddNode(pathname)
     End Sub
 
     ''' <summary>
