@@ -114,7 +114,7 @@ Partial Friend Class MainForm
     End Sub
 
     Private Sub GridList_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles GridList.RowsRemoved
-        If e.RowCount > 0 Then Exit Sub
+        If GridList.Rows.Count > 0 Then Exit Sub
         SetMenuMode()
     End Sub
 
@@ -195,13 +195,14 @@ ChShowShipDate.CheckedChanged, DPShip.ValueChanged
 
             If DsQbData.HasChanges Then
                 DbConn.Open()
-
-                DASite.Update(DsQbData.Sites)
-                DACustomFields.Update(DsQbData.CustomFields)
-                DAItemList.Update(DsQbData.ItemList)
-                DAUom.Update(DsQbData.UOM)
-
-                DbConn.Close()
+                Try
+                    DASite.Update(DsQbData.Sites)
+                    DACustomFields.Update(DsQbData.CustomFields)
+                    DAItemList.Update(DsQbData.ItemList)
+                    DAUom.Update(DsQbData.UOM)
+                Finally
+                    DbConn.Close()
+                End Try
                 ' AcceptChanges clears the change flags on the whole dataset, including tables not
                 ' written by the adapters above.
                 DsQbData.AcceptChanges()
