@@ -43,14 +43,15 @@ Friend Class TabControlEx
     End Sub
     Protected Overrides Sub OnKeyDown(ByVal ke As System.Windows.Forms.KeyEventArgs)
         If Me.ArrowKeys Then
+            Dim tp As TabPageEx = Nothing
             Try
                 ' A page that is not a TabPageEx, or having no selection, throws here and
                 ' falls back to the default key handling.
-                Dim tp As TabPageEx = Me.TabPages(Me.SelectedIndex)
-                tp.InvokeKeyDown(ke)
+                tp = Me.TabPages(Me.SelectedIndex)
             Catch r As Exception
                 MyBase.OnKeyDown(ke)
             End Try
+            If tp IsNot Nothing Then tp.InvokeKeyDown(ke)
         Else
             Dim currentTabIndex As Integer = Me.SelectedIndex
             If ke.KeyCode = Keys.Left Then
@@ -109,7 +110,8 @@ Friend Class TabControlEx
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
-        Dim bottom As Integer = Me.GetTabRect(0).Bottom
+        Dim bottom As Integer = 0
+        If Me.TabCount > 0 Then bottom = Me.GetTabRect(0).Bottom
         For i As Integer = 0 To Me.TabCount - 1
 
             ' The selected tab is skipped here and drawn last, so its enlarged rectangle
@@ -124,11 +126,11 @@ Friend Class TabControlEx
         Next
         ' Moving up one pixel lets the page border overlap the bottom edge of the tab row.
         bottom -= 1
-        Dim PaintRect As Rectangle = New Rectangle(0, bottom, Me.Width, Me.Height + bottom)
+        Dim PaintRect As Rectangle = New Rectangle(0, bottom, Me.Width, Me.Height - bottom)
         If e.ClipRectangle.IntersectsWith(PaintRect) Then
             Windows.Forms.TabRenderer.DrawTabPage(e.Graphics, PaintRect)
         End If
-        If e.ClipRectangle.IntersectsWith(Me.GetSelTabRect) Then
+        If Me.SelectedIndex >= 0 AndAlso e.ClipRectangle.IntersectsWith(Me.GetSelTabRect) Then
             TabControlEx_DrawItem(Me, New DrawItemEventArgs(e.Graphics, Font, Me.GetTabRect(Me.SelectedIndex), Me.SelectedIndex, DrawItemState.None))
         End If
     End Sub
@@ -173,29 +175,29 @@ Friend Class TabControlEx
 
                 ' Tabs touching the left edge, or within 2 px of the right edge, use the
                 ' theme's edge parts.
-                If rct.Left <= 1 OrElse Me.Bounds.Right - rct.Right <= 2 Then
+                If rct.Left <= 1 OrElse Me.ClientRectangle.Right - rct.Right <= 2 Then
                     Dim tp As VisualStyles.VisualStyleRenderer = New VisualStyles.VisualStyleRenderer(VisualStyles.VisualStyleElement.Tab.TopTabItem.Normal)
                     If Me.SelectedIndex = e.Index Then
                         If rct.Left <= 1 Then
                             tp.SetParameters(VisualStyles.VisualStyleElement.Tab.TopTabItemLeftEdge.Pressed)
                         Else
-                            ' This trims the tab to end at Bounds.Right. For example, Right
-                            ' 205 against 200 takes 5 px off the width.
-                            rct.Width -= rct.Right - Me.Bounds.Right
+                            ' This trims the tab to end at ClientRectangle.Right. For example,
+                            ' Right 205 against 200 takes 5 px off the width.
+                            rct.Width -= rct.Right - Me.ClientRectangle.Right
                             tp.SetParameters(VisualStyles.VisualStyleElement.Tab.TopTabItemRightEdge.Pressed)
                         End If
                     ElseIf Me.HotTrack AndAlso e.Index = Me.HotTab Then
                         If rct.Left <= 1 Then
                             tp.SetParameters(VisualStyles.VisualStyleElement.Tab.TabItemLeftEdge.Hot)
                         Else
-                            rct.Width -= rct.Right - Me.Bounds.Right
+                            rct.Width -= rct.Right - Me.ClientRectangle.Right
                             tp.SetParameters(VisualStyles.VisualStyleElement.Tab.TopTabItemRightEdge.Hot)
                         End If
                     Else
                         If rct.Left <= 1 Then
                             tp.SetParameters(VisualStyles.VisualStyleElement.Tab.TopTabItemLeftEdge.Normal)
                         Else
-                            rct.Width -= rct.Right - Me.Bounds.Right
+                            rct.Width -= rct.Right - Me.ClientRectangle.Right
                             tp.SetParameters(VisualStyles.VisualStyleElement.Tab.TopTabItemRightEdge.Normal)
                         End If
                     End If
@@ -297,7 +299,7 @@ Friend Class TabControlEx
     Protected Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
         MyBase.OnMouseEnter(e)
         For i As Integer = 0 To Me.TabCount - 1
-            If Me.GetTabRect(i).Contains(Control.MousePosition) Then Me.HotTab = i : Exit Sub
+            If Me.GetTabRect(i).Contains(Me.PointToClient(Control.MousePosition)) Then Me.HotTab = i : Exit Sub
         Next
         Me.HotTab = -1
     End Sub
@@ -312,17 +314,19 @@ Friend Class TabControlEx
         ' PageHide for the old page always runs before PageShow for the new one. A page that
         ' is not a TabPageEx, or an old index no longer present, is skipped silently.
         If oldindex <> Me.SelectedIndex Then
+            Dim old As TabPageEx = Nothing
             Try
-                Dim old As TabPageEx = Me.TabPages(oldindex)
-                old.InvokePageHide()
+                old = Me.TabPages(oldindex)
             Catch ex As Exception
             End Try
+            If old IsNot Nothing Then old.InvokePageHide()
             oldindex = Me.SelectedIndex
+            Dim tp As TabPageEx = Nothing
             Try
-                Dim tp As TabPageEx = Me.TabPages(oldindex)
-                tp.InvokePageShow()
+                tp = Me.TabPages(oldindex)
             Catch ex As Exception
             End Try
+            If tp IsNot Nothing Then tp.InvokePageShow()
         End If
     End Sub
     ''' <summary>
@@ -332,17 +336,19 @@ Friend Class TabControlEx
     Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
         MyBase.OnVisibleChanged(e)
         If Visible Then
+            Dim old As TabPageEx = Nothing
             Try
-                Dim old As TabPageEx = Me.TabPages(Me.SelectedIndex)
-                old.InvokePageShow()
+                old = Me.TabPages(Me.SelectedIndex)
             Catch ex As Exception
             End Try
+            If old IsNot Nothing Then old.InvokePageShow()
         Else
+            Dim tp As TabPageEx = Nothing
             Try
-                Dim tp As TabPageEx = Me.TabPages(Me.SelectedIndex)
-                tp.InvokePageHide()
+                tp = Me.TabPages(Me.SelectedIndex)
             Catch ex As Exception
             End Try
+            If tp IsNot Nothing Then tp.InvokePageHide()
         End If
     End Sub
     ''' <summary>
