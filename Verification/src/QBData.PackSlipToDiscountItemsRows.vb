@@ -796,12 +796,12 @@ Partial Public Class QBData
                 ' such as a deleted row, gives False. A row with no Original version, such as one
                 ' added since the last AcceptChanges, gives True. Only otherwise are both versions
                 ' read. OrElse must stay short-circuit, because reading the Original version of a
-                ' row that lacks one throws VersionNotFoundException. The test is Is, which
-                ' compares object identity, not text. After AcceptChanges both versions hold the
-                ' same object, so the result is False. Assigning a new string instance with the
-                ' same text makes it True.
+                ' row that lacks one throws VersionNotFoundException. The test is Object.Equals,
+                ' which compares text, not object identity. After AcceptChanges both versions hold
+                ' the same value, so the result is False. Assigning a new string instance with the
+                ' same text keeps it False.
                 Return Me.HasVersion(DataRowVersion.Current) AndAlso (Not Me.HasVersion(DataRowVersion.Original) _
-                            OrElse Not (Me(CType(Me.Table, SitesDataTable).NameColumn, DataRowVersion.Original) Is Me(CType(Me.Table, SitesDataTable).NameColumn, DataRowVersion.Current)))
+                            OrElse Not Object.Equals(Me(CType(Me.Table, SitesDataTable).NameColumn, DataRowVersion.Original), Me(CType(Me.Table, SitesDataTable).NameColumn, DataRowVersion.Current)))
             End Get
         End Property
         
