@@ -74,7 +74,7 @@ Partial Public Class QBData
         End Function
         
         Public Sub UnFlagItems()
-            Dim r As ItemListRow
+            Dim r As DiscountItemsRow
             For Each dr As DataRow In Me.Select(String.Empty)
                 r = dr
                 r.Flag = False
@@ -82,7 +82,7 @@ Partial Public Class QBData
         End Sub
         
         Public Sub FlagItems()
-            Dim r As ItemListRow
+            Dim r As DiscountItemsRow
             For Each dr As DataRow In Me.Select(String.Empty)
                 r = dr
                 r.Flag = True
