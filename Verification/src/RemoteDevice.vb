@@ -35,6 +35,7 @@ Public Class RemoteDevice
         Try
             RaiseEvent PutFtpFileText(file, out)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Private Sub DoBeginFtp()
@@ -114,6 +115,7 @@ Public Class RemoteDevice
     Private Function SetName(ByVal value As String) As Boolean
         Try
             WritePutFile(m_namefile, value.Trim)
+            m_name = value.Trim
             OnPropertyChanged("Name")
             OnPropertyChanged("Display")
             Return True
@@ -129,7 +131,7 @@ Public Class RemoteDevice
         Set(ByVal value As String)
             If m_name = value Then Exit Property
             If SetName(value) Then
-                m_name = value
+                m_name = value.Trim
             End If
         End Set
     End Property
@@ -246,6 +248,7 @@ Public Class RemoteDevice
             End Try
             WritePutFile(name, content)
         Catch ex As Exception
+            Throw
         Finally
             DoEndFtp()
         End Try
