@@ -47,9 +47,9 @@ Public Class RemoteDeviceList
     Public Function AddNewItems() As Boolean
         Try
             ftpopen = True
-            Dim dirs() As String = System.IO.Directory.GetDirectories(m_Ftp.CWD)
+            Dim dirs() As String = m_Ftp.GetDirectories(m_Ftp.CWD)
             For Each dir As String In dirs
-                If System.IO.Directory.Exists(System.IO.Path.Combine(dir, Globals.base.FtpAppName)) Then
+                If m_Ftp.DirectoryExists(Ftp.PathCombine(dir, Globals.base.FtpAppName)) = True Then
                     If Me.FindBySerial(dir) Is Nothing Then
                         AddDevice(New RemoteDevice(dir, m_isdemo, m_pver))
                         Return True
