@@ -84,6 +84,12 @@ Public Class TxnItemRowView
             .Text = String.Empty
             .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         End With
+        For r As Integer = m_rows - 1 To index Step -1
+            For c As Integer = 0 To 1
+                Dim moved As Control = Pan.GetControlFromPosition(c, r)
+                If Not moved Is Nothing Then Pan.SetCellPosition(moved, New TableLayoutPanelCellPosition(c, r + 1))
+            Next
+        Next
         Pan.RowStyles.Insert(index, New RowStyle(SizeType.Absolute, 20))
         Pan.RowCount += 1
         m_rows += 1
@@ -108,12 +114,21 @@ Public Class TxnItemRowView
             ctrl.Dispose()
         End If
 
+        For r As Integer = index + 1 To m_rows - 1
+            For c As Integer = 0 To 1
+                ctrl = Pan.GetControlFromPosition(c, r)
+                If Not ctrl Is Nothing Then Pan.SetCellPosition(ctrl, New TableLayoutPanelCellPosition(c, r - 1))
+            Next
+        Next
         Pan.RowStyles.RemoveAt(index)
         m_rows -= 1
         Pan.RowCount -= 1
     End Sub
 
     Public Sub ClearPan()
+        For i As Integer = Pan.Controls.Count - 1 To 0 Step -1
+            Pan.Controls(i).Dispose()
+        Next
         Pan.Controls.Clear()
         Pan.RowCount = 1
         ' Row styles are removed from the highest index down so the remaining indexes stay valid.
@@ -196,7 +211,7 @@ Public Class TxnItemRowView
 
         Public ReadOnly Property IsSynchronized() As Boolean Implements ICollection.IsSynchronized
             Get
-                Return True
+                Return False
             End Get
         End Property
 
@@ -349,13 +364,23 @@ Public Class TxnItemRowView
                 Return m_items(index)
             End Get
             Set(ByVal value As TxnItemRowViewColumn)
+                Dim old As TxnItemRowViewColumn = m_items(index)
+                HandlerRemover(old)
+                old.Parent = Nothing
                 m_items(index) = value
+                HandlerAdder(value)
+                Me.UpdateTopBottom()
             End Set
         End Property
 
         Public Sub Remove(ByVal value As TxnItemRowViewColumn)
+            Dim i As Integer = m_items.IndexOf(value)
             HandlerRemover(value)
             m_items.Remove(value)
+            If i >= 0 Then
+                m_parent.RemoveRow(i)
+                value.Parent = Nothing
+            End If
             Me.UpdateTopBottom()
         End Sub
         Private Sub Remove(ByVal value As Object) Implements System.Collections.IList.Remove
@@ -369,6 +394,7 @@ Public Class TxnItemRowView
         Public Sub RemoveAt(ByVal index As Integer) Implements System.Collections.IList.RemoveAt
             HandlerRemover(m_items(index))
             m_items.RemoveAt(index)
+            m_parent.RemoveRow(index)
             Me.UpdateTopBottom()
         End Sub
 #End Region
@@ -759,9 +785,11 @@ Public Class TxnItemRowViewHeader
         ' Text starts 2 pixels inside the padded area.
         rc2.Offset(2, 0)
 
-        e.Graphics.FillRectangle(New SolidBrush(Me.BackColor), Me.ClientRectangle)
-        e.Graphics.DrawString(Me.Text, Me.Font, _
-            New SolidBrush(Me.ForeColor), rc2, CreateStringFormat)
+        Using bg As New SolidBrush(Me.BackColor), fg As New SolidBrush(Me.ForeColor), fmt As Drawing.StringFormat = CreateStringFormat()
+            e.Graphics.FillRectangle(bg, Me.ClientRectangle)
+            e.Graphics.DrawString(Me.Text, Me.Font, _
+                fg, rc2, fmt)
+        End Using
 
         ' Left and right edges are always raised. Top and bottom edges are raised only at the ends
         ' of the visible block; between rows they are drawn flat.
