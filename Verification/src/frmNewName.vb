@@ -4,11 +4,11 @@ Partial Friend Class frmNewName
         MyBase.New()
         DsDeviceData = ds
         m_deviceid = deviceid
+        m_isTerm = isTerm
         'This call is required by the Windows Form Designer.
         InitializeComponent()
         If isTerm Then
-            ' TextChanged rewrites Label1 with the device wording, so this text lasts only until
-            ' the first edit.
+            ' TextChanged keeps the scan terminal wording when it rewrites Label1.
             Label1.Text = "&Enter New Scan Terminal Name"
         End If
         Base.SetupHelp(Me.HelpProvider, Me)
@@ -17,6 +17,7 @@ Partial Friend Class frmNewName
     End Sub
 
     Dim m_deviceid As String
+    Dim m_isTerm As Boolean
 
     Private Sub frmNewName_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -46,9 +47,8 @@ Partial Friend Class frmNewName
         ' test to see if the device name is appended with a numeric value,
         ' if so, strip it off...
         '
-        For finder = Name.Length - 1 To 0
+        For finder = Name.Length - 1 To 0 Step -1
             If Not IsNumeric(Name.Substring(finder)) Then Exit For
-            finder = CInt(Name.Substring(finder))
             base = Name.Substring(0, finder)
         Next
 
@@ -93,12 +93,13 @@ Partial Friend Class frmNewName
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+        Dim prompt As String = If(m_isTerm, "&Enter New Scan Terminal Name", "&Enter New Device Name")
         If TestNewName(TextBox1.Text) Then
             BtOk.Enabled = True
-            Label1.Text = "&Enter New Device Name"
+            Label1.Text = prompt
         Else
             BtOk.Enabled = False
-            Label1.Text = "Current Name Entered Already In Use" & ControlChars.NewLine & "&Enter New Device Name"
+            Label1.Text = "Current Name Entered Already In Use" & ControlChars.NewLine & prompt
         End If
     End Sub
 
