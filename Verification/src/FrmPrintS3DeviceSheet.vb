@@ -35,8 +35,9 @@ Public Class FrmPrintS3DeviceSheet
     End Sub
 
     Private Sub Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtClose.Click
-        ' The show-keys choice is written to settings only here, so closing the window any other
-        ' way does not keep it.
+        ' The transfer type and show-keys choices are written to settings only here, so closing the
+        ' window any other way does not keep them.
+        My.Settings.TranType = CmbType.SelectedIndex
         My.Settings.MobileKeys = ChShowKeys.Checked
         Close()
     End Sub
