@@ -248,6 +248,7 @@ Partial Public Class FrmRemote
                             ' matches this site and bin.
                             remline = DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, finame, String.Empty, String.Empty)
                         End If
+                        If remline Is Nothing Then Continue For
                         With remline
                             qbd.PackSlipLines.Add(finame, .LineQty, .PrevQty, .Description, val, .Unit)
                             uom = .Unit
@@ -264,7 +265,7 @@ Partial Public Class FrmRemote
                             If BASE.TestSite(st.Site) Then
                                 tstline = qbd.TxnLineTotal.FindRow(txn, finame)
                                 If tstline IsNot Nothing Then
-                                    tstline.ScanQty = val
+                                    tstline.ScanQty += val
                                     With tstline
                                         .RemQty -= val
                                     End With
@@ -273,10 +274,12 @@ Partial Public Class FrmRemote
                             site = AddSiteLineScan(txn, finame, st, bn, connver, val)
                         End If
                         ' The item list takes the serial and lot flags found in the scan file.
-                        With qbd.ItemList.FindByName(finame)
-                            If .HasSerial <> hasSerial Then .HasSerial = hasSerial
-                            If .HasLot <> hasLot Then .HasLot = hasLot
-                        End With
+                        If qbd.ItemList.FindByName(finame) IsNot Nothing Then
+                            With qbd.ItemList.FindByName(finame)
+                                If .HasSerial <> hasSerial Then .HasSerial = hasSerial
+                                If .HasLot <> hasLot Then .HasLot = hasLot
+                            End With
+                        End If
                         If CreateReport Then
                             BASE.GetTxnEntRef(qbd, DsDeviceData.CheckedOut.FindByTxnID(txn), txn, RN, EN)
                             report = BASE.AddReportLine(qbd, RN, finame, val, EN, txn, Me.m_user, uom, _
