@@ -224,6 +224,14 @@ Public Class InventoryCountTests
         Assert.False(db.Settings.TryGetNBC("Q1A$", n))
         Assert.False(db.Settings.TryGetNBC("X12$", n))
         Assert.False(db.Settings.TryGetNBC("Q12", n))
+        ' a retail code between the marks is too long for a count
+        Assert.False(db.Settings.TryGetNBC("Q0012345678905$", n))
+
+        ' the settings file may end with a line break
+        File.WriteAllText(db.Settings.file, "True" & vbTab & "Q" & vbTab & "$" & vbCrLf)
+        db.Settings.Fill(True, AddressOf NoStatus)
+        Assert.True(db.Settings.TryGetNBC("Q7$", n))
+        Assert.Equal(7, n)
     End Sub
 
     <Fact>

@@ -8,7 +8,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The desktop verification program's reports: the item list chosen by the number of custom fields
-''' over the listed transactions, and the packing slip of a scanned sales order.
+''' over the listed transactions, the packing slip of a scanned sales order, and the header they
+''' carry.
 ''' </summary>
 <Collection("Sales order program")>
 Public Class ReportTests
@@ -108,6 +109,22 @@ Public Class ReportTests
         Assert.Contains(lines, Function(l) l.StartsWith("Hardware:Nails 2in" & vbTab & "2" & vbTab & "1" & vbTab))
         ' lines short of their order are on back order
         Assert.Contains("BackOrder: True", lines)
+    End Sub
+
+    ''' <summary>The report header dialog keeps what is typed into it when Save is pressed.</summary>
+    <Fact>
+    Public Sub HeaderTypedIntoTheDialogIsSavedToTheSettings()
+        Globals.AppPath = NewFolder()
+        Globals.base = New SalesOrderBase
+        Using dialog As Form = CType(Activator.CreateInstance(GetType(Globals).Assembly.GetType("Verification.FrmReportHeader"), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, New Object() {Nothing}, Nothing), Form)
+            dialog.Show()
+            Dim company As TextBox = CType(dialog.Controls.Find("TextBox1", True)(0), TextBox)
+            company.Text = "Harbor Supply " & Now.Ticks
+            ' leaving the box for the Save button hands its text to the bound row
+            company.DataBindings(0).WriteValue()
+            dialog.GetType.GetMethod("BtSave_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dialog, New Object() {Nothing, EventArgs.Empty})
+            Assert.Equal(company.Text, CStr(Settings()("HDCompany")))
+        End Using
     End Sub
 
 End Class

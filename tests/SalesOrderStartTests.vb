@@ -72,11 +72,15 @@ Public Class SalesOrderStartTests
             Assert.NotNull(main)
             Assert.IsType(Of SalesOrderBase)(Globals.base)
             Assert.Equal(folder, Globals.AppPath)
+            ' the caption names the company file once the window has read it
             Dim title As String = Nothing
-            main.Invoke(Sub()
-                            title = main.Text
-                            main.Close()
-                        End Sub)
+            Dim until As Date = Now.AddSeconds(20)
+            Do
+                main.Invoke(Sub() title = main.Text)
+                If title.Contains("Company") OrElse Now > until Then Exit Do
+                Thread.Sleep(100)
+            Loop
+            main.Invoke(Sub() main.Close())
             Assert.True(t.Join(20000))
             Assert.Null(err)
             Assert.Contains("Company", title)

@@ -88,6 +88,16 @@ Public Class VerificationDataTests
     End Sub
 
     <Fact>
+    Public Sub ItemReloadFlagsAndUnflagsTheDiscountItems()
+        Dim qbd As New QBData
+        Dim promo As QBData.DiscountItemsRow = qbd.DiscountItems.AddDiscountItemsRow("Promo", False)
+        qbd.DiscountItems.FlagItems()
+        Assert.True(promo.Flag)
+        qbd.DiscountItems.UnFlagItems()
+        Assert.False(promo.Flag)
+    End Sub
+
+    <Fact>
     Public Sub UpdateTxnItemsCarriesAnItemsSerialLotFlagsToItsLines()
         Dim qbd As New QBData
         Dim item As QBData.ItemListRow = qbd.ItemList.AddItemListRow("Widget", "Inventory", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, False, False, False, "")
