@@ -99,7 +99,7 @@ Public Class PropertiesTests
             Assert.True(ds.ItemFilter(0).ItemSer)
             Assert.Equal(Color.FromArgb(n, 0, 0).ToArgb, ds.Color(0).OverBack)
             Assert.Equal(shipVia, ds.Filter(0).ShipVia)
-            Assert.False(ds.SiteFilter.HasFilter("8000000" & n & "-1"))
+            Assert.False(ds.SiteFilter.IsShown("8000000" & n & "-1"))
             Assert.Equal(n, ds.DataCF(0).SavePer)
             Assert.Equal(login, ds.UserSet(0).Login)
             Dim jane As PropertiesData.UsersRow = Assert.Single(ds.Users)

@@ -394,7 +394,7 @@ Partial Friend Class FrmProperties
     End Sub
 
     Private Sub SetSiteFilter(ByVal idx As Integer, ByVal id As String)
-        LBSites.SetItemChecked(idx, DsPropertiesData.SiteFilter.HasFilter(id))
+        LBSites.SetItemChecked(idx, DsPropertiesData.SiteFilter.IsShown(id))
     End Sub
     Private Sub LBSites_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles LBSites.ItemCheck
         Dim sid As String = String.Empty
@@ -405,11 +405,11 @@ Partial Friend Class FrmProperties
 
         End Try
         If LBSites.GetItemChecked(e.Index) = False Then
-            If DsPropertiesData.SiteFilter.HasFilter(sid) = False Then
+            If DsPropertiesData.SiteFilter.IsShown(sid) = False Then
                 DsPropertiesData.SiteFilter.FindByListID(sid).Delete()
             End If
         Else
-            If DsPropertiesData.SiteFilter.HasFilter(sid) Then
+            If DsPropertiesData.SiteFilter.IsShown(sid) Then
                 DsPropertiesData.SiteFilter.AddSiteFilterRow(sid)
             End If
         End If

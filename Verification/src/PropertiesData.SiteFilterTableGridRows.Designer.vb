@@ -315,7 +315,8 @@ Partial Public Class PropertiesData
             Return type
         End Function
         
-        Public ReadOnly Property HasFilter(ByVal id As String) As Boolean
+        '''<summary>True when the site is not one of the rows, which are the sites left out.</summary>
+        Public ReadOnly Property IsShown(ByVal id As String) As Boolean
             Get
                 Return Me.FindByListID(id) Is Nothing
             End Get
