@@ -26,7 +26,7 @@ Partial Public Class FrmRemote
         Dim neweddata As Boolean
         Dim hasSerial As Boolean
         Dim hasLot As Boolean
-        Dim connver As Double
+        Dim conv As Double
         Dim val As Integer
         Dim remline As DeviceData.CheckedOutLinesRow
         Dim tstline As QBData.TxnLineTotalRow
@@ -167,8 +167,8 @@ Partial Public Class FrmRemote
         Dim finame As String = String.Empty
         Dim st As New SiteInfo
         Dim bn As New SiteInfo
-        Dim site As String = String.Empty
-        Dim ssite As String = String.Empty
+        Dim origsite As String = String.Empty
+        Dim origbin As String = String.Empty
         Dim RN As String = String.Empty
         Dim EN As String = String.Empty
         sr.Close()
@@ -221,9 +221,9 @@ Partial Public Class FrmRemote
                         End Try
                         Try
                             ' A missing conversion defaults to 1, so quantities are used unscaled.
-                            connver = CDbl(sline(11))
+                            conv = CDbl(sline(11))
                         Catch ex As Exception
-                            connver = 1
+                            conv = 1
                         End Try
 
                         bn = New SiteInfo
@@ -258,8 +258,8 @@ Partial Public Class FrmRemote
                                 packdata.AddTxnLineRow(txn, finame, sline(3), Nothing, Nothing, Nothing, 0, False, _
                                     sline(4), sline(2), True, .LineQty, .PrevQty, val, .LineQty - .PrevQty - val, _
                                     hasSerial, hasLot, .Unit, .Conversion, QBData.GetSName(finame), .Site, .SiteName, .Bin, .BinName)
-                                site = .Site
-                                ssite = .Bin
+                                origsite = .Site
+                                origbin = .Bin
                             End With
                         Else
                             If BASE.TestSite(st.Site) Then
@@ -271,7 +271,7 @@ Partial Public Class FrmRemote
                                     End With
                                 End If
                             End If
-                            site = AddSiteLineScan(txn, finame, st, bn, connver, val)
+                            origsite = AddSiteLineScan(txn, finame, st, bn, conv, val)
                         End If
                         ' The item list takes the serial and lot flags found in the scan file.
                         If qbd.ItemList.FindByName(finame) IsNot Nothing Then
@@ -283,7 +283,7 @@ Partial Public Class FrmRemote
                         If CreateReport Then
                             BASE.GetTxnEntRef(qbd, DsDeviceData.CheckedOut.FindByTxnID(txn), txn, RN, EN)
                             report = BASE.AddReportLine(qbd, RN, finame, val, EN, txn, Me.m_user, uom, _
-                                connver, st, site, qbd.ItemList.ItemType(finame), bn, ssite)
+                                conv, st, origsite, qbd.ItemList.ItemType(finame), bn, origbin)
                         End If
                     Else
                         ' this is a line that has been assigned to a device but has been cleared to zero , we dont add it to the record
