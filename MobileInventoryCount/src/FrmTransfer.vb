@@ -186,7 +186,7 @@ Public Class FrmTransfer
     Public Overrides Sub Init()
         MyBase.Init()
         ' Only sent exports with numeric names are kept as candidates for deletion.
-        Dim prevmonths As Integer
+        Dim keptexports As Integer
         Dim tranDirs As New List(Of String)
         For Each dir As String In IO.Directory.GetDirectories(outdir)
             If IO.File.Exists(dir & "\sent.txt") Then Try : tranDirs.Add(CLng(IO.Path.GetFileName(dir))) : Catch ex As Exception : End Try
@@ -194,14 +194,14 @@ Public Class FrmTransfer
         ' The names are fixed-width timestamps, so a string sort puts the oldest first.
         tranDirs.Sort()
         Try
-            prevmonths = CInt(GetRegKey("BackupTrans", 5))
+            keptexports = CInt(GetRegKey("BackupTrans", 5))
         Catch ex As Exception
-            prevmonths = 5
+            keptexports = 5
         End Try
-        ' The newest prevmonths sent exports are kept. Example: 7 sent with a setting of 5 deletes
+        ' The newest keptexports sent exports are kept. Example: 7 sent with a setting of 5 deletes
         ' the 2 oldest.
-        If tranDirs.Count > prevmonths Then
-            tranDirs.RemoveRange(tranDirs.Count - prevmonths, prevmonths)
+        If tranDirs.Count > keptexports Then
+            tranDirs.RemoveRange(tranDirs.Count - keptexports, keptexports)
             tranDirs.ForEach(AddressOf DeleteDir)
 
         End If
