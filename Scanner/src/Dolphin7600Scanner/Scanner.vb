@@ -31,26 +31,26 @@ Public Class Scanner
     ''' back to the current setup.
     ''' </summary>
     Private Sub SetSym(ByVal systemdigit As Boolean, ByVal checkdigit As Boolean, ByVal symid As HHP.DataCollection.Decoding.SymID)
-        Dim c128 As New HHP.DataCollection.Decoding.SymbologyConfig(symid)
+        Dim config As New HHP.DataCollection.Decoding.SymbologyConfig(symid)
 
-        c128.mask = HHP.DataCollection.Decoding.BitMask.Flags
+        config.mask = HHP.DataCollection.Decoding.BitMask.Flags
         ' Reading the current setup first means the change below keeps the symbology's other flag
         ' bits and alters only the ones named here.
-        c128.ReadConfig(HHP.DataCollection.Decoding.SetupType.Current)
+        config.ReadConfig(HHP.DataCollection.Decoding.SetupType.Current)
         If (systemdigit = True) Then
-            c128.flags = c128.flags Or HHP.DataCollection.Decoding.SymFlags.TranslateOption Or HHP.DataCollection.Decoding.SymFlags.EnableSystemDigit
+            config.flags = config.flags Or HHP.DataCollection.Decoding.SymFlags.TranslateOption Or HHP.DataCollection.Decoding.SymFlags.EnableSystemDigit
         Else
             ' Clears both bits together. A system digit without the translate option is never
             ' produced.
-            c128.flags = c128.flags And Not (HHP.DataCollection.Decoding.SymFlags.TranslateOption Or HHP.DataCollection.Decoding.SymFlags.EnableSystemDigit)
+            config.flags = config.flags And Not (HHP.DataCollection.Decoding.SymFlags.TranslateOption Or HHP.DataCollection.Decoding.SymFlags.EnableSystemDigit)
         End If
 
         If (checkdigit = True) Then
-            c128.flags = c128.flags Or HHP.DataCollection.Decoding.SymFlags.EnableAndTransmitCheckDigit
+            config.flags = config.flags Or HHP.DataCollection.Decoding.SymFlags.EnableAndTransmitCheckDigit
         Else
-            c128.flags = c128.flags And Not HHP.DataCollection.Decoding.SymFlags.EnableAndTransmitCheckDigit
+            config.flags = config.flags And Not HHP.DataCollection.Decoding.SymFlags.EnableAndTransmitCheckDigit
         End If
-        c128.WriteConfig()
+        config.WriteConfig()
 
     End Sub
 
