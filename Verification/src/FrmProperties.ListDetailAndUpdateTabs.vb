@@ -281,42 +281,42 @@ Partial Friend Class FrmProperties
                 ' Otherwise the multi-currency group is shown without loading anything.
                 If DsQbData.QBFileInfo(0).XmlMajor > 2 Then
                     Try
-                    If base.Open(DsQbData.QBFileInfo(0).QBFilePath, My.Settings.LastCompanyID, False) Then
-                        If base.UsesMultiCurrency Then
-                            ' Saved accounts are filled before the live list, and currencies
-                            ' are updated last.
-                            If My.Settings.TxnAccounts Is Nothing Then My.Settings.TxnAccounts = New Specialized.StringDictionary
-                            DsAccount.Fill(My.Settings.TxnAccounts)
-                            DsAccount.Fill(base.GetAccountList(DsQbData))
-                            DsAccount.UpdateCurrencies(base.GetCurrencyList(DsQbData))
+                        If base.Open(DsQbData.QBFileInfo(0).QBFilePath, My.Settings.LastCompanyID, False) Then
+                            If base.UsesMultiCurrency Then
+                                ' Saved accounts are filled before the live list, and currencies
+                                ' are updated last.
+                                If My.Settings.TxnAccounts Is Nothing Then My.Settings.TxnAccounts = New Specialized.StringDictionary
+                                DsAccount.Fill(My.Settings.TxnAccounts)
+                                DsAccount.Fill(base.GetAccountList(DsQbData))
+                                DsAccount.UpdateCurrencies(base.GetCurrencyList(DsQbData))
 
-                            GrNewTxnAccs.Enabled = True
-                            GrNewTxnAccs.Visible = True
-                            GrNewTxnAcc.Enabled = False
-                            GrNewTxnAcc.Visible = False
+                                GrNewTxnAccs.Enabled = True
+                                GrNewTxnAccs.Visible = True
+                                GrNewTxnAcc.Enabled = False
+                                GrNewTxnAcc.Visible = False
+                            Else
+                                ' SetReportingTab can only select a saved account that is already
+                                ' in this combo.
+                                CmbNewTxnAcc.Items.AddRange(base.GetAccountList(DsQbData).ToArray)
+                                GrNewTxnAcc.Enabled = True
+                                GrNewTxnAcc.Visible = True
+                                GrNewTxnAccs.Enabled = False
+                                GrNewTxnAccs.Visible = False
+                            End If
                         Else
-                            ' SetReportingTab can only select a saved account that is already
-                            ' in this combo.
-                            CmbNewTxnAcc.Items.AddRange(base.GetAccountList(DsQbData).ToArray)
-                            GrNewTxnAcc.Enabled = True
-                            GrNewTxnAcc.Visible = True
+                            ' The company could not be opened, so the multi-currency group is
+                            ' shown but disabled.
+                            GrNewTxnAccs.Visible = True
+                            GrNewTxnAcc.Visible = False
+                            GrNewTxnAcc.Enabled = False
                             GrNewTxnAccs.Enabled = False
-                            GrNewTxnAccs.Visible = False
                         End If
-                    Else
-                        ' The company could not be opened, so the multi-currency group is
-                        ' shown but disabled.
-                        GrNewTxnAccs.Visible = True
-                        GrNewTxnAcc.Visible = False
-                        GrNewTxnAcc.Enabled = False
-                        GrNewTxnAccs.Enabled = False
-                    End If
 
                     Catch ex As Exception
 
                     Finally
-                    ' Close is called whether or not Open succeeded.
-                    base.Close()
+                        ' Close is called whether or not Open succeeded.
+                        base.Close()
                     End Try
                 Else
                     GrNewTxnAccs.Visible = True

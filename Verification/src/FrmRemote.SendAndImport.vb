@@ -421,20 +421,20 @@ Partial Public Class FrmRemote
            qbd.ItemList.GetChanges IsNot Nothing Then
             DbConn.Open()
             Try
-            If qbd.ItemList.GetChanges IsNot Nothing Then
-                ' UpdateTxnItems runs before the adapter writes the item list.
-                qbd.ItemList.UpdateTxnItems()
-                DAItemList.Update(qbd.ItemList)
-            End If
-            If qbd.Update.GetChanges IsNot Nothing Then
-                DAUpdates.Update(qbd.Update)
-                ' UpdateLI is cleared up only after Update has been written.
-                qbd.UpdateLI.ClearUp()
-            End If
-            ' GetChanges is checked again here, after ClearUp may have changed UpdateLI while
-            ' Update was being written.
-            If qbd.UpdateLI.GetChanges IsNot Nothing Then DAUpdateLI.Update(qbd.UpdateLI)
-            If qbd.LineDetailData.GetChanges IsNot Nothing Then DALIDetail.Update(qbd.LineDetailData)
+                If qbd.ItemList.GetChanges IsNot Nothing Then
+                    ' UpdateTxnItems runs before the adapter writes the item list.
+                    qbd.ItemList.UpdateTxnItems()
+                    DAItemList.Update(qbd.ItemList)
+                End If
+                If qbd.Update.GetChanges IsNot Nothing Then
+                    DAUpdates.Update(qbd.Update)
+                    ' UpdateLI is cleared up only after Update has been written.
+                    qbd.UpdateLI.ClearUp()
+                End If
+                ' GetChanges is checked again here, after ClearUp may have changed UpdateLI while
+                ' Update was being written.
+                If qbd.UpdateLI.GetChanges IsNot Nothing Then DAUpdateLI.Update(qbd.UpdateLI)
+                If qbd.LineDetailData.GetChanges IsNot Nothing Then DALIDetail.Update(qbd.LineDetailData)
             Finally
                 DbConn.Close()
             End Try

@@ -725,23 +725,23 @@ Partial Public Class FrmS3Remote
         Dim RetrieveList As New List(Of ListViewItem)
         Busy = True
         Try
-        ' Rows are collected first, so the CheckedOut table is not being enumerated while GetTxn
-        ' runs.
-        For Each row As DeviceData.CheckedOutRow In DsDeviceData.CheckedOut
-            Dim device As CloudDevice = m_devices.FindBySerial(row.DeviceID)
-            If Not device Is Nothing Then
-                If GetStatus(row.TxnID, row.RefN, device) = "Returned" Then
-                    RetrieveList.Add(New ListViewItem(New String() {row.TxnID, row.RefN, "Returned"}) With {.Tag = device})
+            ' Rows are collected first, so the CheckedOut table is not being enumerated while
+            ' GetTxn runs.
+            For Each row As DeviceData.CheckedOutRow In DsDeviceData.CheckedOut
+                Dim device As CloudDevice = m_devices.FindBySerial(row.DeviceID)
+                If Not device Is Nothing Then
+                    If GetStatus(row.TxnID, row.RefN, device) = "Returned" Then
+                        RetrieveList.Add(New ListViewItem(New String() {row.TxnID, row.RefN, "Returned"}) With {.Tag = device})
+                    End If
+
+
                 End If
-
-
-            End If
-        Next
-        For Each item As ListViewItem In RetrieveList
-            GetTxn(item, CType(item.Tag, CloudDevice))
-        Next
-        ' A second reload happens only when something was retrieved.
-        If RetrieveList.Count > 0 Then BtRefresh_Click(Nothing, Nothing)
+            Next
+            For Each item As ListViewItem In RetrieveList
+                GetTxn(item, CType(item.Tag, CloudDevice))
+            Next
+            ' A second reload happens only when something was retrieved.
+            If RetrieveList.Count > 0 Then BtRefresh_Click(Nothing, Nothing)
 
         Finally
             Busy = False
