@@ -2518,8 +2518,6 @@ Partial Public Class DBMobileInv
             Try
                 sw = New IO.StreamWriter(NextFile)
                 sw.Write(sb.ToString)
-            Catch ex as Exception
-                Throw
             Finally
                 If (Not sw Is Nothing) Then
                     sw.Close

@@ -133,8 +133,6 @@ Public Class FileXmlDocument
         Try
             s = New StreamWriter(pathname, false)
             s.Write(content)
-        Catch ex As Exception
-            Throw
         Finally
             Try
                 s.Close()

@@ -274,8 +274,9 @@ Partial Public Class FrmRemote
                             origsite = AddSiteLineScan(txn, finame, st, bn, conv, val)
                         End If
                         ' The item list takes the serial and lot flags found in the scan file.
-                        If qbd.ItemList.FindByName(finame) IsNot Nothing Then
-                            With qbd.ItemList.FindByName(finame)
+                        Dim ItemRow As QBData.ItemListRow = qbd.ItemList.FindByName(finame)
+                        If ItemRow IsNot Nothing Then
+                            With ItemRow
                                 If .HasSerial <> hasSerial Then .HasSerial = hasSerial
                                 If .HasLot <> hasLot Then .HasLot = hasLot
                             End With

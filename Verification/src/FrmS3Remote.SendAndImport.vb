@@ -485,8 +485,8 @@ Partial Public Class FrmS3Remote
         Else
             Globals.DbConn.Open()
             Try
-                ' UpdateTxnItems runs before ItemList is saved, so its changes are written in the same
-                ' update.
+                ' UpdateTxnItems runs before ItemList is saved, so its changes are written in the
+                ' same update.
                 If qbd.ItemList.GetChanges IsNot Nothing Then
                     qbd.ItemList.UpdateTxnItems()
                     Me.DAItemList.Update(qbd.ItemList)

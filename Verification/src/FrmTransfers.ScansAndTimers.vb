@@ -304,8 +304,9 @@ Partial Friend Class FrmTransfers
 
                         ' check to see if item is serialized or lot tracked
 
-                        If qbd.ItemList.FindByName(iname) IsNot Nothing Then
-                            With qbd.ItemList.FindByName(iname)
+                        Dim ItemRow As QBData.ItemListRow = qbd.ItemList.FindByName(iname)
+                        If ItemRow IsNot Nothing Then
+                            With ItemRow
                                 ' The flags read from the file overwrite the item list, so later
                                 ' LI lines and lookups see them.
                                 If .HasSerial <> hasSerial Then

@@ -32,11 +32,7 @@ Public Class RemoteDevice
         Return contents
     End Function
     Private Sub WritePutFile(ByVal file As String, ByVal out As String)
-        Try
-            RaiseEvent PutFtpFileText(file, out)
-        Catch ex As Exception
-            Throw
-        End Try
+        RaiseEvent PutFtpFileText(file, out)
     End Sub
     Private Sub DoBeginFtp()
         RaiseEvent BeginUpdate()
@@ -130,9 +126,7 @@ Public Class RemoteDevice
         End Get
         Set(ByVal value As String)
             If m_name = value Then Exit Property
-            If SetName(value) Then
-                m_name = value.Trim
-            End If
+            SetName(value)
         End Set
     End Property
     Public ReadOnly Property HasName() As Boolean
@@ -247,8 +241,6 @@ Public Class RemoteDevice
             Catch ex As Exception
             End Try
             WritePutFile(name, content)
-        Catch ex As Exception
-            Throw
         Finally
             DoEndFtp()
         End Try
