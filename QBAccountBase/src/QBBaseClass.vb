@@ -531,11 +531,11 @@ Public Class QBBaseClass
             itemq.IncludeRetElementList.Add("FullName")
             itemq.IncludeRetElementList.Add("TimeModified")
             itemq.IncludeRetElementList.Add("DataExtRet")
-            If (QBD.QBFileInfo(0).XmlMajor >= 7) Then itemq.IncludeRetElementList.Add("UnitOfMeasureSetRef")
-            If HasBarcodeField Then
-                itemq.IncludeRetElementList.Add("BarCodeValue")
+            If (QBD.QBFileInfo(0).XmlMajor >= 7) Then
+                itemq.IncludeRetElementList.Add("UnitOfMeasureSetRef")
                 itemq.IncludeRetElementList.Add("ManufacturerPartNumber")
             End If
+            If HasBarcodeField Then itemq.IncludeRetElementList.Add("BarCodeValue")
         End If
         If (ReloadItems = False) Then
             itemq.ORListQueryWithOwnerIDAndClass.ListWithClassFilter.FromModifiedDate.SetValue(LastItem, False)
@@ -1356,10 +1356,12 @@ Public Class QBBaseClass
         Dim req As IMsgSetRequest = Sess.CreateMsgSetRequest(QBD.QBFileInfo(0).Country, CType(QBD.QBFileInfo(0).XmlMajor, Int16), CType(QBD.QBFileInfo(0).XmlMinor, Int16))
         Dim itemq As IItemSalesTaxQuery = req.AppendItemSalesTaxQueryRq
         If (QBD.QBFileInfo(0).XmlMajor >= 4) Then 'Handle request for older QuickBooks
-            itemq.ORListQueryWithOwnerIDAndClass.ListWithClassFilter.MaxReturned.SetValue(MAX_ITEMS)
-            itemq.iterator.SetValue(ENiterator.itStart)
             itemq.IncludeRetElementList.Add("Name")
             itemq.IncludeRetElementList.Add("TimeModified")
+        End If
+        If (QBD.QBFileInfo(0).XmlMajor > 4) Then
+            itemq.ORListQueryWithOwnerIDAndClass.ListWithClassFilter.MaxReturned.SetValue(MAX_ITEMS)
+            itemq.iterator.SetValue(ENiterator.itStart)
         End If
         itemq.OwnerIDList.Add("0")
         If (ReloadItems = False) Then

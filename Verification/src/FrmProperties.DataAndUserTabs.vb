@@ -475,9 +475,9 @@ Partial Class FrmProperties
     Private Sub BtUserRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtUserRemove.Click
         Dim u As String = Me.TxtUserName.Text.Trim
         Try
-            ' The list index is used as the Users row index. A name not in the list gives -1, and
-            ' the throw is swallowed.
-            Me.DsPropertiesData.Users.Item(Me.LstUsers.FindStringExact(u)).Delete()
+            ' The row is found by name, since removed rows stay in the table and no longer match
+            ' the list index. A name not in the table gives Nothing, and the throw is swallowed.
+            Me.DsPropertiesData.Users.FindByName(u).Delete()
             Me.LstUsers.SelectedIndex = -1
             ' The name is typed back in after the selection is cleared, so the same user can be
             ' added again at once.
@@ -489,7 +489,7 @@ Partial Class FrmProperties
         Dim u As String = Me.TxtUserName.Text.Trim
 
         Try
-            Me.DsPropertiesData.Users.Item(Me.LstUsers.FindStringExact(u)).Password = 0
+            Me.DsPropertiesData.Users.FindByName(u).Password = 0
         Catch ex As Exception
         End Try
     End Sub
@@ -499,7 +499,12 @@ Partial Class FrmProperties
             ' left empty.
             Me.TxtUserDisplay.Text = CStr(Me.m_dspcnt)
         Else
-            Me.m_dspcnt = CInt(Me.TxtUserDisplay.Text)
+            Try
+                Me.m_dspcnt = CInt(Me.TxtUserDisplay.Text)
+            Catch ex As OverflowException
+                ' A number outside 0 to 255 goes back to the last accepted value as well.
+                Me.TxtUserDisplay.Text = CStr(Me.m_dspcnt)
+            End Try
         End If
     End Sub
 

@@ -29,6 +29,7 @@ Partial Friend Class FrmProperties
                         ' Discards bytes that arrived before the test started, so they are not
                         ' shown as a scan.
                         ComPort.DiscardInBuffer()
+                        portout = String.Empty
                         TxtScanText.Focus()
                         BtScanTest.Text = "Stop"
                     Catch ex As Exception
@@ -61,12 +62,12 @@ Partial Friend Class FrmProperties
     End Sub
 
     Private Sub ComIn(ByVal s As String)
-        portout = s
+        portout &= s
         If ChCRLF.Checked Then
             SendScan()
         Else
-            ' Without CR/LF there is no end marker. Every chunk resets the countdown to 10 ticks,
-            ' so the scan is sent only after 10 ticks with no new data.
+            ' Without CR/LF there is no end marker. Every chunk is added to portout and resets the
+            ' countdown to 10 ticks, so the scan is sent only after 10 ticks with no new data.
             counter = 10
             ScanTimer.Enabled = True
         End If
@@ -101,8 +102,14 @@ Partial Friend Class FrmProperties
         Next
         ' After the For loop, i is one past the last value used, so this picks the final element.
         ' With a single element the loop does not run and i stays 0. A trailing newline leaves an
-        ' empty element, and TextChanged ignores that.
-        TxtScanText.Text = t(i)
+        ' empty element, and TextChanged ignores that. With CR/LF on, the final element is kept in
+        ' portout until the rest of its line arrives.
+        If ChCRLF.Checked Then
+            portout = t(i)
+        Else
+            TxtScanText.Text = t(i)
+            portout = String.Empty
+        End If
         If ChSendAck.Checked Then ComPort.Write(Chr(6))
 
     End Sub

@@ -351,6 +351,7 @@ Partial Public Class FrmRemote
                         If ((txnlines(i).LineQty >= 0) AndAlso (num >= qty)) OrElse ((txnlines(i).LineQty <= 0) AndAlso (num <= qty)) Then
                             txnlines(i).ScanQty += qty / txnlines(i).Conversion
                             BASE.SetLineStatus(txnlines(i))
+                            qty = 0
                             Exit For
                         Else
                             txnlines(i).ScanQty += num / txnlines(i).Conversion

@@ -359,10 +359,10 @@ Partial Friend Class MainForm
 
     ' Sends data from the com port out to the form in the text box
     Private Sub ComScannerDetailIn(ByVal s As String)
-        portout = s
+        portout &= s
         If m_BreakCRLF = False Then
-            ' Without CRLF framing, each burst restarts a 10-tick countdown. The data is handled
-            ' only after the port has gone quiet for 10 ticks.
+            ' Without CRLF framing, each burst is added to portout and restarts a 10-tick
+            ' countdown. The data is handled only after the port has gone quiet for 10 ticks.
             counter = 10
             DetailScanTimer.Enabled = True
         Else
@@ -397,8 +397,14 @@ Partial Friend Class MainForm
         For cnt = 0 To (STRs.GetLength(0) - 2)
             DoScan(STRs(cnt))
         Next
-        ' The piece after the last CRLF is scanned as well, even if no terminator followed it.
-        DoScan(STRs(cnt))
+        ' Without CRLF framing the piece after the last CRLF is scanned as well, even if no
+        ' terminator followed it. With it, the piece is kept in portout until its CRLF arrives.
+        If m_BreakCRLF Then
+            portout = STRs(cnt)
+        Else
+            DoScan(STRs(cnt))
+            portout = String.Empty
+        End If
         If m_SendAck Then
             ' ASCII ACK (6) tells the scanner the batch was taken.
             ComScannerDetail.Write(Chr(6))
@@ -632,7 +638,7 @@ Partial Friend Class MainForm
                     If RowPS Is Nothing Then
                         DsQbData.PackSlipLIDetail.AddPackSlipLIDetailRow(ItemRow.Name, scan, NQty)
                     Else
-                        RowPS.Qty = NQty
+                        RowPS.Qty += NQty
                     End If
                 End If
             Else

@@ -228,20 +228,22 @@ Partial Friend Class MainForm
 
         'Update Changes
         DbConn.Open()
-        If Not DsQbData.ItemList.GetChanges Is Nothing Then DAItemList.Update(DsQbData.ItemList)
-        If Not DsQbData.UOM.GetChanges Is Nothing Then DAUom.Update(DsQbData.UOM)
-        If Not DsQbData.LineDetailData.GetChanges Is Nothing Then DALIDetail.Update(DsQbData.LineDetailData)
-        ' Update is written before UpdateLI so DAUpdates_RowUpdated has given the UpdateLI rows
-        ' their new parent IDs before DAUpdateLI writes them.
-        If Not DsQbData.Update.GetChanges Is Nothing Then
-            DAUpdates.Update(DsQbData.Update)
-            DsQbData.UpdateLI.ClearUp()
-        End If
-        If Not DsQbData.UpdateLI.GetChanges Is Nothing Then
-            DAUpdateLI.Update(DsQbData.UpdateLI)
-        End If
-
-        DbConn.Close()
+        Try
+            If Not DsQbData.ItemList.GetChanges Is Nothing Then DAItemList.Update(DsQbData.ItemList)
+            If Not DsQbData.UOM.GetChanges Is Nothing Then DAUom.Update(DsQbData.UOM)
+            If Not DsQbData.LineDetailData.GetChanges Is Nothing Then DALIDetail.Update(DsQbData.LineDetailData)
+            ' Update is written before UpdateLI so DAUpdates_RowUpdated has given the UpdateLI rows
+            ' their new parent IDs before DAUpdateLI writes them.
+            If Not DsQbData.Update.GetChanges Is Nothing Then
+                DAUpdates.Update(DsQbData.Update)
+                DsQbData.UpdateLI.ClearUp()
+            End If
+            If Not DsQbData.UpdateLI.GetChanges Is Nothing Then
+                DAUpdateLI.Update(DsQbData.UpdateLI)
+            End If
+        Finally
+            DbConn.Close()
+        End Try
 saved:
         ' AcceptChanges comes only after every adapter has written. It clears the Original
         ' versions, so later GetChanges calls and the delete quantity in BtLIDelete_Click count
@@ -420,13 +422,15 @@ saved:
         If Not DsQbData.HasChanges Then Exit Sub
         If Not DsQbData.Update.GetChanges Is Nothing Then
             DbConn.Open()
-            DAUpdates.Update(DsQbData.Update)
-            ' UpdateLI is cleaned up only after DAUpdates has written, so the new IDs are already
-            ' mapped.
-            DsQbData.UpdateLI.ClearUp()
-            DAUpdateLI.Update(DsQbData.UpdateLI)
-
-            DbConn.Close()
+            Try
+                DAUpdates.Update(DsQbData.Update)
+                ' UpdateLI is cleaned up only after DAUpdates has written, so the new IDs are already
+                ' mapped.
+                DsQbData.UpdateLI.ClearUp()
+                DAUpdateLI.Update(DsQbData.UpdateLI)
+            Finally
+                DbConn.Close()
+            End Try
         End If
         DsQbData.AcceptChanges()
     End Sub
@@ -454,11 +458,14 @@ saved:
         If DsQbData.HasChanges Then
             If Not DsQbData.Update.GetChanges Is Nothing Then
                 DbConn.Open()
-                DAUpdates.Update(DsQbData.Update)
-                DsQbData.UpdateLI.ClearUp()
-                DAUpdateLI.Update(DsQbData.UpdateLI)
-                DALIDetail.Update(DsQbData.LineDetailData)
-                DbConn.Close()
+                Try
+                    DAUpdates.Update(DsQbData.Update)
+                    DsQbData.UpdateLI.ClearUp()
+                    DAUpdateLI.Update(DsQbData.UpdateLI)
+                    DALIDetail.Update(DsQbData.LineDetailData)
+                Finally
+                    DbConn.Close()
+                End Try
 
             End If
             DsQbData.AcceptChanges()
