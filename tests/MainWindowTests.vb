@@ -8,7 +8,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The desktop verification program's main window on a copy of the example company file: fetching
-''' sales orders, scanning them (barcodes, names, serial numbers), Done and Cancel, the update
+''' sales orders, scanning them (barcodes, names, serial and lot numbers, a serial scanner's reads), Done and Cancel, the update
 ''' messages, and the window's start, menus and frame messages.
 ''' </summary>
 <Collection("Sales order program")>
@@ -27,6 +27,7 @@ Public Class MainWindowTests
         cfg("AutoUpdate") = False
         cfg("UpdateType") = CShort(UpdateType.Print)
         cfg("LidSerial") = False
+        cfg("LidLot") = False
         cfg("QtyBarcode") = False
         cfg("LoginOn") = False
         cfg("ScSerial") = False
@@ -361,6 +362,43 @@ Public Class MainWindowTests
         Click(f, "BtDone_Click")
         Assert.Equal(1.0, CDbl(Scalar("SELECT SUM(Qty) FROM ScanData")))
         Assert.Empty(Data(f).Update)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ALotScannedAgainAddsUpOnTheLineAndOnThePackingSlip()
+        Dim folder As String = Nothing
+        Dim f As Form = StartNew(folder)
+        Settings()("LidLot") = True
+        [Call](f, "LoadSettings")
+        Fetch(f)
+        OpenOrder(f, "1001")
+        Scan(f, "Hammer")
+        CType(Member(f, "Tabs"), TabControl).SelectedTab = CType(Member(f, "TabPageLineItems"), TabPage)
+        Application.DoEvents()
+        Assert.True(CType(Member(f, "RBLILot"), RadioButton).Checked)
+        Dim qty As NumericUpDown = CType(Member(f, "NUDLIQty"), NumericUpDown)
+        qty.Value = 2
+        [Call](f, "ScanLITextChanged", "LOT-7")
+        qty.Value = 3
+        [Call](f, "ScanLITextChanged", "LOT-7")
+        Assert.Equal(5.0, Assert.Single(Data(f).LineDetailData).Qty)
+        Assert.Equal(5.0, Data(f).PackSlipLIDetail.FindBy_ItemValue("Hardware:Hammer", "LOT-7").Qty)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ASerialScanThatArrivesInPiecesIsScannedWhole()
+        Dim folder As String = Nothing
+        Dim f As Form = StartNew(folder)
+        Fetch(f)
+        OpenOrder(f, "1001")
+        ' a scanner that ends each scan with CR/LF, its scan read from the port in two pieces
+        f.GetType.GetField("m_BreakCRLF", Flags).SetValue(f, True)
+        [Call](f, "ComScannerDetailIn", "Ham")
+        [Call](f, "ComScannerDetailIn", "mer" & vbCrLf)
+        Assert.Empty(Data(f).ScanErrors)
+        Assert.Equal(1.0, Total(f, "Hardware:Hammer").ScanQty)
         f.Close()
     End Sub
 

@@ -7,7 +7,8 @@ Imports Xunit
 ''' <summary>
 ''' The Properties dialog (Verification's FrmProperties) as the main window opens it: what it saves (the
 ''' settings and the Users table) loads again after a restart, and the main window takes its column
-''' choices; the serial scan test fails as its own error path does when the port can't be opened.
+''' choices; the users page changes the user it names; the serial scan test shows a scan read in pieces
+''' whole, and fails as its own error path does when the port can't be opened.
 ''' </summary>
 <Collection("Sales order program")>
 Public Class PropertiesTests
@@ -177,6 +178,46 @@ Public Class PropertiesTests
             For i As Integer = 0 To 7
                 Assert.Equal(all OrElse i = 0 OrElse i = 4, pages(i))
             Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheUsersPageChangesTheUserNamedAfterARemovalAndKeepsTheDisplayCountInAByte()
+        NewMainForm().Dispose()
+        Using f As Form = OpenProperties()
+            Dim ds As PropertiesData = CType(Member(f, "DsPropertiesData"), PropertiesData)
+            For Each u As String In New String() {"Amy", "Bob", "Cy"}
+                ds.Users.AddUsersRow(u, 7, True, False, False, False, False, False, False, False)
+            Next
+            ds.Users.AcceptChanges() ' as loaded from the database
+            Dim name As TextBox = CType(Member(f, "TxtUserName"), TextBox)
+            name.Text = "Amy"
+            Click(f, "BtUserRemove_Click")
+            name.Text = "Cy"
+            Click(f, "BtUserClearPassword_Click")
+            Assert.Equal(0, ds.Users.FindByName("Cy").Password)
+            Assert.Equal(7, ds.Users.FindByName("Bob").Password)
+            Click(f, "BtUserRemove_Click")
+            Assert.NotNull(ds.Users.FindByName("Bob"))
+            Assert.Null(ds.Users.FindByName("Cy"))
+
+            Dim display As TextBox = CType(Member(f, "TxtUserDisplay"), TextBox)
+            display.Text = "12"
+            display.Text = "300"
+            Assert.Equal("12", display.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASerialScanSplitOverSeveralReadsIsShownWhole()
+        NewMainForm().Dispose()
+        Using f As Form = OpenProperties()
+            CType(Member(f, "RbScannerSerial"), RadioButton).Checked = True
+            CType(Member(f, "ChCRLF"), CheckBox).Checked = True
+            Dim read As MethodInfo = f.GetType().GetMethod("ComIn", BindingFlags.Instance Or BindingFlags.NonPublic)
+            read.Invoke(f, New Object() {"ITE"})
+            read.Invoke(f, New Object() {"M1" & vbNewLine})
+            Assert.Equal("ITEM1", CType(Member(f, "TxtScanTextHistory"), TextBox).Text.Trim)
         End Using
     End Sub
 
