@@ -136,6 +136,8 @@ Public Class LocalTransferTests
         t.Scan("0123456789012", 3)
         t.Save(hh.Completed)
         transfer.Ready(hh.GetTxns)
+        ' and a line of an item that the order does not hold, which is passed over
+        File.AppendAllText(t.File, File.ReadAllLines(t.File)(1).Replace("Widget", "Gloves") & vbCrLf)
 
         CType(m_form, Object).RefreshDisplay()
         Dim item As ListViewItem = List("LVTxnsOut").Items(0)

@@ -251,13 +251,21 @@ Partial Friend Class FrmTransfers
                             co = DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, iname, fromsite.Site, String.Empty)
                             If co Is Nothing Then
                                 'search for line with line site, and unspecified bin
-                                co = DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, iname, fromsite.Site, qbd.Sites.FindUnassignedBin(fromsite.Site).ListID)
+                                ' Without sites there is no Unassigned bin or Unspecified Site: the
+                                ' lookups that need one throw, and co stays Nothing.
+                                Try
+                                    co = DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, iname, fromsite.Site, qbd.Sites.FindUnassignedBin(fromsite.Site).ListID)
+                                Catch ex As Exception
+                                End Try
                                 If co Is Nothing Then
                                     ' Search for line without site or bin assignment
                                     co = DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, iname, String.Empty, String.Empty)
                                     If co Is Nothing Then
-                                        Dim sn As QBData.SitesRow = qbd.Sites.FindUnspecifiedSite
-                                        co = DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, iname, sn.ListID, qbd.Sites.FindUnassignedBin(sn.ListID).ListID)
+                                        Try
+                                            Dim sn As QBData.SitesRow = qbd.Sites.FindUnspecifiedSite
+                                            co = DsDeviceData.CheckedOutLines.FindByTxnID_ItemSiteBin(txn, iname, sn.ListID, qbd.Sites.FindUnassignedBin(sn.ListID).ListID)
+                                        Catch ex As Exception
+                                        End Try
                                     End If
                                 End If
                             End If
