@@ -8,8 +8,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The desktop verification program's main window on a copy of the example company file: fetching
-''' sales orders, scanning them (barcodes, names, serial and lot numbers, a serial scanner's reads), Done and Cancel, the update
-''' messages, and the window's start, menus and frame messages.
+''' sales orders, scanning them (barcodes, names, serial and lot numbers, a serial scanner's reads), Done
+''' and Cancel, the update messages, and the window's start, menus and frame messages.
 ''' </summary>
 <Collection("Sales order program")>
 Public Class MainWindowTests
@@ -149,6 +149,20 @@ Public Class MainWindowTests
         [Call](f, "DoScan", code)
     End Sub
 
+    ''' <summary>A new window with serial or lot detail on (setting), order 1001 open, a hammer scanned and the line-items tab shown.</summary>
+    Private Shared Function StartOnLineItems(ByVal setting As String) As Form
+        Dim folder As String = Nothing
+        Dim f As Form = StartNew(folder)
+        Settings()(setting) = True
+        [Call](f, "LoadSettings")
+        Fetch(f)
+        OpenOrder(f, "1001")
+        Scan(f, "Hammer")
+        CType(Member(f, "Tabs"), TabControl).SelectedTab = CType(Member(f, "TabPageLineItems"), TabPage)
+        Application.DoEvents()
+        Return f
+    End Function
+
     Private Shared Function Total(ByVal f As Form, ByVal item As String) As QBData.TxnLineTotalRow
         Return CType(Data(f).TxnLineTotal.Select("Name = '" & item & "'")(0), QBData.TxnLineTotalRow)
     End Function
@@ -253,15 +267,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub DeletingASerialNumberDropsItAndItsErrors()
-        Dim folder As String = Nothing
-        Dim f As Form = StartNew(folder)
-        Settings()("LidSerial") = True
-        [Call](f, "LoadSettings")
-        Fetch(f)
-        OpenOrder(f, "1001")
-        Scan(f, "Hammer")
-        CType(Member(f, "Tabs"), TabControl).SelectedTab = CType(Member(f, "TabPageLineItems"), TabPage)
-        Application.DoEvents()
+        Dim f As Form = StartOnLineItems("LidSerial")
         [Call](f, "ScanLITextChanged", "SN-1")
         [Call](f, "ScanLITextChanged", "SN-1")
         Assert.Single(Data(f).ScanErrors)
@@ -367,15 +373,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub ALotScannedAgainAddsUpOnTheLineAndOnThePackingSlip()
-        Dim folder As String = Nothing
-        Dim f As Form = StartNew(folder)
-        Settings()("LidLot") = True
-        [Call](f, "LoadSettings")
-        Fetch(f)
-        OpenOrder(f, "1001")
-        Scan(f, "Hammer")
-        CType(Member(f, "Tabs"), TabControl).SelectedTab = CType(Member(f, "TabPageLineItems"), TabPage)
-        Application.DoEvents()
+        Dim f As Form = StartOnLineItems("LidLot")
         Assert.True(CType(Member(f, "RBLILot"), RadioButton).Checked)
         Dim qty As NumericUpDown = CType(Member(f, "NUDLIQty"), NumericUpDown)
         qty.Value = 2
