@@ -401,6 +401,55 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub TheLineItemsRowViewEmptiesWhenItsRowIsCleared()
+        Dim v As New TxnItemRowView
+        Dim col As New TxnItemRowViewColumn
+        col.DataColumn = "Name"
+        col.DefaultValue = "-"
+        v.Items.Add(col)
+        Dim t As New DataTable
+        t.Columns.Add("Name")
+        v.Data = t.Rows.Add("Hardware:Hammer")
+        Dim value As Control = CType(Member(v, "Pan"), TableLayoutPanel).GetControlFromPosition(1, 0)
+        Assert.Equal("Hardware:Hammer", value.Text)
+        v.Data = Nothing
+        Assert.Equal("-", value.Text)
+    End Sub
+
+    ''' <summary>
+    ''' QuickBooks without the company file open: Yes to the question tries again (the file is open
+    ''' by then) and fetches; a new company id is not written without a connection.
+    ''' </summary>
+    <Fact>
+    Public Sub YesToTheConnectQuestionTriesAgainAndNoConnectionWritesNoNewID()
+        Dim folder As String = Nothing
+        Dim f As Form = StartNew(folder)
+        Dim company As String = Environment.GetEnvironmentVariable("QB_COMPANY_FILE")
+        Environment.SetEnvironmentVariable("QB_COMPANY_FILE", Nothing)
+        Dim asked As Integer = 0
+        Answer(Sub(w)
+                   CallByName(w, "FromDate", CallType.Let, #12/1/2026#)
+                   CallByName(w, "ToDate", CallType.Let, #12/1/2026#)
+                   w.DialogResult = DialogResult.OK
+                   Answer(Sub(m)
+                              asked += 1
+                              Environment.SetEnvironmentVariable("QB_COMPANY_FILE", company)
+                              Press(m, "Yes")
+                          End Sub)
+               End Sub)
+        Click(f, "BtGetTxns_Click")
+        Assert.Equal(1, asked)
+        Assert.Equal("1001", Assert.Single(Data(f).Transaction).RefN)
+
+        Environment.SetEnvironmentVariable("QB_COMPANY_FILE", Nothing)
+        Dim id As Guid = Data(f).QBFileInfo(0).QBFileID
+        Answer(Sub(m) Press(m, "No"))
+        Assert.Equal(Guid.Empty, Globals.base.RedoCompanyGUID(Data(f).QBFileInfo(0)))
+        Assert.Equal(id, Data(f).QBFileInfo(0).QBFileID)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub AQuantityBarcodeSetsTheNextScansQuantity()
         Dim folder As String = Nothing
         Dim f As Form = StartNew(folder)

@@ -33,8 +33,8 @@ Module Reg
     Public Sub SetProgKeyStr(ByVal Key As String, ByVal value As String, Optional ByVal Section As String = "")
         Dim regKey As Microsoft.Win32.RegistryKey = Nothing
         Try
-            ' CreateSubKey builds any missing part of the path, but any failure here is swallowed,
-            ' so callers get no sign that nothing was written.
+            ' CreateSubKey builds any missing part of the path. A failure, such as no right to
+            ' write the key, goes up to the caller.
             regKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Ixrorel Systems L.L.C.\" & CType(System.Reflection.Assembly.GetExecutingAssembly.GetCustomAttributes(GetType(System.Reflection.AssemblyProductAttribute), False)(0), System.Reflection.AssemblyProductAttribute).Product & "_" & CType(System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.Major, String))
             If Section <> "" Then
                 Dim parentKey As Microsoft.Win32.RegistryKey = regKey
@@ -46,11 +46,11 @@ Module Reg
             End If
             ' A String value is stored as a registry string.
             regKey.SetValue(Key, value)
-        Catch ex As Exception
-        End Try
-        Try
-            regKey.Close()
-        Catch ex As Exception
+        Finally
+            Try
+                regKey.Close()
+            Catch ex As Exception
+            End Try
         End Try
     End Sub
 End Module

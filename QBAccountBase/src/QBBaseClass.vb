@@ -1704,8 +1704,8 @@ Public Class QBBaseClass
                                         "as the Admin user, in Single User Mode." & vbCrLf & vbCrLf & _
                                         "Would you like to try connecting to QuickBooks again?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Unable to connect to QuickBooks") = MsgBoxResult.Yes)
                     Else
-                        MsgBox("Current QuickBooks file:" & vbCrLf & vbTab & file & vbCrLf & "must be set to auto-logon." & vbCrLf & vbCrLf & _
-                               "Would you like to try connecting to QuickBooks again?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Unable to connect to QuickBooks")
+                        retry = (MsgBox("Current QuickBooks file:" & vbCrLf & vbTab & file & vbCrLf & "must be set to auto-logon." & vbCrLf & vbCrLf & _
+                               "Would you like to try connecting to QuickBooks again?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Unable to connect to QuickBooks") = MsgBoxResult.Yes)
                     End If
                     Globals.LogError(e, False)
                 End If
@@ -2446,9 +2446,10 @@ Public Class QBBaseClass
 
     Public Overrides Function RedoCompanyGUID(ByVal fileinfo As Verification.QBData.QBFileInfoRow) As System.Guid
         ' The returned id is whatever the file holds after the write, re-read through
-        ' RetrieveGUID, not necessarily the value generated here.
+        ' RetrieveGUID, not necessarily the value generated here. Without a connection nothing is
+        ' written and Guid.Empty is returned, as Test does.
         Dim id As Guid = Guid.NewGuid
-        Open(fileinfo.QBFilePath, fileinfo.QBFileID, False)
+        If Not Open(fileinfo.QBFilePath, fileinfo.QBFileID, False) Then Return Guid.Empty
         SetGUID(fileinfo.Country, id)
         fileinfo.QBFileID = RetrieveGUID(fileinfo.Country)
         id = fileinfo.QBFileID

@@ -28,16 +28,15 @@ Public Class TxnItemRowView
             Return m_data
         End Get
         Set(ByVal value As DataRow)
-            ' Clearing raises DataChanged before m_data is set to Nothing, so handlers that read
-            ' Data at that moment still see the previous row. Setting the same row again raises
-            ' nothing.
+            ' Clearing sets m_data to Nothing before DataChanged is raised, so the columns redraw
+            ' empty. Setting the same row again raises nothing.
             If value Is Nothing Then
                 If m_data Is Nothing Then
                     'Ignore
                 Else
+                    m_data = Nothing
                     OnDataChanged()
                 End If
-                m_data = Nothing
             ElseIf Not m_data Is value Then
                 m_data = value
                 OnDataChanged()
