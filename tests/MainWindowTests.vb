@@ -110,12 +110,13 @@ Public Class MainWindowTests
         w.Close()
     End Sub
 
-    ''' <summary>Get Sales Orders with the dialog answered: the orders of 1 December.</summary>
-    Private Shared Sub Fetch(ByVal f As Form)
+    ''' <summary>Get Sales Orders with the dialog answered: the orders of 1 December; andThen answers the next modal window.</summary>
+    Private Shared Sub Fetch(ByVal f As Form, Optional ByVal andThen As Action(Of Form) = Nothing)
         Answer(Sub(w)
                    CallByName(w, "FromDate", CallType.Let, #12/1/2026#)
                    CallByName(w, "ToDate", CallType.Let, #12/1/2026#)
                    w.DialogResult = DialogResult.OK
+                   If andThen IsNot Nothing Then Answer(andThen)
                End Sub)
         Click(f, "BtGetTxns_Click")
     End Sub
@@ -427,17 +428,11 @@ Public Class MainWindowTests
         Dim company As String = Environment.GetEnvironmentVariable("QB_COMPANY_FILE")
         Environment.SetEnvironmentVariable("QB_COMPANY_FILE", Nothing)
         Dim asked As Integer = 0
-        Answer(Sub(w)
-                   CallByName(w, "FromDate", CallType.Let, #12/1/2026#)
-                   CallByName(w, "ToDate", CallType.Let, #12/1/2026#)
-                   w.DialogResult = DialogResult.OK
-                   Answer(Sub(m)
-                              asked += 1
-                              Environment.SetEnvironmentVariable("QB_COMPANY_FILE", company)
-                              Press(m, "Yes")
-                          End Sub)
-               End Sub)
-        Click(f, "BtGetTxns_Click")
+        Fetch(f, Sub(m)
+                     asked += 1
+                     Environment.SetEnvironmentVariable("QB_COMPANY_FILE", company)
+                     Press(m, "Yes")
+                 End Sub)
         Assert.Equal(1, asked)
         Assert.Equal("1001", Assert.Single(Data(f).Transaction).RefN)
 
